@@ -1,0 +1,53 @@
+Partial Class BuS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SP5 As Windows.Forms.NumericUpDown
+    Friend WithEvents SP9_2 As Windows.Forms.RadioButton
+    Friend WithEvents SP9_0 As Windows.Forms.RadioButton
+    Friend WithEvents SP9_1 As Windows.Forms.RadioButton
+    Friend WithEvents SP4 As Windows.Forms.CheckBox
+    Friend WithEvents SP3 As Windows.Forms.CheckBox
+    Friend WithEvents SP2 As Windows.Forms.CheckBox
+    Friend WithEvents SP7 As Windows.Forms.CheckBox
+    Friend WithEvents SP9_3 As Windows.Forms.RadioButton
+    Friend WithEvents SP5_T As Windows.Forms.Label
+    Friend WithEvents SP8_T As Windows.Forms.Label
+    Friend WithEvents SNL As Windows.Forms.DataGridView
+    Friend WithEvents SNL_SP1 As Windows.Forms.DataGridViewTextBoxColumn
+    Public WithEvents mSNL As Windows.Forms.ToolStrip
+    Friend WithEvents mSNL_NeueSeite As Windows.Forms.ToolStripButton
+    Friend WithEvents mSNL_Umbenennen As Windows.Forms.ToolStripButton
+    Friend WithEvents mSNL_Löschen As Windows.Forms.ToolStripButton
+    Friend WithEvents mSNL_Eingabe As Windows.Forms.ToolStripButton
+    Friend WithEvents mSNL_Hilfe As Windows.Forms.ToolStripButton
+    Friend WithEvents mSNL_PfadZeigen As Windows.Forms.ToolStripButton
+    Friend WithEvents LG As Windows.Forms.Panel
+    Friend WithEvents LG_Wert As Windows.Forms.NumericUpDown
+    Public WithEvents LG_Messen As Windows.Forms.Button
+    Friend WithEvents LG_Text As Windows.Forms.Label
+    Friend WithEvents tabOp_Text As TabPage
+    Friend WithEvents InfoEditTeileMaß As TextBox
+    Friend WithEvents InfoEditTeileText As TextBox
+    Friend WithEvents InfoEditTeileNr As TextBox
+    Public WithEvents mText As ToolStrip
+    Friend WithEvents mnuTeBack As ToolStripButton
+    Friend WithEvents mnuTeNext As ToolStripButton
+    Friend WithEvents mnuTeSichern As ToolStripButton
+    Friend WithEvents mnuTeLöschen As ToolStripButton
+    Friend WithEvents mnuTeKopieren As ToolStripButton
+    Friend WithEvents mnuTeEinfügen As ToolStripButton
+    Friend WithEvents InfoEdit_TextT As Label
+    Friend WithEvents InfoEditTeileMaßT As Label
+    Friend WithEvents InfoEditTeileNrT As Label
+    Friend WithEvents tabOp_Programm As TabPage
+    Friend WithEvents InsUnitsAK As Button
+    Friend WithEvents ScaleW As NumericUpDown
+    Public WithEvents InsUnits As ComboBox
+    Friend WithEvents ScaleT As Label
+    Friend WithEvents CAD_Layer0Ein As CheckBox
+    Friend WithEvents CAD_AttinVor As CheckBox
+    Friend WithEvents CAD_AttEditAnzeigen As CheckBox
+    Friend WithEvents InsUnitsT As Label
+    Friend WithEvents DIA_HintergrundFarbeFrei As Button
+    Friend WithEvents DIA_HintergrundFarbeBelegt As Button
+End Class

@@ -1,0 +1,50 @@
+Partial Class ProjektVerwaltung
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents SC1 As SplitContainer
+    Friend WithEvents L2 As DataGridView
+    Public WithEvents mnuTS As ToolStrip
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
+    Friend WithEvents mnuTsAus As ToolStripButton
+    Friend WithEvents mnuTsMin As ToolStripButton
+    Friend WithEvents mnuTsHilf As ToolStripButton
+    Friend WithEvents SP1 As DataGridViewCheckBoxColumn
+    Friend WithEvents TT As ToolTip
+    Friend WithEvents SP2 As DataGridViewTextBoxColumn
+    Friend WithEvents SP3 As DataGridViewTextBoxColumn
+    Friend WithEvents L0Meldung As Label
+    Friend WithEvents L2_T As Label
+    Public WithEvents VorSchauBild As PictureBox
+    Friend WithEvents DatenBindingSource1 As BindingSource
+    Friend WithEvents PVDataSetBindingSource As BindingSource
+    Public WithEvents L0 As TreeView
+    Friend WithEvents L0_Ts As ToolStrip
+    Friend WithEvents L0_Ts_NeuesProjekt As ToolStripButton
+    Friend WithEvents L0_Ts_NeueProjektEbene As ToolStripButton
+    Friend WithEvents L0_Ts_Umbenennen As ToolStripButton
+    Friend WithEvents L0_Ts_Löschen As ToolStripButton
+    Friend WithEvents L0_Ts_ProjektPfadÄndern As ToolStripButton
+    Friend WithEvents L1_Ts As ToolStrip
+    Friend WithEvents L1_Ts_Öffnen As ToolStripButton
+    Friend WithEvents L1_Ts_Schließen As ToolStripButton
+    Friend WithEvents L1_Ts_Einfügen As ToolStripButton
+    Friend WithEvents L1_Ts_EinfügenMB As ToolStripButton
+    Friend WithEvents L1_Ts_Umbenennen As ToolStripButton
+    Friend WithEvents L1_Ts_Löschen As ToolStripButton
+    Friend WithEvents L1_Ts_Anlegen As ToolStripButton
+    Friend WithEvents L1_Ts_DWT As ToolStripButton
+    Friend WithEvents DWL_VerzeichnisPrüfen As IO.FileSystemWatcher
+    Friend WithEvents L2_Ts As ToolStrip
+    Friend WithEvents L2_TsAlleEin As ToolStripButton
+    Friend WithEvents L2_TsAlleAus As ToolStripButton
+    Friend WithEvents L1Meldung As Label
+    Friend WithEvents L1_Ts_Edit As ToolStripButton
+    Public WithEvents L1 As DataGridView
+    Friend WithEvents L1_CMS_NurAktiveAnzeigen As ToolStripMenuItem
+    Friend WithEvents DBL_VerzeichnisPrüfen As IO.FileSystemWatcher
+    Friend WithEvents L1_TSC As ToolStripContainer
+    Friend WithEvents L1_Ts_TSS1 As ToolStripSeparator
+    Friend WithEvents L1_Ts_TSS4 As ToolStripSeparator
+    Friend WithEvents L1_Ts_TSS3 As ToolStripSeparator
+End Class

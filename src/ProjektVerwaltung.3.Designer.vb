@@ -1,0 +1,54 @@
+Partial Class ProjektVerwaltung
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents L1_Ts_TSS5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents L0_TSC As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DWL_Timer As System.Windows.Forms.Timer
+    Friend WithEvents L1_Ts_KonstruktionsElementHinzu As System.Windows.Forms.ToolStripButton
+    Friend WithEvents L1_Ts_BaugruppeAnlegen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents XDWGFADECTL As System.Windows.Forms.TrackBar
+    Friend WithEvents XDWGFADECTL_text As System.Windows.Forms.Label
+    Friend WithEvents L1_Ts_TSS2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents L1_Ts_Kopieren As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents L1_Ts_KonstruktionsElementAktualisieren As System.Windows.Forms.ToolStripButton
+    Public WithEvents OP_BildEin As System.Windows.Forms.CheckBox
+    Public WithEvents OP_VerzeichnissEin As CheckBox
+    Friend WithEvents L0_Ts_Download As ToolStripButton
+    Public WithEvents SC2 As System.Windows.Forms.SplitContainer
+    Public WithEvents SC3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents L1_Ts_3dDruck As ToolStripButton
+    Friend WithEvents TabOp As TabControl
+    Friend WithEvents TabOpProgramm As TabPage
+    Friend WithEvents TabOpSpalten As TabPage
+    Friend WithEvents TabOpDatenbank As TabPage
+    Friend WithEvents TabOpDateien As TabPage
+    Friend WithEvents mo_OK As Button
+    Public WithEvents moBild3 As System.Windows.Forms.RadioButton
+    Public WithEvents moBild2 As System.Windows.Forms.RadioButton
+    Public WithEvents moBild1 As System.Windows.Forms.RadioButton
+    Public WithEvents moCad2 As System.Windows.Forms.RadioButton
+    Public WithEvents moCad1 As System.Windows.Forms.RadioButton
+    Friend WithEvents BereinigungStart As Button
+    Public WithEvents Wahl_0 As CheckBox
+    Public WithEvents Wahl_4 As CheckBox
+    Public WithEvents Wahl_1 As CheckBox
+    Public WithEvents Wahl_3 As CheckBox
+    Public WithEvents Wahl_2 As CheckBox
+    Friend WithEvents moBild As Panel
+    Friend WithEvents TabOpVorschaubild As TabPage
+    Friend WithEvents TabOpSuchen As TabPage
+    Public WithEvents WieAngezeigt2 As System.Windows.Forms.RadioButton
+    Public WithEvents WieAngezeigt1 As System.Windows.Forms.RadioButton
+    Public WithEvents WieAngezeigt0 As System.Windows.Forms.RadioButton
+    Public WithEvents ZoomGrenzen As CheckBox
+    Public WithEvents NurModel As CheckBox
+    Friend WithEvents ListeLayout As ListBox
+    Friend WithEvents VSB_TSC As ToolStripContainer
+    Friend WithEvents VSB_TS As ToolStrip
+    Friend WithEvents TS_VSB_Erstellen As ToolStripButton
+    Friend WithEvents TS_VSB_Löschen As ToolStripButton
+    Friend WithEvents TS_VSB_Einstellugen As ToolStripButton
+End Class
