@@ -1,0 +1,2 @@
+' The tests share the registry and the forms' default instances: they run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
