@@ -85,7 +85,7 @@ Partial Class BuS
         PB33.AllowDrop = True : PB34.AllowDrop = True : PB35.AllowDrop = True : PB36.AllowDrop = True : PB37.AllowDrop = True : PB38.AllowDrop = True : PB39.AllowDrop = True : PB40.AllowDrop = True
         PB41.AllowDrop = True : PB42.AllowDrop = True : PB43.AllowDrop = True : PB44.AllowDrop = True : PB45.AllowDrop = True : PB46.AllowDrop = True : PB47.AllowDrop = True : PB48.AllowDrop = True
         PB49.AllowDrop = True : PB50.AllowDrop = True : PB51.AllowDrop = True : PB52.AllowDrop = True : PB53.AllowDrop = True : PB54.AllowDrop = True : PB55.AllowDrop = True : PB56.AllowDrop = True
-        PB57.AllowDrop = True : PB58.AllowDrop = True : PB59.AllowDrop = True : PB60.AllowDrop = True : PB61.AllowDrop = True : PB62.AllowDrop = True : PB63.AllowDrop = True
+        PB57.AllowDrop = True : PB58.AllowDrop = True : PB59.AllowDrop = True : PB60.AllowDrop = True : PB61.AllowDrop = True : PB62.AllowDrop = True : PB63.AllowDrop = True : PB64.AllowDrop = True
         mDIA_TooltipsEin.Checked = CBool(Reg.Lesen("Einstellungen", "InfoEin")) : BilderVerschieben = CBool(Reg.Lesen("Einstellungen", "BilderVerschieben")) : mDIA_VerschiebenEin.Checked = BilderVerschieben
         ' The tab index comes from OpWahl, which has a default of 4, and a tab change writes it
         ' back only after the form is shown.
@@ -103,12 +103,12 @@ Partial Class BuS
         ' Sp.ND(16) through Sp.ND(36) are added, 21 entries, before InsUnitsAnzeige runs on the
         ' next line.
         Dim i As Short = 16
+        InsUnits.Items.Clear()
         Do While i <= 36
             InsUnits.Items.Add(Sp.ND(i))
             i += 1
         Loop
         InsUnitsAnzeige() : ScaleW.Value = CDec(Reg.Lesen("CAD", "Scale")) : CAD_Layer0Ein.Checked = CBool(Reg.Lesen("Einstellungen", "Layer0")) : CAD_AttEditAnzeigen.Checked = CBool(Reg.Lesen("Einstellungen", "AttEditAnzeigen")) : CAD_AttinVor.Checked = CBool(Reg.Lesen("Einstellungen", "AttinVor"))
-        InsUnits.Items.Clear()
         ' The splitter's left panel takes the same colour as the display for filled boxes.
         DIA_AnzeigeFarbeBelegt.BackColor = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFB"))) : SC1.Panel1.BackColor = DIA_AnzeigeFarbeBelegt.BackColor : DIA_AnzeigeFarbeFrei.BackColor = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFF")))
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw")) : mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix")) : mnuTS.Cursor = Cursors.Hand : mText.Cursor = Cursors.Hand

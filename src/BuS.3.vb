@@ -461,9 +461,16 @@ Partial Friend Class BuS
                         Exit Sub
                     End If
                 Next
-                ' Only the grid cell and the folder's stored page name change here; this method
-                ' renames no file.
+                ' The page's files (ObvazaPbl_<old>_...) are renamed to the new page name, and the
+                ' folder's stored page name changes with them.
+                For Count = 0 To vDatei.Length - 1
+                    Dim DateiName As String = vDatei(Count).ToString.Split("\"c, "/"c).Last
+                    If DateiName.StartsWith(DateiKennung & SeitennamenVor & "_", StringComparison.OrdinalIgnoreCase) Then
+                        My.Computer.FileSystem.RenameFile(vDatei(Count).ToString, DateiKennung & SeitennamenNach & DateiName.Substring(DateiKennung.Length + SeitennamenVor.Length))
+                    End If
+                Next
                 SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value
+                SVL_EinträgeSichern()
             End If
 
             DIA_ListeAk()

@@ -439,6 +439,8 @@ ende:       Fu.FensterEinAus(Me, True, True)
         SP4.Checked = lv(4)
         SP5.Value = lv(5)
         SP6.Value = lv(6)
+        ' A new page file has only seven lines; SP7 and SP8 are read once the options were saved.
+        If lv.Length > 8 Then SP7.Checked = lv(7) : SP8.Value = lv(8)
         Try
             If lv(9) = "False" And lv.Length = 10 Then
                 SP9_1.Checked = True

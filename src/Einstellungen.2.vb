@@ -93,13 +93,13 @@ Partial Class Einstellungen
         CAD_EinstellungenMenüWerkzeug.Checked = Reg.Lesen(Key, "CAD_WKon")
         CAD_BemEinst.Checked = Reg.Lesen(Key, "CAD_BemEig")
 
-        ' Only top-level *.TTF files are listed, so font files with other extensions in that
-        ' folder never appear. Each entry keeps just the file name: InStrRev is 1-based and
-        ' Substring 0-based, so for "C:\Windows\Fonts\arial.ttf" the last backslash is at position
-        ' 17 and Substring(17) gives "arial.ttf".
-        Dim FileList As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles("C:\Windows\Fonts\", FileIO.SearchOption.SearchTopLevelOnly, "*.TTF")
+        ' Only top-level *.TTF files of the system's font folder are listed, so font files with
+        ' other extensions in that folder never appear. Each entry keeps just the file name, e.g.
+        ' "arial.ttf". Without a font folder the list stays empty.
+        Dim Schriften As String = Environment.GetFolderPath(Environment.SpecialFolder.Fonts)
+        Dim FileList As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = If(IO.Directory.Exists(Schriften), My.Computer.FileSystem.GetFiles(Schriften, FileIO.SearchOption.SearchTopLevelOnly, "*.TTF"), New System.Collections.ObjectModel.ReadOnlyCollection(Of String)({}))
         For i = 0 To FileList.Count - 1
-            CAD_FontfileListe.Items.Add(FileList(i).Substring(InStrRev(FileList(i), "\")))
+            CAD_FontfileListe.Items.Add(IO.Path.GetFileName(FileList(i)))
         Next
         CAD_FontfileListe.Text = Reg.Lesen(Key, "FileFont")
         CAD_TS_H.Value = StringInDouble(Reg.Lesen(Key, "FontHeight"))

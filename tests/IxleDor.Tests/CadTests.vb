@@ -1,0 +1,181 @@
+Imports BricscadDb
+
+''' <summary>
+''' CAD module and Layer against the BricsCAD stand-in. All tests that drive the stand-in share one
+''' collection, because BricsCAD is one running program for the whole test run.
+''' </summary>
+<Collection("BricsCAD")>
+Public Class CadTests
+    Implements IDisposable
+
+    Private ReadOnly Dateien As New List(Of String)
+
+    ''' <summary>Connects (starting BricsCAD if needed) and opens a new drawing holding these lines.</summary>
+    Private Sub ZeichnungÖffnen(ParamArray Zeilen() As String)
+        Dim Datei As String = Path.Combine(Path.GetTempPath, "CadTest_" & Guid.NewGuid.ToString("N") & ".dwg")
+        File.WriteAllLines(Datei, Zeilen)
+        Dateien.Add(Datei)
+        Assert.True(CAD.Start(True, False))
+        CAD.DocOpen(Datei)
+    End Sub
+
+    ''' <summary>What the user picks or types next, one answer a line.</summary>
+    Private Sub Eingaben(ParamArray Zeilen() As String)
+        Dim Datei As String = Path.Combine(Path.GetTempPath, "CadTestEingabe_" & Guid.NewGuid.ToString("N") & ".txt")
+        File.WriteAllLines(Datei, Zeilen)
+        Dateien.Add(Datei)
+        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Datei)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Nothing)
+        For Each Datei In Dateien
+            File.Delete(Datei)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ObjektSuchenGibtZweiMitZeichnungUndEinsNachDocClose()
+        Assert.True(CAD.Start(True, False))
+        Do While CAD.ObjektSuchen() = 2
+            CAD.DocClose(Nothing)
+        Loop
+        ZeichnungÖffnen()
+        Assert.Equal(2, CAD.ObjektSuchen())
+        CAD.DocClose(Nothing)
+        Assert.Equal(1, CAD.ObjektSuchen())
+        Assert.False(CAD.Start(False, True))
+    End Sub
+
+    <Fact>
+    Public Sub ParameterSetUndGetGebenDenWertZurück()
+        ZeichnungÖffnen()
+        CAD.ParameterSet("OSMODE", 512)
+        CAD.ParameterSet("USERR1", 2.5)
+        Assert.Equal(512, CInt(CAD.ParameterGet("OSMODE")))
+        Assert.Equal(2.5, CDbl(CAD.ParameterGet("USERR1")))
+    End Sub
+
+    <Fact>
+    Public Sub AltParameterSetzenStelltGesicherteWerteWiederHer()
+        ZeichnungÖffnen("LAYER" & vbTab & "Name=A")
+        CAD.ParameterSet("CLAYER", "A")
+        CAD.ParameterSet("OSMODE", 33)
+        CAD.AltParameterSichern()
+        CAD.ParameterSet("CLAYER", "0")
+        CAD.ParameterSet("OSMODE", 0)
+        CAD.AltParameterSetzen()
+        Assert.Equal("A", CAD.ParameterGet("CLAYER"))
+        Assert.Equal(33, CInt(CAD.ParameterGet("OSMODE")))
+    End Sub
+
+    <Fact>
+    Public Sub LispCodeStartGibtErstDenDefunDannDenAufruf()
+        ZeichnungÖffnen()
+        Dim Lisp As String = "(defun PM_TEST( / )(setvar""users1""""x"")(princ))"
+        CAD.LispCodeStart(Lisp, "(PM_TEST)", 0, False)
+        Dim Befehle = BCadObj.ActiveDocument.Befehle
+        Assert.Equal({Lisp & vbCr, "(PM_TEST)" & vbCr}, Befehle.Skip(Befehle.Count - 2).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub GetPointLiestDieEingabeUndGibtNothingBeiAbbruch()
+        ZeichnungÖffnen()
+        Eingaben("10.5,20,3")
+        Assert.Equal(New Double() {10.5, 20, 3}, CType(CAD.GetPoint(Nothing, "Punkt"), Double()))
+        Assert.Null(CAD.GetPoint(New Double() {0, 0, 0}, "Punkt"))
+    End Sub
+
+    <Fact>
+    Public Sub PositionAmMultileaderWirdFeldFürFeldZurückGelesen()
+        ZeichnungÖffnen()
+        Eingaben("40,30,0")
+        Dim Leader As Object = CAD.addMLeaderPos(New Double() {10, 5, 0}, "12", 3.5, True, 1, 1, 3.5, 0, 2.0)
+        Assert.IsAssignableFrom(Of AcadMLeader)(Leader)
+        Assert.Equal(7.0, CDbl(Leader.TextHeight))
+
+        Dim Soll As New PosNrSatz With {
+            .Positionsnummer = "12", .ZeichnungNr = "Z-100", .Bezeichnung1 = "Welle", .Bezeichnung2 = "gehärtet", .Stückzahl = 4,
+            .Länge = 120.5, .Breite = 30, .Höhe = 20.25, .LängenEinheit = "mm", .Gewicht = 1.75, .GewichtsEinheit = "kg",
+            .PreisStück = 9.9, .PreisStückEinheit = "EUR", .PreisLGF = 0.5, .PreisLGFEinheit = "EUR/m", .Bemerkung = "B",
+            .TeileNr = "T-7", .TeileMaß = "D30x120", .Texthöhe = 3.5, .WahlPositionsText = "1|0|1", .TextPosition = 2,
+            .Symbol = 1, .Trennzeichen = "-", .Umranden = True, .FarbeAnpassen = False, .UmrandungsArt = 3, .Volumen = 84.8,
+            .VolumenEinheit = "cm³", .Dichte = 7.85, .DichteEinheit = "g/cm³", .Material = "C45", .Objekthöhe = 15}
+        With Soll
+            CAD.OBVAZA_PosNrSchreiben(Leader, .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2, .Stückzahl, .Länge, .Breite, .Höhe,
+                .LängenEinheit, .Gewicht, .GewichtsEinheit, .PreisStück, .PreisStückEinheit, .PreisLGF, .PreisLGFEinheit, .Bemerkung, .TeileNr,
+                .TeileMaß, .Texthöhe, .WahlPositionsText, .TextPosition, .Symbol, .Trennzeichen, .Umranden, .FarbeAnpassen, .UmrandungsArt,
+                .Volumen, .VolumenEinheit, .Dichte, .DichteEinheit, .Material, .Objekthöhe)
+        End With
+
+        Dim Ist As PosNrSatz = CAD.OBVAZA_PosNrLesen(Leader)
+        Assert.False(Ist.Fehler)
+        For Each Feld In GetType(PosNrSatz).GetFields.Where(Function(F) F.Name <> "Objekt" And F.Name <> "Fehler")
+            Assert.Equal(Feld.GetValue(Soll), Feld.GetValue(Ist))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PosNrLesenOhneDatenOderOhneObjektMeldetFehler()
+        ZeichnungÖffnen("LINE" & vbTab & "At=0,0" & vbTab & "To=10,0")
+        Assert.True(CAD.OBVAZA_PosNrLesen(Nothing).Fehler)
+        Assert.True(CAD.OBVAZA_PosNrLesen(CAD.Bereich.Item(0)).Fehler)
+    End Sub
+
+    <Fact>
+    Public Sub AuswahlsatzAllesFindetDieBlockreferenzen()
+        ZeichnungÖffnen("INSERT" & vbTab & "Name=SCHRIFTFELD",
+                        "LINE" & vbTab & "At=0,0" & vbTab & "To=10,0",
+                        "INSERT" & vbTab & "Name=FOR_A3" & vbTab & "Space=Paper")
+        Dim Satz = CAD.AuswahlsatzAlles("INSERT")
+        Assert.Equal(2, CInt(Satz.Count))
+        Assert.Equal("SCHRIFTFELD", Satz.Item(0).Name)
+        Assert.Equal("FOR_A3", Satz.Item(1).Name)
+    End Sub
+
+    <Fact>
+    Public Sub GetAttributesGibtBezeichnungenUndWerte()
+        ZeichnungÖffnen("INSERT" & vbTab & "Name=SCHRIFTFELD" & vbTab & "Att.ZK_ZN=4711" & vbTab & "Att.ZK_BN1=Welle")
+        Dim Attribute As LiAtt = CAD.GetAttributes(CAD.AuswahlsatzAlles("INSERT").Item(0))
+        Assert.Equal(1S, Attribute.Anzahl)
+        Assert.Equal({"ZK_ZN", "4711", "ZK_BN1", "Welle"}, {Attribute.La(0).BE, Attribute.La(0).We, Attribute.La(1).BE, Attribute.La(1).We})
+    End Sub
+
+    <Fact>
+    Public Sub NummerSeiteSetzenLegtDenLayerAnUndSetztIhnAktuell()
+        ZeichnungÖffnen()
+        Dim Werte = {({"Layerverwaltung", "L03", "-VERDECKTE_KANTE_|  3|  3|251|  CONTINUOUS|0.70|0.50|0.35|0.25|0.18| 0| True|Verdeckt"}),
+                     ({"Layerverwaltung", "W", "1"}), ({"Layerverwaltung", "LinieGruppe", "0"}), ({"LSNr", "NZ", "01"})}
+        Dim Alt = Werte.Select(Function(W) Reg.Lesen(W(0), W(1))).ToArray
+        Try
+            For Each W In Werte
+                Reg.Schreiben(W(0), W(1), W(2))
+            Next
+            Layer.NummerSeiteSetzen(3, "NZ")
+            Dim Aktuell As AcadLayer = BCadObj.ActiveDocument.ActiveLayer
+            Assert.Equal("03-VERDECKTE_KANTE_01", Aktuell.Name)
+            Assert.Equal(3, CInt(Aktuell.color))
+            Assert.Equal(AcLineWeight.acLnWt070, Aktuell.Lineweight)
+            Dim Prüfung = LSV.SeitenNamenPrüfen(Aktuell.Name)
+            Assert.True(Prüfung.LayerInPmLayerSystem)
+            Assert.Equal({3S, 1S}, {Prüfung.LN, Prüfung.LSN})
+        Finally
+            For i = 0 To Werte.Length - 1
+                If Alt(i) Is Nothing Then
+                    Using Schlüssel = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & Werte(i)(0), True)
+                        Schlüssel?.DeleteValue(Werte(i)(1), False)
+                    End Using
+                Else
+                    Reg.Schreiben(Werte(i)(0), Werte(i)(1), Alt(i))
+                End If
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SeitenNamenPrüfenErkenntFremdeLayer()
+        Assert.False(LSV.SeitenNamenPrüfen("0").LayerInPmLayerSystem)
+        Assert.False(LSV.SeitenNamenPrüfen("Defpoints").LayerInPmLayerSystem)
+        Assert.False(LSV.SeitenNamenPrüfen("99-UNBEKANNT_01").LayerInPmLayerSystem)
+    End Sub
+End Class
