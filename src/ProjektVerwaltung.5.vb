@@ -119,6 +119,8 @@ Partial Public Class ProjektVerwaltung
         Fu.FensterAnpassen(Me, Key, 4, StartCode, "")
     End Sub
     Private Sub ProjektVerwaltung_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Showing the window in Load (FensterAnpassen) and Show afterwards may both raise Shown.
+        If aktuall Then Exit Sub
         L0_ProjekteEinlesen()
         WächterSetzen()
         DBL_Event_Ausführen = True
@@ -437,7 +439,7 @@ Partial Public Class ProjektVerwaltung
         If Ziel Is Nothing AndAlso L1.Rows.Count > 0 Then Ziel = L1.Rows(0)
         L1.ClearSelection()
         If Ziel IsNot Nothing Then
-            L1.CurrentCell = Ziel.Cells(L1.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index)
+            L1.CurrentCell = Ziel.Cells(L1_ErsteSpalte())
             Ziel.Selected = True
         End If
         L1_KnöpfeEinAus()
@@ -469,6 +471,10 @@ Partial Public Class ProjektVerwaltung
             End If
         Next
     End Sub
+    ''' <summary>Index of the leftmost visible column, for CurrentCell.</summary>
+    Private Function L1_ErsteSpalte() As Integer
+        Return L1.Columns.Cast(Of DataGridViewColumn).Where(Function(S) S.Visible).OrderBy(Function(S) S.DisplayIndex).First.Index
+    End Function
     Private Function L1_GewählteZeile() As DataGridViewRow
         If L1.SelectedRows.Count > 0 Then Return L1.SelectedRows(0)
         Return L1.CurrentRow

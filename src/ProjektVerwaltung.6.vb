@@ -10,7 +10,7 @@ Partial Public Class ProjektVerwaltung
     ''' Fu.IstDateiGeöffnet's state: 1 opened here, 3 was open; 0 and 2 mean it could not be had.
     ''' </summary>
     Private Function ZeichnungAktivieren(Datei As String) As Short
-        If Not CAD.Start(False, False) Then Return 0
+        If Not CAD.Start(True, False) Then Return 0
         Dim Zustand As Short = Fu.IstDateiGeöffnet(Datei)
         Select Case Zustand
             Case 0
@@ -21,12 +21,15 @@ Partial Public Class ProjektVerwaltung
                 MsgBox("Die Zeichnung wird von einer anderen Anwendung verwendet." & vbNewLine & Datei, MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, Me.Text) : Return 2
         End Select
         For i = 0 To Definitionen.BCadObj.Documents.Count - 1
-            If String.Equals(Definitionen.BCadObj.Documents.Item(i).FullName, Datei, StringComparison.OrdinalIgnoreCase) Then
+            If IstDieZeichnung(Definitionen.BCadObj.Documents.Item(i).FullName, Datei) Then
                 Definitionen.BCadObj.Documents.Item(i).Activate()
                 Exit For
             End If
         Next
         Return Zustand
+    End Function
+    Private Function IstDieZeichnung(Dokument As String, Datei As String) As Boolean
+        Return Dokument <> "" AndAlso String.Equals(Path.GetFullPath(Dokument), Path.GetFullPath(Datei), StringComparison.OrdinalIgnoreCase)
     End Function
     ''' <summary>Asks a drawing name; "" when cancelled, taken or not allowed.</summary>
     Private Function ZeichnungsNamenAbfragen(Vorgabe As String) As String
@@ -52,7 +55,7 @@ Partial Public Class ProjektVerwaltung
     ''' <summary>Chooses row Zeile and stores it as the user's position.</summary>
     Private Sub L1_ZeileWählen(Zeile As DataGridViewRow)
         L1.ClearSelection()
-        L1.CurrentCell = Zeile.Cells(L1.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index)
+        L1.CurrentCell = Zeile.Cells(L1_ErsteSpalte())
         Zeile.Selected = True
         DB_PosSchreiben()
     End Sub
@@ -68,7 +71,7 @@ Partial Public Class ProjektVerwaltung
         If Zeile Is Nothing OrElse CAD.ObjektSuchen() = 0 Then Exit Sub
         Dim Datei As String = L1_DateiPfad(Zeile)
         For i = Definitionen.BCadObj.Documents.Count - 1 To 0 Step -1
-            If String.Equals(Definitionen.BCadObj.Documents.Item(i).FullName, Datei, StringComparison.OrdinalIgnoreCase) Then
+            If IstDieZeichnung(Definitionen.BCadObj.Documents.Item(i).FullName, Datei) Then
                 Definitionen.BCadObj.Documents.Item(i).Activate()
                 CAD.DocClose(Nothing)
                 Exit For

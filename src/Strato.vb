@@ -4,7 +4,7 @@ Imports Renci.SshNet.Sftp
 
 Public Class Strato
 
-    Shared sftp As New SftpClient("ssh.strato.de", 22, "<SFTP_USER>", "<SFTP_PASSWORD>")
+    Shared sftp As New SftpClient(My.Settings.StratoServer, My.Settings.StratoPort, My.Settings.StratoBenutzer, My.Settings.StratoPasswort)
     Public Shared Function Verbinden(Für As String) As Boolean
         Try
             If sftp.IsConnected = False Then
@@ -23,7 +23,7 @@ Public Class Strato
     Public Shared Function VerzeichnisLesen(Pfad As String) As List(Of SftpFile)
         Try
             If sftp.IsConnected = False Then Call Verbinden("")
-            Return sftp.ListDirectory(Pfad)
+            Return sftp.ListDirectory(Pfad).ToList
         Catch ex As Exception
             Return Nothing
         End Try

@@ -59,6 +59,12 @@ Public Class EinstellungenTests
         T.Start()
     End Sub
 
+    ''' <summary>BricsCAD läuft (wird gestartet) und hat eine Zeichnung offen.</summary>
+    Private Sub BricsCadMitZeichnung()
+        Assert.True(CAD.Start(True, False))
+        If CAD.ObjektSuchen() = 1 Then BCadObj.Documents.Add()
+    End Sub
+
     ''' <summary>Die mitgelieferten Programmdaten als Programmdaten des Benutzers.</summary>
     Private Function Mitgeliefert() As String
         Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten", "ProgramData") & Path.DirectorySeparatorChar
@@ -101,7 +107,7 @@ Public Class EinstellungenTests
             Reg.Schreiben("Pfad", "ProgrammDaten", Mitgeliefert)
             For Zeile = 0 To 5 : Reg.Schreiben(E, "CAD_EinListe_" & Zeile, True) : Next
             Reg.Schreiben(E, "FileFont", "arial.ttf") : Reg.Schreiben(E, "FontHeight", "5")
-            Assert.True(CAD.Start(False, True))
+            BricsCadMitZeichnung()
             With BCadObj.Preferences.Files
                 .TemplateDwgPath = Ordner & "Vorlagen" : .PrinterStyleSheetPath = Ordner & "Plot" : .SupportPath = Ordner & "Support;" & Ordner
             End With
@@ -128,6 +134,7 @@ Public Class EinstellungenTests
         Using New Sicherung(Ordner)
             Reg.Schreiben("Pfad", "ProgrammDaten", Ordner)
             Reg.Schreiben("CAD", "MenuHinweis", False)
+            BricsCadMitZeichnung()
             Dim F = Öffnen()
             F.TAB.SelectedIndex = 2
             F.CAD_EinstellungenMenüEinlesen.PerformClick()
@@ -145,7 +152,7 @@ Public Class EinstellungenTests
     Public Sub CadMenüHinweis_JaErsetztDasMenü()
         Using New Sicherung(Ordner)
             Reg.Schreiben("Pfad", "ProgrammDaten", Ordner)
-            Assert.True(CAD.Start(False, True))
+            BricsCadMitZeichnung()
             CAD.MenüErstellen()
             Reg.Schreiben("CAD", "MenuHinweis", False)
             Forms.CADmenuHinweis.Show()
@@ -183,7 +190,7 @@ Public Class EinstellungenTests
     Public Sub CadFehlerProtokoll_GehtInDenOrdnerAufDemDesktop()
         Using New Sicherung(Ordner)
             Reg.Schreiben("Pfad", "Desktop", Ordner)
-            Assert.True(CAD.Start(False, True))
+            BricsCadMitZeichnung()
             Dim F = Öffnen()
             F.TAB.SelectedIndex = 2
             MeldungBeantworten(DialogResult.OK)
@@ -200,16 +207,16 @@ Public Class EinstellungenTests
             Dim F = Öffnen()
             F.VaMlÜs.Value = 3 : F.VaAbBemBem.Value = 8 : F.VaAbVollBem.Value = 12
             F = Wiederöffnen(F)
-            Assert.Equal(3D, F.VaMlÜs.Value)
-            Assert.Equal(8D, F.VaAbBemBem.Value)
-            Assert.Equal(12D, F.VaAbVollBem.Value)
+            Assert.Equal("3", F.VaMlÜs.Text)
+            Assert.Equal("8", F.VaAbBemBem.Text)
+            Assert.Equal("12", F.VaAbVollBem.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub VaDwgInfo_ListetBricsCadUndDieZeichnung()
         Using New Sicherung(Ordner)
-            Assert.True(CAD.Start(False, True))
+            BricsCadMitZeichnung()
             Dim F = Öffnen()
             F.TAB.SelectedIndex = 3
             F.VaDwgInfo.PerformClick()

@@ -87,7 +87,7 @@ Public Class ProjektVerwaltungTests
     ''' <summary>Ordner, Liste und PV.DBF nennen dieselben Zeichnungen.</summary>
     Private Sub PrüfenGleich(ParamArray Zeichnungen As String())
         Array.Sort(Zeichnungen)
-        Assert.Equal(Zeichnungen, Directory.GetFiles(A, "*.dwg").Select(Function(D) Path.GetFileNameWithoutExtension(D)).OrderBy(Function(D) D).ToArray)
+        Assert.Equal(Zeichnungen, Directory.GetFiles(A).Where(Function(D) Path.GetExtension(D).ToLower = ".dwg").Select(Function(D) Path.GetFileNameWithoutExtension(D)).OrderBy(Function(D) D).ToArray)
         Assert.Equal(Zeichnungen, Namen().OrderBy(Function(D) D).ToArray)
         Dim Zeilen = File.ReadAllLines(Path.Combine(A, "PV.DBF"))
         Assert.Equal("Do not change it!||Sample Tooling||" & Zeichnungen.Length, Zeilen(0))
@@ -291,6 +291,7 @@ Public Class ProjektVerwaltungTests
     <Fact>
     Public Sub DatenbankWirdAusDenZeichnungenNeuErstellt()
         File.WriteAllText(Path.Combine(A, "Nabe.dwg"), "")
+        F.TabOp.SelectedTab = F.TabOpDatenbank
         F.mo_OK.PerformClick() : Warten()
         PrüfenGleich("Flansch", "Lager", "Nabe", "Welle")
     End Sub
@@ -300,6 +301,7 @@ Public Class ProjektVerwaltungTests
         For Each Datei In {"Welle.bak", "Alt.WMF", "Fehler.log"}
             File.WriteAllText(Path.Combine(A, Datei), "")
         Next
+        F.TabOp.SelectedTab = F.TabOpDateien
         F.Wahl_0.Checked = True
         F.Wahl_3.Checked = True
         Assert.Contains("   Welle.bak", F.OP_DateienInfo.Items.Cast(Of String))
