@@ -39,7 +39,7 @@ Public Class OnlineBibliothek
             ' Bohrbilder liegen ohne Unterordner in Pfad/DWG3D.
             Dim Nach As String = ZielPfad() & If(Programm = "BB", "", Name & "\")
             If OrdnerLaden(ServerPfad() & "/" & Name, Nach) Then
-                If Programm = "BS" Then BuS.SVL_Hinzu(Nach)
+                If Programm = "BS" Then BuS.SVL_Hinzu(Nach.TrimEnd("\"c))
             Else
                 Fehler = True
             End If

@@ -271,7 +271,7 @@ Partial Public Class Pos
 
         ' The repaint runs last so it sees the final enabled state.
         If PosBildAK = True Then
-            E_0_Paint()
+            E_0.Invalidate()
         End If
 
     End Sub

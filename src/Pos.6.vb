@@ -1,7 +1,7 @@
 Partial Public Class Pos
     Inherits System.Windows.Forms.Form
 
-    Private Sub E_0_Paint() Handles E_0.Paint
+    Private Sub E_0_Paint(sender As Object, e As PaintEventArgs) Handles E_0.Paint
         Dim ha As Double, hs As Double, ht As Double
         ' Indices by role: 0 is the logo centre, 1 the leader end with the end symbol, 2–3 the
         ' shelf, 4 the text top-left, 5–8 the frame, 9–10 the arrow flanks and 11–27 the logo
@@ -71,9 +71,8 @@ Partial Public Class Pos
         Punkte(4).X = 115
         Punkte(4).Y = 0
         Dim G As Graphics
-        ' Drawing goes directly onto the control; the Paint event runs this method again on every
-        ' repaint of E_0.
-        G = E_0.CreateGraphics()
+        ' Drawn in E_0's Paint event, so every repaint of E_0 draws the preview again.
+        G = e.Graphics
         ' An empty position is measured and drawn as "?", so the shelf and the frame still get a
         ' width.
         If TI.PosAnzeige = "" Then

@@ -24,7 +24,9 @@ Partial Public Class Pos
     ''' (Merker i gehört zu Zeile i), verbunden mit dem Trennzeichen. Leere Felder entfallen.
     ''' </summary>
     Private Function PositionsTextErstellen(Satz As Definitionen.PosNrSatz) As String
-        Dim Merker() As String = CStr(Satz.WahlPositionsText).Split("|"c)
+        Dim Merker() As String = (Satz.WahlPositionsText & "").Split("|"c)
+        ' Noch ohne Wahl (neue Eingabe): die Zeilen, die beim Einfügen gewählt würden.
+        If Satz.WahlPositionsText = "" Then Merker = PosDatenSteuerung.Zeile.Select(Function(Z) If(Z.PosHinzu, "1", "0")).ToArray
         Dim Teile As New List(Of String)
         With Satz
             Dim Felder() As Object = {Nothing, .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2, .Stückzahl, .Länge, .Breite, .Höhe,

@@ -41,14 +41,24 @@ Namespace BricscadApp
         Friend Sub Starten()
             If Dokumente IsNot Nothing Then Exit Sub
             Dokumente = New AcadDocuments
-            Dim Datei As String = Environment.GetEnvironmentVariable("BRICSCAD_DRAWING")
-            Dim Doc As New AcadDocument("Drawing1.dwg", "")
-            If Datei <> "" Then Zeichnungsdatei.Laden(Doc, Datei)
-            Dokumente.Aufnehmen(Doc)
+            Dokumente.Aufnehmen(NeueZeichnung("Drawing1.dwg", "", Environment.GetEnvironmentVariable("BRICSCAD_DRAWING")))
         End Sub
 
+        ''' <summary>A drawing as it is before the program acts: its set-up and content are not reported.</summary>
+        Friend Function NeueZeichnung(Name As String, Pfad As String, Datei As String) As AcadDocument
+            Still = True
+            Try
+                Dim Doc As New AcadDocument(Name, Pfad)
+                If Datei <> "" Then Zeichnungsdatei.Laden(Doc, Datei)
+                Return Doc
+            Finally
+                Still = False
+            End Try
+        End Function
+        Private Still As Boolean
+
         Friend Sub Melden(Text As String)
-            Console.WriteLine("BricsCAD: " & Text)
+            If Not Still Then Console.WriteLine("BricsCAD: " & Text)
         End Sub
 
         ''' <summary>
@@ -86,12 +96,12 @@ Namespace BricscadApp
             Return P
         End Function
 
-        Friend Function Text(Wert As Object) As String
+        Friend Function Darstellung(Wert As Object) As String
             If Wert Is Nothing Then Return "Nothing"
             If TypeOf Wert Is Array Then
                 Dim L As New List(Of String)
                 For Each W In CType(Wert, Array)
-                    L.Add(Text(W))
+                    L.Add(Darstellung(W))
                 Next
                 Return "(" & String.Join(",", L) & ")"
             End If
@@ -125,14 +135,13 @@ Namespace BricscadApp
         ''' <summary>Opens a drawing: its content comes from the file itself when it is a stand-in text file (see Zeichnungsdatei).</summary>
         Public Function Open(Name As String, Optional ReadOnly_ As Object = Nothing, Optional Password As Object = Nothing) As AcadDocument
             Dim Voll As String = IO.Path.GetFullPath(Name)
-            Dim Doc As New AcadDocument(IO.Path.GetFileName(Voll), IO.Path.GetDirectoryName(Voll) & IO.Path.DirectorySeparatorChar)
             Sitzung.Melden("open " & Voll)
-            Zeichnungsdatei.Laden(Doc, Voll)
+            Dim Doc = Sitzung.NeueZeichnung(IO.Path.GetFileName(Voll), IO.Path.GetDirectoryName(Voll) & IO.Path.DirectorySeparatorChar, Voll)
             Aufnehmen(Doc)
             Return Doc
         End Function
         Public Function Add(Optional Template As Object = Nothing) As AcadDocument
-            Dim Doc As New AcadDocument("Drawing" & (Liste.Count + 1) & ".dwg", "")
+            Dim Doc = Sitzung.NeueZeichnung("Drawing" & (Liste.Count + 1) & ".dwg", "", "")
             Sitzung.Melden("new " & Doc.Name)
             Aufnehmen(Doc)
             Return Doc

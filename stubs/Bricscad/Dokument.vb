@@ -76,13 +76,13 @@ Namespace BricscadApp
         Public Sub SetVariable(Name As String, Value As Object)
             If Name.ToUpper = "CLAYER" Then Value = Layers.Item(CStr(Value)).Name
             Variablen(Name) = Value
-            Sitzung.Melden("setvar " & Name.ToUpper & " = " & Sitzung.Text(Value))
+            Sitzung.Melden("setvar " & Name.ToUpper & " = " & Sitzung.Darstellung(Value))
         End Sub
 
         ''' <summary>Takes a command or LISP text as typed on the command line; recorded, not interpreted.</summary>
         Public Sub SendCommand(Command As String)
             Befehle.Add(Command)
-            Sitzung.Melden("command " & Command.Replace(vbCr, "\r").Replace(vbLf, "\n"))
+            Sitzung.Melden("command " & Command.Replace(vbCr, "\r").Replace(vbLf, "\n").Replace(Chr(3), "^C"))
         End Sub
 
         Public Sub Regen(WhichViewports As AcRegenType)
@@ -245,7 +245,7 @@ Namespace BricscadApp
         Public Sub SelectAtPoint(Point As Object, Optional FilterType As Object = Nothing, Optional FilterData As Object = Nothing)
             Dim Raum As AcadBlock = If(Doc.ActiveSpace = AcActiveSpace.acModelSpace, CType(Doc.ModelSpace, AcadBlock), Doc.PaperSpace)
             AddItems(Raum.Elemente.Where(Function(E) E.Abstand(CType(Point, Double())) <= 0.001 AndAlso E.Passt(FilterType, FilterData)).ToArray)
-            Sitzung.Melden("select at point " & Sitzung.Text(Point) & ": " & Count)
+            Sitzung.Melden("select at point " & Sitzung.Darstellung(Point) & ": " & Count)
         End Sub
 
         Private Shared Function Einzeln(Items As Object) As IEnumerable(Of AcadEntity)

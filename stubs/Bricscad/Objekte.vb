@@ -28,7 +28,7 @@ Namespace BricscadDb
                 Next
                 XDaten.RemoveAll(Function(G) G.Key.ToUpper = App.ToUpper)
                 XDaten.Add(New KeyValuePair(Of String, Object())(App, Gruppe))
-                Sitzung.Melden("xdata " & Handle & " " & App & " = " & Sitzung.Text(Werte))
+                Sitzung.Melden("xdata " & Handle & " " & App & " = " & Sitzung.Darstellung(Werte))
             End While
         End Sub
 
@@ -136,7 +136,7 @@ Namespace BricscadDb
         End Function
 
         Friend Sub Melden(Was As String, Wert As Object)
-            If Raum IsNot Nothing Then Sitzung.Melden("change " & Handle & " " & Name_ & " " & Was & " = " & Sitzung.Text(Wert))
+            If Raum IsNot Nothing Then Sitzung.Melden("change " & Handle & " " & Name_ & " " & Was & " = " & Sitzung.Darstellung(Wert))
         End Sub
 
         ''' <summary>Distance of a point to the entity; entities without own geometry measure from Ort.</summary>
@@ -474,7 +474,7 @@ Namespace BricscadDb
             E.Handle = Hex(Doc.NächsterHandle)
             Doc.NächsterHandle += 1
             Elemente.Add(E)
-            Sitzung.Melden("add " & E.ObjectName & " " & E.Handle & " to " & Name & " layer " & E.Layer & " at " & Sitzung.Text(E.Ort) &
+            Sitzung.Melden("add " & E.ObjectName & " " & E.Handle & " to " & Name & " layer " & E.Layer & " at " & Sitzung.Darstellung(E.Ort) &
                            If(TypeOf E Is AcadBlockReference, " block " & CType(CType(E, AcadEntity), AcadBlockReference).Name, ""))
             Return E
         End Function

@@ -54,7 +54,7 @@ Namespace BricscadDb
         End Function
         Private Sub Setzen(Was As String, Wert As Object)
             Werte(Was) = Wert
-            Sitzung.Melden("layer " & Name & " " & Was & " = " & Sitzung.Text(Wert))
+            Sitzung.Melden("layer " & Name & " " & Was & " = " & Sitzung.Darstellung(Wert))
         End Sub
         Public Property Lock As Boolean
             Get

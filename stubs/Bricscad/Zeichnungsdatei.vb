@@ -1,10 +1,10 @@
 ' Stand-in for BricsCAD (the host program): reads a drawing's content from a plain text file, one
 ' entity a line, as BricsCAD would hold it before the program acts. It is not a DWG reader.
 '
-' Format: a line is a type and key=value fields, all separated by TAB characters; empty lines and
-' lines starting with # are skipped, as are lines of an unknown type.
+' Format: a line is a type and key=value fields, all separated by TAB characters; empty lines,
+' lines starting with # and lines whose type is not made of A-Z, 0-9 and _ are skipped.
 '   types: INSERT, MLEADER, TEXT, MTEXT, CIRCLE, POINT, LINE, LWPOLYLINE, POLYLINE, REGION, 3DSOLID,
-'          ACAD_TABLE, other names give a plain entity (AcDb + name);
+'          ACAD_TABLE; any other name (ARC, HATCH ...) gives a plain entity "AcDb" + name;
 '          LAYER (Name=), VAR (Name=, Value=), INFO (Title=, Subject=, Comments=, Author=, Custom.KEY=),
 '          DRAWING (XData.APP= on the model space object, for data of the whole drawing)
 '   keys:  Layer=, Space=Paper, At=x,y,z, Name= (block), Text=, Radius=, To=x,y,z (line end),
@@ -28,6 +28,7 @@ Friend Module Zeichnungsdatei
                            Return Felder.Where(Function(F) F.Key.ToUpper = K.ToUpper).Select(Function(F) F.Value).FirstOrDefault
                        End Function
             Dim Typ = Teile(0).Trim.ToUpper
+            If Not Text.RegularExpressions.Regex.IsMatch(Typ, "^[A-Z0-9_]+$") Then Continue For
             Select Case Typ
                 Case "LAYER" : Doc.Layers.Add(Wert("Name"))
                 Case "VAR" : Doc.SetVariable(Wert("Name"), Wert("Value"))
@@ -42,7 +43,6 @@ Friend Module Zeichnungsdatei
                         Next
                     End With
                 Case "DRAWING" : XDataSetzen(Doc.ModelSpace, Felder)
-                Case "" : Continue For
                 Case Else
                     Dim E = Element(Typ, Wert)
                     If E Is Nothing Then Continue For

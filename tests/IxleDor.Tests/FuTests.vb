@@ -1,6 +1,4 @@
 Public Class FuTests
-    Private Const Key As String = "FuTest"
-
     <Fact>
     Public Sub StringInDouble_LiestPunktUndKomma()
         Assert.Equal(1.0, Fu.StringInDouble("1.00"))
@@ -34,58 +32,53 @@ Public Class FuTests
     End Sub
 
     <Fact>
-    Public Sub FensterAnpassen_SichertUndStelltWiederHer()
+    Public Sub FensterAnpassen_SichertUndStelltWiederHer_DwgDatenEditor()
         ' Fensterposition aus L/T, nicht aus einer Vorgabeposition der Einstellungen.
         Dim AltPos = Reg.Lesen("Einstellungen", "FensterPos")
         If AltPos IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", 0)
-        Reg.Schreiben(Key, "Wmin", 300) : Reg.Schreiben(Key, "Hmin", 200)
-        Reg.Schreiben(Key, "Wmax", 500) : Reg.Schreiben(Key, "Hmax", 400)
-        Reg.Schreiben(Key, "TsErw", False) : Reg.Schreiben(Key, "TsFix", False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
+        Reg.Schreiben("DE", "InfoNicht", True) : Reg.Schreiben("DE", "TsErw", False)
+        Reg.Schreiben("DE", "Wmin", 700) : Reg.Schreiben("DE", "Hmin", 500)
+        Reg.Schreiben("DE", "Wmax", 900) : Reg.Schreiben("DE", "Hmax", 650)
         Try
-            Dim F1 = NeuesFenster()
-            Fu.FensterAnpassen(F1, Key, 4, "FT", "")
-            Assert.True(F1.Visible)
-            Assert.Equal(New Drawing.Size(300, 200), F1.Size)
-            F1.Location = New Drawing.Point(120, 90) : Fu.FormMove(F1)
-            F1.Size = New Drawing.Size(350, 250)
-            Fu.resizeUndSplitterSichern(F1, Key)
-            ' Erweitert: Wmax/Hmax, höchstens so groß wie der Bildschirm.
-            Reg.Schreiben(Key, "TsErw", True)
-            Fu.FensterAnpassen(F1, Key, 4, "FT", "E")
-            Assert.Equal(New Drawing.Size(500, 400), F1.Size)
-            Assert.Equal(New Drawing.Point(120, 90), F1.Location)
-            F1.Size = New Drawing.Size(520, 420) : SC(F1).SplitterDistance = 77
-            Fu.resizeUndSplitterSichern(F1, Key)
-            F1.Close()
+            Dim F = Öffnen()
+            Assert.Equal(New Drawing.Size(700, 500), F.Size)
+            F.Location = New Drawing.Point(130, 70) : F.Size = New Drawing.Size(760, 520) : Warten()
+            ' Erweitert (TsErw): Wmax/Hmax.
+            F.mnuTsErw.PerformClick() : Warten()
+            Assert.Equal(New Drawing.Size(900, 650), F.Size)
+            F.SC1.SplitterDistance = 222 : Warten()
+            F.Close() : Warten()
 
-            Dim F2 = NeuesFenster()
-            Fu.FensterAnpassen(F2, Key, 4, "FT", "")
-            Assert.Equal(New Drawing.Point(120, 90), F2.Location)
-            Assert.Equal(New Drawing.Size(520, 420), F2.Size)
-            Assert.Equal(77, SC(F2).SplitterDistance)
-            Reg.Schreiben(Key, "TsErw", False)
-            Fu.FensterAnpassen(F2, Key, 4, "FT", "E")
-            Assert.Equal(New Drawing.Size(350, 250), F2.Size)
+            F = Öffnen()
+            Assert.True(F.mnuTsErw.Checked)
+            Assert.Equal(New Drawing.Point(130, 70), F.Location)
+            Assert.Equal(New Drawing.Size(900, 650), F.Size)
+            Assert.Equal(222, F.SC1.SplitterDistance)
+            F.mnuTsErw.PerformClick() : Warten()
+            Assert.Equal(New Drawing.Size(760, 520), F.Size)
+            ' Höchstens so groß wie der Bildschirm.
+            Reg.Schreiben("DE", "Wmax", 50000)
+            F.mnuTsErw.PerformClick() : Warten()
+            Assert.Equal(Screen.FromControl(F).WorkingArea.Width, F.Width)
             ' Fest (TsFix): das Fenster bleibt an seiner Position.
-            Reg.Schreiben(Key, "TsFix", True) : Fu.FensterAnpassen(F2, Key, 4, "FT", "F")
-            F2.Location = New Drawing.Point(300, 300) : Fu.FormMove(F2)
-            Assert.Equal(New Drawing.Point(120, 90), F2.Location)
-            Reg.Schreiben(Key, "Wmin", 50000) : Fu.FensterAnpassen(F2, Key, 4, "FT", "E")
-            Assert.Equal(Screen.FromControl(F2).WorkingArea.Width, F2.Width)
-            F2.Close()
+            F.mnuTsFix.PerformClick()
+            F.Location = New Drawing.Point(300, 300) : Warten()
+            Assert.Equal(New Drawing.Point(130, 70), F.Location)
+            F.Close() : Warten()
         Finally
-            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Definitionen.AppSubKey & Key, False)
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
             If AltPos IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", AltPos)
         End Try
     End Sub
 
-    Private Shared Function NeuesFenster() As Form
-        Dim F As New Form With {.Name = "FuTestFenster"}
-        F.Controls.Add(New SplitContainer With {.Name = "SC1", .Dock = DockStyle.Fill})
+    Private Shared Function Öffnen() As DwgDatenEditor
+        Dim F = IxleDor.My.MyProject.Forms.DwgDatenEditor
+        F.Show() : Warten()
         Return F
     End Function
 
-    Private Shared Function SC(F As Form) As SplitContainer
-        Return CType(F.Controls("SC1"), SplitContainer)
-    End Function
+    Private Shared Sub Warten()
+        For i = 1 To 20 : Application.DoEvents() : Next
+    End Sub
 End Class
