@@ -11,13 +11,25 @@ Partial Module CAD
     ''' </summary>
     Public Function ObjektSuchen() As Integer
         Try
-            If BCadObj Is Nothing Then BCadObj = GetObject(, BcadSchlüsselNamen)
+            If BCadObj Is Nothing Then BCadObj = LaufendesBricsCAD()
             BCadVersion = CShort(BCadObj.Version.Split("."c)(0))
             If BCadObj.Documents.Count = 0 Then Return 1
             Return 2
         Catch ex As Exception
             BCadObj = Nothing
             Return 0
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Das laufende BricsCAD. Mono hat keine Tabelle laufender Objekte: dort gibt GetObject mit leerem
+    ''' Pfad das Objekt der ProgId aus dem Programmordner.
+    ''' </summary>
+    Private Function LaufendesBricsCAD() As Object
+        Try
+            Return GetObject(, BcadSchlüsselNamen)
+        Catch ex As Exception When Type.GetType("Mono.Runtime") IsNot Nothing
+            Return GetObject("", BcadSchlüsselNamen)
         End Try
     End Function
 

@@ -111,7 +111,6 @@ Namespace BricscadApp
     End Module
 
     Public Class AcadDocuments
-        Implements IEnumerable
         Private ReadOnly Liste As New List(Of AcadDocument)
         Public ReadOnly Property Count As Integer
             Get
@@ -139,15 +138,6 @@ Namespace BricscadApp
             Dim Doc = Sitzung.NeueZeichnung(IO.Path.GetFileName(Voll), IO.Path.GetDirectoryName(Voll) & IO.Path.DirectorySeparatorChar, Voll)
             Aufnehmen(Doc)
             Return Doc
-        End Function
-        Public Function Add(Optional Template As Object = Nothing) As AcadDocument
-            Dim Doc = Sitzung.NeueZeichnung("Drawing" & (Liste.Count + 1) & ".dwg", "", "")
-            Sitzung.Melden("new " & Doc.Name)
-            Aufnehmen(Doc)
-            Return Doc
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Liste.GetEnumerator
         End Function
     End Class
 

@@ -162,11 +162,6 @@ Namespace BricscadApp
         Friend Sub New(Doc As AcadDocument)
             Me.Doc = Doc
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Sätze.Count
-            End Get
-        End Property
         Default Public ReadOnly Property Item(Index As Object) As AcadSelectionSet
             Get
                 If TypeOf Index Is String Then Return Sätze.First(Function(S) S.Name.ToUpper = CStr(Index).ToUpper)
@@ -186,7 +181,6 @@ Namespace BricscadApp
     End Class
 
     Public Class AcadSelectionSet
-        Implements IEnumerable
         Private ReadOnly Doc As AcadDocument
         Private ReadOnly Besitzer As AcadSelectionSets
         Private ReadOnly Liste As New List(Of AcadEntity)
@@ -216,9 +210,6 @@ Namespace BricscadApp
             For Each E In Einzeln(Objects)
                 Liste.Remove(E)
             Next
-        End Sub
-        Public Sub Clear()
-            Liste.Clear()
         End Sub
         Public Sub Delete()
             Besitzer.Entfernen(Me)
@@ -251,9 +242,6 @@ Namespace BricscadApp
         Private Shared Function Einzeln(Items As Object) As IEnumerable(Of AcadEntity)
             If TypeOf Items Is AcadEntity Then Return {CType(Items, AcadEntity)}
             Return CType(Items, IEnumerable).Cast(Of AcadEntity)()
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Liste.GetEnumerator
         End Function
     End Class
 

@@ -177,11 +177,6 @@ Namespace BricscadDb
 
     Public Class AcadHyperlinks
         Private ReadOnly Liste As New List(Of AcadHyperlink)
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Liste.Count
-            End Get
-        End Property
         Default Public ReadOnly Property Item(Index As Object) As AcadHyperlink
             Get
                 Return Liste(CInt(Index))
@@ -223,16 +218,6 @@ Namespace BricscadDb
         Public Sub New()
             MyBase.New("AcDbLine")
         End Sub
-        Public ReadOnly Property StartPoint As Object
-            Get
-                Return Ort
-            End Get
-        End Property
-        Public ReadOnly Property EndPoint As Object
-            Get
-                Return Ende
-            End Get
-        End Property
         Friend Overrides Function Abstand(P As Double()) As Double
             Return Strecke(P, Ort, Ende)
         End Function
@@ -257,11 +242,6 @@ Namespace BricscadDb
             MyBase.New("AcDbCircle")
         End Sub
         Public Property Radius As Double
-        Public ReadOnly Property Center As Object
-            Get
-                Return Ort
-            End Get
-        End Property
         Friend Overrides Function Abstand(P As Double()) As Double
             Return Math.Abs(MyBase.Abstand(P) - Radius)
         End Function
@@ -272,11 +252,6 @@ Namespace BricscadDb
         Public Sub New()
             MyBase.New("AcDbPoint")
         End Sub
-        Public ReadOnly Property Coordinates As Object
-            Get
-                Return Ort
-            End Get
-        End Property
     End Class
 
     Public Class AcadText
@@ -297,11 +272,6 @@ Namespace BricscadDb
         Public Property Height As Double
         Public Property Alignment As AcAlignment
         Public Property TextAlignmentPoint As Object
-        Public ReadOnly Property InsertionPoint As Object
-            Get
-                Return Ort
-            End Get
-        End Property
     End Class
 
     Public Class AcadAttributeReference
@@ -358,7 +328,6 @@ Namespace BricscadDb
         Public Sub New()
             MyBase.New("AcDb3dSolid")
         End Sub
-        Public Property Height As Double
         ''' <summary>Union, intersection or subtraction with another solid; the other one is deleted.</summary>
         Public Sub [Boolean](Operation As AcBooleanType, SolidObject As Object)
             Sitzung.Melden("boolean " & Handle & " " & Operation.ToString & " " & CType(SolidObject, AcadEntity).Handle)
@@ -371,7 +340,6 @@ Namespace BricscadDb
         Public Sub New()
             MyBase.New("AcDbTable")
         End Sub
-        Public Property Rows As Integer
         Public Property Columns As Integer
     End Class
 
@@ -397,8 +365,6 @@ Namespace BricscadDb
         Public Property TextFrameDisplay As Boolean
         Public Property TextLeftAttachmentType As AcTextAttachmentType
         Public Property TextRightAttachmentType As AcTextAttachmentType
-        Public Property StyleName As String = "Standard"
-        Public Property ContentType As AcMLeaderContentType = AcMLeaderContentType.acMTextContent
         Friend Overrides Function Abstand(P As Double()) As Double
             Dim Kleinst = MyBase.Abstand(P)
             For i = 0 To Punkte.Length \ 3 - 2
@@ -415,11 +381,6 @@ Namespace BricscadDb
             MyBase.New("AcDbBlockReference")
         End Sub
         Public Property Name As String = ""
-        Public ReadOnly Property InsertionPoint As Object
-            Get
-                Return Ort
-            End Get
-        End Property
         Public ReadOnly Property HasAttributes As Boolean
             Get
                 Return Attribute.Count > 0
@@ -487,9 +448,6 @@ Namespace BricscadDb
         Public Function AddPoint(Point As Object) As AcadPoint
             Return Neu(New AcadPoint, Point)
         End Function
-        Public Function AddLine(StartPoint As Object, EndPoint As Object) As AcadLine
-            Return Neu(New AcadLine With {.Ende = CType(CType(EndPoint, Array).Clone, Double())}, StartPoint)
-        End Function
         Public Function AddCircle(Center As Object, Radius As Double) As AcadCircle
             Return Neu(New AcadCircle With {.Radius = Radius}, Center)
         End Function
@@ -502,7 +460,7 @@ Namespace BricscadDb
             Return New Object() {Neu(New AcadRegion, Erstes.Ort)}
         End Function
         Public Function AddExtrudedSolid(Profile As Object, Height As Double, TaperAngle As Double) As Acad3DSolid
-            Return Neu(New Acad3DSolid With {.Height = Height}, CType(Profile, AcadEntity).Ort)
+            Return Neu(New Acad3DSolid, CType(Profile, AcadEntity).Ort)
         End Function
         ''' <summary>PointsArray: x, y, z of each leader vertex; the text sits at the last one.</summary>
         Public Function AddMLeader(PointsArray As Object, ByRef LeaderLineIndex As Integer) As AcadMLeader

@@ -218,17 +218,6 @@ Namespace BricscadDb
 
     Public Class AcadGroups
         Private ReadOnly Liste As New List(Of AcadGroup)
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Liste.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(Index As Object) As AcadGroup
-            Get
-                If TypeOf Index Is String Then Return Liste.First(Function(G) G.Name.ToUpper = CStr(Index).ToUpper)
-                Return Liste(CInt(Index))
-            End Get
-        End Property
         Public Function Add(Name As String) As AcadGroup
             Dim G As New AcadGroup With {.Name = Name}
             Liste.Add(G)
@@ -240,16 +229,6 @@ Namespace BricscadDb
         Inherits AcadObject
         Private ReadOnly Liste As New List(Of AcadEntity)
         Public Property Name As String
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Liste.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(Index As Object) As AcadEntity
-            Get
-                Return Liste(CInt(Index))
-            End Get
-        End Property
         Public Sub AppendItems(Objects As Object)
             For Each E As AcadEntity In CType(Objects, Array)
                 Liste.Add(E)
@@ -260,11 +239,6 @@ Namespace BricscadDb
 
     Public Class AcadRegisteredApplications
         Private ReadOnly Namen As New List(Of String)
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Namen.Count
-            End Get
-        End Property
         Public Function Add(Name As String) As Object
             If Not Namen.Contains(Name.ToUpper) Then Namen.Add(Name.ToUpper)
             Return Name
@@ -286,11 +260,6 @@ Namespace BricscadDb
                 Return Liste(CInt(Index))
             End Get
         End Property
-        Public Function Add(Name As String) As AcadDictionary
-            Dim D As New AcadDictionary(Name)
-            Liste.Add(D)
-            Return D
-        End Function
     End Class
 
     Public Class AcadDictionary
@@ -300,11 +269,6 @@ Namespace BricscadDb
             Me.Name = Name
         End Sub
         Public ReadOnly Property Name As String
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Einträge.Count
-            End Get
-        End Property
         ''' <summary>An unknown key raises an error.</summary>
         Public Function Item(Name As String) As AcadObject
             If Not Einträge.ContainsKey(Name) Then Throw New Runtime.InteropServices.COMException("Key not found: " & Name, &H80020009)
@@ -363,9 +327,6 @@ Namespace BricscadDb
                 A = value : Sitzung.Melden("summary Author = " & value)
             End Set
         End Property
-        Public Function NumCustomInfo() As Integer
-            Return Eigene.Count
-        End Function
         ''' <summary>Raises an error for a key that is not there.</summary>
         Public Sub GetCustomByKey(key As String, ByRef Value As String)
             Value = Eigene(Stelle(key)).Value
@@ -388,58 +349,32 @@ Namespace BricscadDb
     End Class
 
     Public Enum AcLineWeight
-        acLnWtByLayer = -1
-        acLnWtByBlock = -2
         acLnWtByLwDefault = -3
-        acLnWt000 = 0
-        acLnWt005 = 5
         acLnWt009 = 9
         acLnWt013 = 13
-        acLnWt015 = 15
         acLnWt018 = 18
-        acLnWt020 = 20
         acLnWt025 = 25
-        acLnWt030 = 30
         acLnWt035 = 35
-        acLnWt040 = 40
         acLnWt050 = 50
-        acLnWt053 = 53
-        acLnWt060 = 60
         acLnWt070 = 70
-        acLnWt080 = 80
-        acLnWt090 = 90
         acLnWt100 = 100
-        acLnWt106 = 106
-        acLnWt120 = 120
         acLnWt140 = 140
-        acLnWt158 = 158
         acLnWt200 = 200
-        acLnWt211 = 211
     End Enum
 
+    ''' <summary>Colour index 1 ... 255; 256 is ByLayer.</summary>
     Public Enum AcColor
-        acByBlock = 0
-        acRed = 1
-        acYellow = 2
-        acGreen = 3
-        acCyan = 4
-        acBlue = 5
-        acMagenta = 6
         acWhite = 7
         acByLayer = 256
     End Enum
 
     Public Enum AcRegenType
         acActiveViewport = 0
-        acAllViewports = 1
     End Enum
 
     Public Enum AcCoordinateSystem
         acWorld = 0
-        acUCS = 1
         acDisplayDCS = 2
-        acPaperSpaceDCS = 3
-        acOCS = 4
     End Enum
 
     Public Enum AcActiveSpace
@@ -448,80 +383,28 @@ Namespace BricscadDb
     End Enum
 
     Public Enum AcSelect
-        acSelectionSetWindow = 0
-        acSelectionSetCrossing = 1
-        acSelectionSetFence = 2
-        acSelectionSetPrevious = 3
-        acSelectionSetLast = 4
         acSelectionSetAll = 5
-        acSelectionSetWindowPolygon = 6
-        acSelectionSetCrossingPolygon = 7
     End Enum
 
     Public Enum AcBooleanType
         acUnion = 0
-        acIntersection = 1
         acSubtraction = 2
     End Enum
 
     Public Enum AcAlignment
         acAlignmentLeft = 0
-        acAlignmentCenter = 1
-        acAlignmentRight = 2
-        acAlignmentAligned = 3
-        acAlignmentMiddle = 4
-        acAlignmentFit = 5
-        acAlignmentTopLeft = 6
-        acAlignmentTopCenter = 7
-        acAlignmentTopRight = 8
-        acAlignmentMiddleLeft = 9
         acAlignmentMiddleCenter = 10
-        acAlignmentMiddleRight = 11
-        acAlignmentBottomLeft = 12
-        acAlignmentBottomCenter = 13
-        acAlignmentBottomRight = 14
     End Enum
 
     Public Enum AcTextAttachmentType
         acAttachmentTopOfTop = 0
-        acAttachmentMiddleOfTop = 1
-        acAttachmentBottomOfTop = 2
-        acAttachmentBottomOfTopLine = 3
         acAttachmentMiddle = 4
-        acAttachmentMiddleOfBottom = 5
         acAttachmentBottomOfBottom = 6
-        acAttachmentBottomLine = 7
-        acAttachmentAllLine = 8
     End Enum
 
+    ''' <summary>Arrowhead kinds 0 ... 20 (0 closed filled).</summary>
     Public Enum AcDimArrowheadType
         acArrowDefault = 0
-        acArrowClosedBlank = 1
-        acArrowClosed = 2
-        acArrowDot = 3
-        acArrowArchTick = 4
-        acArrowOblique = 5
-        acArrowOpen = 6
-        acArrowOrigin = 7
-        acArrowOrigin2 = 8
-        acArrowOpen90 = 9
-        acArrowOpen30 = 10
-        acArrowDotSmall = 11
-        acArrowDotBlank = 12
-        acArrowSmall = 13
-        acArrowBoxBlank = 14
-        acArrowBoxFilled = 15
-        acArrowDatumBlank = 16
-        acArrowDatumFilled = 17
-        acArrowIntegral = 18
-        acArrowNone = 19
-        acArrowUserDefined = 20
-    End Enum
-
-    Public Enum AcMLeaderContentType
-        acNoneContent = 0
-        acBlockContent = 1
-        acMTextContent = 2
     End Enum
 
     Public Enum AcSaveAsType

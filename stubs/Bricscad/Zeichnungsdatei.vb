@@ -8,7 +8,7 @@
 '          LAYER (Name=), VAR (Name=, Value=), INFO (Title=, Subject=, Comments=, Author=, Custom.KEY=),
 '          DRAWING (XData.APP= on the model space object, for data of the whole drawing)
 '   keys:  Layer=, Space=Paper, At=x,y,z, Name= (block), Text=, Radius=, To=x,y,z (line end),
-'          Points=x,y;x,y;... and Closed=1 (polylines), Columns=, Rows= (table),
+'          Points=x,y;x,y;... and Closed=1 (polylines), Columns= (table),
 '          Att.TAG=value (attributes, in order), XData.APP=v1;v2;... (strings after the application name)
 Imports BricscadApp
 Imports BricscadDb
@@ -76,7 +76,7 @@ Friend Module Zeichnungsdatei
                 E = P
             Case "REGION" : E = New AcadRegion
             Case "3DSOLID" : E = New Acad3DSolid
-            Case "ACAD_TABLE" : E = New AcadTable With {.Columns = CInt(If(Wert("Columns"), "0")), .Rows = CInt(If(Wert("Rows"), "0"))}
+            Case "ACAD_TABLE" : E = New AcadTable With {.Columns = CInt(If(Wert("Columns"), "0"))}
             Case Else : E = New AcadEntity("AcDb" & Typ.Substring(0, 1) & Typ.Substring(1).ToLower)
         End Select
         If Wert("At") IsNot Nothing Then E.Ort = Sitzung.Punkt(Wert("At"))
