@@ -122,10 +122,8 @@ Partial Public Class ProjektVerwaltung
         ' Showing the window in Load (FensterAnpassen) and Show afterwards may both raise Shown.
         If aktuall Then Exit Sub
         L0_ProjekteEinlesen()
-        WächterSetzen()
         DBL_Event_Ausführen = True
-        DB_DateiVorhandenMitAbfrage()
-        L1_KnöpfeEinAus()
+        ProjektAnzeigen()
         BereinigungAnzeigen()
         aktuall = True
     End Sub
@@ -212,6 +210,10 @@ Partial Public Class ProjektVerwaltung
         aktuall = False
         L0.Nodes.Clear()
         L0.PathSeparator = "\"
+        Try
+            If ProjektPfad() <> "" Then Directory.CreateDirectory(ProjektPfad())
+        Catch ex As Exception
+        End Try
         If ProjektPfad() = "" OrElse Not Directory.Exists(ProjektPfad()) Then
             L0Meldung.Text = Sp.ZPv(1)
             L0Meldung.Visible = True
@@ -227,6 +229,7 @@ Partial Public Class ProjektVerwaltung
             Next
             If Knoten Is Nothing AndAlso L0.Nodes.Count > 0 Then Knoten = L0.Nodes(0)
             L0.SelectedNode = Knoten
+            Reg.Schreiben(Key, "Projekt", If(Knoten Is Nothing, "", Knoten.FullPath))
         End If
         aktuall = Merker
     End Sub
@@ -255,12 +258,23 @@ Partial Public Class ProjektVerwaltung
             End Try
         Next
     End Sub
+    ''' <summary>
+    ''' Shows the chosen project: watchers, database (built when missing) and list. Without a
+    ''' folder to show, the list stays empty.
+    ''' </summary>
+    Private Sub ProjektAnzeigen()
+        WächterSetzen()
+        If Directory.Exists(L0_GewähltesProjektVerzeichnis()) Then
+            DB_DateiVorhandenMitAbfrage()
+        Else
+            DB_DateiInListeAnzeigen()
+        End If
+        L1_KnöpfeEinAus()
+    End Sub
     Private Sub L0_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles L0.AfterSelect
         If aktuall Then
             Reg.Schreiben(Key, "Projekt", e.Node.FullPath)
-            WächterSetzen()
-            DB_DateiVorhandenMitAbfrage()
-            L1_KnöpfeEinAus()
+            ProjektAnzeigen()
             If TabOp.SelectedTab Is TabOpDateien Then BereinigungAnzeigen()
         End If
     End Sub
@@ -310,8 +324,7 @@ Partial Public Class ProjektVerwaltung
             MsgBox("Das Projekt kann nicht umbenannt werden (ist eine Zeichnung geöffnet?)" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, Me.Text)
         End Try
         Reg.Schreiben(Key, "Projekt", Knoten.FullPath)
-        WächterSetzen()
-        DB_DateiVorhandenMitAbfrage()
+        ProjektAnzeigen()
     End Sub
     Private Sub L0_Ts_Löschen_Click(sender As Object, e As EventArgs) Handles L0_Ts_Löschen.Click
         Dim Knoten As TreeNode = L0.SelectedNode
@@ -325,10 +338,7 @@ Partial Public Class ProjektVerwaltung
             MsgBox("Fehler beim Löschen des Projekts" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, Me.Text)
         End Try
         L0_ProjekteEinlesen()
-        Reg.Schreiben(Key, "Projekt", If(L0.SelectedNode Is Nothing, "", L0.SelectedNode.FullPath))
-        WächterSetzen()
-        DB_DateiVorhandenMitAbfrage()
-        L1_KnöpfeEinAus()
+        ProjektAnzeigen()
     End Sub
     Private Sub L0_Ts_ProjektPfadÄndern_Click(sender As Object, e As EventArgs) Handles L0_Ts_ProjektPfadÄndern.Click
         Dim OrdnerAusgabe As New System.Windows.Forms.FolderBrowserDialog
@@ -341,9 +351,7 @@ Partial Public Class ProjektVerwaltung
         Reg.Schreiben(Key, "ProjektPfad", Pfad.TrimEnd("\"c) & "\")
         Reg.Schreiben(Key, "Projekt", "")
         L0_ProjekteEinlesen()
-        WächterSetzen()
-        DB_DateiVorhandenMitAbfrage()
-        L1_KnöpfeEinAus()
+        ProjektAnzeigen()
     End Sub
     Private Sub L0_Ts_Download_Click(sender As Object, e As EventArgs) Handles L0_Ts_Download.Click
         Reg.Schreiben("OB", "Programm", "PM") : OnlineBibliothek.ShowDialog()

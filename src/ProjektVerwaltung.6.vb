@@ -109,14 +109,14 @@ Partial Public Class ProjektVerwaltung
         Dim Datei As String = L0_GewähltesProjektVerzeichnis() & Zeile.Cells("L1_DateiNamen").Value
         If MsgBox(Sp.ZPv(41) & vbNewLine & vbNewLine & Zeile.Cells("L1_DateiNamen").Value, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground, Me.Text) <> MsgBoxResult.Yes Then Exit Sub
         Try
-            My.Computer.FileSystem.DeleteFile(Datei & ".dwg", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            FileIO.FileSystem.DeleteFile(Datei & ".dwg", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
         Catch ex As Exception
             MsgBox("Fehler beim Löschen einer Zeichnung" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, Me.Text) : Exit Sub
         End Try
         Try
             ' The preview may be missing.
             VorschauFreigeben()
-            My.Computer.FileSystem.DeleteFile(Datei & ".WMF", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            FileIO.FileSystem.DeleteFile(Datei & ".WMF", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
         Catch ex As Exception
         End Try
         DBF_Datei(True)

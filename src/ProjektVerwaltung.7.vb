@@ -51,6 +51,8 @@ Partial Public Class ProjektVerwaltung
         Next
         OP_DatenInfo.Items.Clear()
         OP_DateienInfo.Items.Clear()
+        ' Docked last, the list fills the room between the kinds above and the buttons below.
+        OP_DateienInfo.BringToFront()
     End Sub
     ''' <summary>Shows the stored options; aktuall is still False, so nothing is written back.</summary>
     Private Sub OptionenEinlesen()
@@ -325,7 +327,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub DateienEntfernen(Dateien As List(Of String))
         For Each Datei In Dateien
             Try
-                My.Computer.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             Catch ex As Exception
                 OP_DateienInfo.Items.Add(ex.Message)
             End Try

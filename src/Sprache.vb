@@ -9,7 +9,7 @@ Namespace Sprache
 
         Public AL3(1), Alle(67), BB3(0), BuS(81), CAD(23), DE(58), Eingabe(2), Einstell(88), Fe(9), Fre(12),
                La(43), Mass(4), ND(41), OB(17), PosER(0), RAL(299), Ref(5), Regist(92), Sprache(1), Sw(13),
-               Zen(17), ZPv(58), PL3(0), PosSo(0), PosSt(0), PosEi(0), PosListe(22) As String
+               Zen(17), ZPv(58), PL3(0), PosSo(0), PosSt(31), PosEi(0), PosListe(22) As String
 
         Private ReadOnly Felder As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase) From {
             {"AL3", AL3}, {"Alle", Alle}, {"BB3", BB3}, {"BuS", BuS}, {"CAD", CAD}, {"DE", DE}, {"Eingabe", Eingabe},

@@ -39,8 +39,8 @@ Public Class BuSTests
     ''' <summary>Ein Bild: .DWG und .WMF (PNG-Daten, wie sie pngout schreibt), .INFO nur mit Text.</summary>
     Private Shared Sub BildAnlegen(Basis As String, Info As String)
         File.WriteAllText(Basis & ".DWG", "BLOCK")
-        Using Bild As New Drawing.Bitmap(8, 8)
-            Bild.Save(Basis & ".WMF", Drawing.Imaging.ImageFormat.Png)
+        Using Bild As New Drawing.Bitmap(8, 8), Datei = File.Create(Basis & ".WMF")
+            Bild.Save(Datei, Drawing.Imaging.ImageFormat.Png)
         End Using
         If Info IsNot Nothing Then File.WriteAllText(Basis & ".INFO", Info)
     End Sub

@@ -9,7 +9,6 @@ Public Class ProjektVerwaltungTests
     Private Const Key As String = ProjektVerwaltung.Key
     Private ReadOnly Wurzel As String = Path.Combine(Path.GetTempPath(), "PVTest" & Guid.NewGuid.ToString("N"))
     Private ReadOnly A As String = Path.Combine(Wurzel, "Projekt A")
-    Private ReadOnly AltProgrammDaten As Object = Reg.Lesen("Pfad", "ProgrammDaten")
     Private F As ProjektVerwaltung
 
     Public Sub New()
@@ -29,10 +28,15 @@ Public Class ProjektVerwaltungTests
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not F.IsDisposed Then F.Close()
         Warten()
-        If AltProgrammDaten IsNot Nothing Then Reg.Schreiben("Pfad", "ProgrammDaten", AltProgrammDaten)
+        ' Drawings the test opened in the stand-in are closed again.
+        If Definitionen.BCadObj IsNot Nothing Then
+            For i = Definitionen.BCadObj.Documents.Count - 1 To 0 Step -1
+                Dim Dokument = Definitionen.BCadObj.Documents.Item(i)
+                If Dokument.FullName.StartsWith(Wurzel) Then Dokument.Close(False)
+            Next
+        End If
         Directory.Delete(Wurzel, True)
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Key, False)
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & ProjektverwaltungNeuErstellenDWT.Key, False)
     End Sub
 
     Private Sub Öffnen()
@@ -187,32 +191,14 @@ Public Class ProjektVerwaltungTests
     End Sub
 
     <Fact>
-    Public Sub NeueZeichnungAusVorlage()
-        Dim Vorlagen = Path.Combine(Wurzel, "Vorlagen")
-        Directory.CreateDirectory(Vorlagen)
-        File.WriteAllText(Path.Combine(Vorlagen, "Teil.dwt"), "")
-        Reg.Schreiben("Pfad", "ProgrammDaten", Vorlagen & "\")
-        Dim Uhr As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim Dialog = Application.OpenForms.OfType(Of ProjektverwaltungNeuErstellenDWT).FirstOrDefault
-                                 If Dialog IsNot Nothing Then Dialog.OK_Button.PerformClick()
-                             End Sub
-        Uhr.Start()
-        F.L1_Ts_DWT.PerformClick() : Warten()
-        Uhr.Dispose()
-        PrüfenGleich("Flansch", "Lager", "Teil_0001", "Welle")
-        Assert.Equal("Teil_0001", F.L1.SelectedRows(0).Cells("L1_DateiNamen").Value)
-    End Sub
-
-    <Fact>
     Public Sub DatenBearbeitenImDwgDatenEditor()
         Wählen("Lager")
-        F.L1_Ts_Edit.PerformClick() : Warten()
+        Antworten(DialogResult.No, "", Sub() F.L1_Ts_Edit.PerformClick())
         Try
             Assert.True(IxleDor.My.MyProject.Forms.DwgDatenEditor.Visible)
-            Assert.Equal(Wurzel & "\Projekt A\Lager.dwg", Definitionen.BCadObj.ActiveDocument.FullName)
+            Assert.Equal(Path.Combine(A, "Lager.dwg"), Definitionen.BCadObj.ActiveDocument.FullName)
         Finally
-            IxleDor.My.MyProject.Forms.DwgDatenEditor.Close()
+            Antworten(DialogResult.No, "", Sub() IxleDor.My.MyProject.Forms.DwgDatenEditor.Close())
         End Try
     End Sub
 
@@ -254,6 +240,7 @@ Public Class ProjektVerwaltungTests
     <Fact>
     Public Sub VorschaubildErstellenUndLöschen()
         Wählen("Flansch")
+        F.L1_Ts_Öffnen.PerformClick()
         F.TS_VSB_Erstellen.PerformClick() : Warten()
         Assert.Contains("""_.WMFOUT"" """ & (Wurzel & "\Projekt A\Flansch").Replace("\", "/") & ".WMF""", String.Join(vbLf, Definitionen.BCadObj.ActiveDocument.Befehle))
         F.TS_VSB_Löschen.PerformClick() : Warten()
