@@ -6,22 +6,20 @@ Public Class AppStart
     ' Wird AppStart geschlossen, endet das Programm (SchließePmKomplett, Einstellungen).
     '###################################################################
 
-    Private Sub AppStart_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Programm.Überschrift = " - " & Application.ProductName & " " & My.Application.Info.Version.ToString(3)
-        Vorgaben()
-    End Sub
-
     Private Sub AppStart_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Hide()
         Starten(My.Application.CommandLineArgs)
     End Sub
 
     ''' <summary>
-    ''' Userdaten kopieren (FA), solange Einstellungen/BeimStartPrüfen1 = 1; CAD-Menü-Hinweis, solange
-    ''' CAD/MenuHinweis nicht True ist; dann das Werkzeug des ersten Arguments, ohne Argument die Übersicht.
-    ''' Öffnet sich kein Werkzeug (StartCode eines anderen Programms), endet das Programm.
+    ''' Vorgaben setzen; Userdaten kopieren (FA), solange Einstellungen/BeimStartPrüfen1 = 1;
+    ''' CAD-Menü-Hinweis, solange CAD/MenuHinweis nicht True ist; dann das Werkzeug des ersten
+    ''' Arguments, ohne Argument die Übersicht. Öffnet sich kein Werkzeug (StartCode eines anderen
+    ''' Programms), endet das Programm.
     ''' </summary>
     Public Sub Starten(Argumente As IList(Of String))
+        Programm.Überschrift = " - " & Application.ProductName & " " & My.Application.Info.Version.ToString(3)
+        Vorgaben()
         If CInt(Reg.Lesen("Einstellungen", "BeimStartPrüfen1")) = 1 Then FA.ShowDialog()
         If Not CBool(Reg.Lesen(CADmenuHinweis.Key, "MenuHinweis")) Then CADmenuHinweis.ShowDialog()
         StarteBefehl(Nothing, If(Argumente.Count > 0, Argumente(0), Übersicht.StartCode))

@@ -248,8 +248,9 @@ Partial Public Class DwgDatenEditor
             ' node is copied. With no such character InStr gives 0, Substring throws, and the
             ' whole text is kept without the unit suffix.
             TEXT_ = TEXT_.Substring(0, InStr(TEXT_, ChrW(160)) - 1)
-            ' Row 9 gets the unit " kg/dm³" added to the copied value.
-            If LetztegewählteMenüZeile = 9 Then TEXT_ = TEXT_ & " kg/dm³"
+            ' A density copied into the weight row (10, ZK_RG) gets the unit " kg/dm³", which
+            ' DatenSichern turns into the density parameter.
+            If LetztegewählteMenüZeile = 10 Then TEXT_ = TEXT_ & " kg/dm³"
         Catch ex As Exception
         End Try
         L1.Rows(LetztegewählteMenüZeile).Cells("Wert").Value = TEXT_

@@ -46,6 +46,7 @@ Partial Public Class ProjektVerwaltung
 
         Me.Text = Sp.ZPv(0) & Programm.Überschrift
         L1Meldung.Text = Sp.ZPv(3)
+        L1_S.HeaderText = ""
         L1.Columns("L1_DateiNamen").HeaderText = Sp.ZPv(34)
         For i = 1 To 11 ' Sp.DE(25 … 35) sind die Felder ZK_BN1 … ZK_BE des Schriftkopfs
             L1.Columns(LI(i)).HeaderText = Sp.DE(24 + i)

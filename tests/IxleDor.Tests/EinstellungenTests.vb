@@ -1,4 +1,5 @@
 Public Class EinstellungenTests
+    Implements IDisposable
     Private ReadOnly Forms As IxleDor.My.MyProject.MyForms = IxleDor.My.MyProject.Forms
     Private Const E As String = "Einstellungen"
     Private ReadOnly Ordner As String = Path.Combine(Path.GetTempPath, "EinstellungenTest_" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
@@ -48,21 +49,29 @@ Public Class EinstellungenTests
         Return Öffnen()
     End Function
 
+    Private ReadOnly Antworter As New Timer With {.Interval = 100}
+
     ''' <summary>Beantwortet die nächste Meldung (MsgBox) mit Antwort, sobald sie offen ist.</summary>
     Private Sub MeldungBeantworten(Antwort As DialogResult)
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               For Each M In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name.Contains("MessageBox")).ToList
-                                   T.Stop() : M.DialogResult = Antwort
-                               Next
-                           End Sub
-        T.Start()
+        AddHandler Antworter.Tick, Sub()
+                                       For Each M In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name.Contains("MessageBox")).ToList
+                                           Antworter.Stop() : M.DialogResult = Antwort
+                                       Next
+                                   End Sub
+        Antworter.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Antworter.Dispose()
     End Sub
 
     ''' <summary>BricsCAD läuft (wird gestartet) und hat eine Zeichnung offen.</summary>
     Private Sub BricsCadMitZeichnung()
         Assert.True(CAD.Start(True, False))
-        If CAD.ObjektSuchen() = 1 Then BCadObj.Documents.Add()
+        If CAD.ObjektSuchen() = 1 Then
+            File.WriteAllText(Ordner & "Zeichnung.dwg", "")
+            CAD.DocOpen(Ordner & "Zeichnung.dwg")
+        End If
     End Sub
 
     ''' <summary>Die mitgelieferten Programmdaten als Programmdaten des Benutzers.</summary>
@@ -108,12 +117,16 @@ Public Class EinstellungenTests
             For Zeile = 0 To 5 : Reg.Schreiben(E, "CAD_EinListe_" & Zeile, True) : Next
             Reg.Schreiben(E, "FileFont", "arial.ttf") : Reg.Schreiben(E, "FontHeight", "5")
             BricsCadMitZeichnung()
+            Dim Vorher = {BCadObj.Preferences.Files.TemplateDwgPath, BCadObj.Preferences.Files.PrinterStyleSheetPath, BCadObj.Preferences.Files.SupportPath}
             With BCadObj.Preferences.Files
                 .TemplateDwgPath = Ordner & "Vorlagen" : .PrinterStyleSheetPath = Ordner & "Plot" : .SupportPath = Ordner & "Support;" & Ordner
             End With
             Dim F = Öffnen()
             F.TAB.SelectedIndex = 2
             F.CAD_EinstellungenStart.PerformClick()
+            With BCadObj.Preferences.Files
+                .TemplateDwgPath = Vorher(0) : .PrinterStyleSheetPath = Vorher(1) : .SupportPath = Vorher(2)
+            End With
             With BCadObj.ActiveDocument
                 Assert.Equal(StilNamen, .ActiveDimStyle.Name)
                 Assert.Equal(3.5, CDbl(.GetVariable("DIMTXT")))

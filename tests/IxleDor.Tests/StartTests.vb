@@ -1,20 +1,20 @@
 Public Class StartTests
+    Implements IDisposable
     Private ReadOnly Forms As IxleDor.My.MyProject.MyForms = IxleDor.My.MyProject.Forms
+    Private ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath, "IxleDorStartTests") & "\"
 
-    ''' <summary>Start ohne FA und ohne CAD-Menü-Hinweis; danach werden die Werte wieder entfernt.</summary>
+    ''' <summary>Start wie das Programm, ohne FA und CAD-Menü-Hinweis; die Ordner in einem Testordner.</summary>
     Private Sub Starten(ParamArray Argumente As String())
+        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, AppDomain.CurrentDomain.BaseDirectory & "ProgrammDaten\") : Next
+        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Ordner) : Next
         Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
         Reg.Schreiben("CAD", "MenuHinweis", True)
-        Try
-            Forms.AppStart.Starten(Argumente)
-        Finally
-            Using Key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Einstellungen", True)
-                Key.DeleteValue("BeimStartPrüfen1")
-            End Using
-            Using Key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "CAD", True)
-                Key.DeleteValue("MenuHinweis")
-            End Using
-        End Try
+        Forms.AppStart.Starten(Argumente)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reg.RegLösAll()
+        If IO.Directory.Exists(Ordner) Then IO.Directory.Delete(Ordner, True)
     End Sub
 
     <Fact>
