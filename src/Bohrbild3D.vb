@@ -87,9 +87,10 @@ Public Class Bohrbild3D
     End Sub
     Private Sub Bohrbild3D_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' FileSystemWatcher.Path throws for a folder that does not exist, so it is set only after
-        ' a successful read. Otherwise a new folder is asked for.
+        ' a successful read. Otherwise a new folder is asked for. The watcher maps no "\" (Mono),
+        ' so its path gets the system's separator.
         If LochbildVerzeichniseinlesn() = True Then
-            FSW_Bohrbild.Path = Reg.Lesen("Pfad", "DWG3D")
+            FSW_Bohrbild.Path = Reg.Lesen("Pfad", "DWG3D").ToString.Replace("\", IO.Path.DirectorySeparatorChar)
         Else
             neuesVerzeichnisWählen()
         End If
@@ -205,16 +206,17 @@ Public Class Bohrbild3D
             Try
                 ' The .TXT and .WMF may be missing, so their errors are ignored, and only a failed
                 ' .DWG delete is reported. Removing the .DWG triggers the watcher, which reloads
-                ' the list.
-                My.Computer.FileSystem.DeleteFile(DateiName & ".TXT", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                ' the list. FileIO.FileSystem, because Mono's My.Computer.FileSystem.DeleteFile with
+                ' these three arguments deletes a directory.
+                FileIO.FileSystem.DeleteFile(DateiName & ".TXT", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             Catch ex As Exception
             End Try
             Try
-                My.Computer.FileSystem.DeleteFile(DateiName & ".WMF", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.FileSystem.DeleteFile(DateiName & ".WMF", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             Catch ex As Exception
             End Try
             Try
-                My.Computer.FileSystem.DeleteFile(DateiName & ".DWG", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.FileSystem.DeleteFile(DateiName & ".DWG", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             Catch ex As Exception
                 MsgBox("Fehler beim Löschen einer Zeichnung" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, Me.Text)
             End Try
@@ -253,8 +255,10 @@ Public Class Bohrbild3D
         ' D_Lpos stores an index into this sorted order, not a file name.
         ListeErstellen.Sorted = True
         If System.IO.Directory.Exists(VerzeichnisNamen) Then
+            ' "*.DWG" as the watcher's filter and the names built from the list: under Mono the
+            ' pattern is case-sensitive.
             Dim files = My.Computer.FileSystem.GetFiles _
-                    (VerzeichnisNamen, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.dwg")
+                    (VerzeichnisNamen, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.DWG")
             If files.Count = 0 Then
                 AnzeigeEinfügen(False)
                 ListeErstellen.Items.Add("Im Verzeichnis ist keine Zeichnungen!")
@@ -266,7 +270,7 @@ Public Class Bohrbild3D
                     ' at 20 (1-based). The length is 20 - 7 - 1 = 12, and Substring(7, 12) gives
                     ' "Bohrbild 001", since the 1-based position equals the 0-based start of the
                     ' name.
-                    StartNamen = InStrRev(files.Item(I), "\", -1, CompareMethod.Binary)
+                    StartNamen = InStrRev(files.Item(I), IO.Path.DirectorySeparatorChar, -1, CompareMethod.Binary)
                     EndNamen = InStrRev(files.Item(I), ".", -1, CompareMethod.Binary)
                     EndNamen = EndNamen - StartNamen - 1
                     Dateiname = files.Item(I).Substring(StartNamen, EndNamen)
@@ -567,7 +571,9 @@ Public Class Bohrbild3D
                     Dim BohrT As BricscadDb.AcadEntity
                     Dim Lspeicher As Array
                     Dim LSatzobjekt As Object
-                    For Bohr = 0 To BohrS.Count - 1
+                    ' BohrS shrinks and grows inside the loop, so its count is read on every pass.
+                    Bohr = 0
+                    Do While Bohr < BohrS.Count
                         BohrT = BohrS.Item(Bohr)
                         ' The stored data is read before exploding, because the reference is
                         ' deleted right after.
@@ -599,7 +605,8 @@ Public Class Bohrbild3D
                                 Bohr = Bohr - 1
                             End If
                         End If
-                    Next Bohr
+                        Bohr = Bohr + 1
+                    Loop
                     ' With 0 bodies nothing is merged. With 1 body it goes straight back into
                     ' BohrS. With more, all are unioned into the first, which is then put back
                     ' into BohrS.
@@ -615,7 +622,7 @@ Public Class Bohrbild3D
                                 M = BohrSatz.Item(Bohr)
                                 CAD.Union3D(LSatzobjekt, M)
                             Next Bohr
-                            BohrS.AddItems(LSatzobjekt)
+                            BohrS.AddItems(New Object() {LSatzobjekt})
                             CAD.AuswahlSatzLeerHinzuEntfernen(True, LSatzobjekt, BohrS)
                     End Select
 
@@ -685,7 +692,7 @@ Public Class Bohrbild3D
             ' directly to this path.
             Reg.Schreiben("Pfad", "DWG3D", OrdnerAusgabe.SelectedPath.TrimEnd("\") & "\")
             mnuEzpWechseln.ToolTipText = "Neuer Zeichnungspfad wählen" & vbNewLine & Reg.Lesen("Pfad", "DWG3D").ToString
-            FSW_Bohrbild.Path = Reg.Lesen("Pfad", "DWG3D")
+            FSW_Bohrbild.Path = Reg.Lesen("Pfad", "DWG3D").ToString.Replace("\", IO.Path.DirectorySeparatorChar)
             LochbildVerzeichniseinlesn()
             aktuall = True
         End If

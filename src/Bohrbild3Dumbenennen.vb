@@ -12,7 +12,7 @@ Public Class Bohrbild3Dumbenennen
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
         Dim Pfad As String = Reg.Lesen("Pfad", "DWG3D") & ""
-        Dim Neu As String = NeuerName.Text.Trim
+        Dim Neu As String = Fu.SonderZeichenEntfernenErsetzen(NeuerName.Text, "").Trim
         If AlterName = "" OrElse Neu = "" OrElse Neu = AlterName Then Close() : Exit Sub
         If File.Exists(Pfad & Neu & ".DWG") Then
             MsgBox(Neu & ".DWG", MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, Text)

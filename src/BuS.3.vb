@@ -115,8 +115,9 @@ Partial Friend Class BuS
     '###  NR  ###  CONTEXTMENU BILDER_LISTE MENÜ  ###
     Private Sub mDIA_Zoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDIA_Zoom.Click
         ZoomWmf.Show()
-        ' Image.FromFile keeps the WMF file open while the image is in use.
-        ZoomWmf.Bild.Image = Image.FromFile(DiaSelectObj.Tag & ".WMF")
+        ' The picture is read through memory, so the WMF file stays free (and a path with "\" also
+        ' loads under Mono).
+        ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(DiaSelectObj.Tag & ".WMF")))
         ZoomWmf.Bild.BackColor = System.Drawing.Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFB")))
     End Sub
     '####################################################################################################

@@ -285,13 +285,13 @@ Partial Friend Class BuS
                         DiaVonFileEinladen(Part & FileExtensionDialogList(0), Obj, HintergrundB)
                     Else
                         If WmfVorhanden = False Then
-                            ' Image.FromFile keeps the file open until the image is disposed.
-                            Obj.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "ErrorWMF.wmf")
+                            ' Read through memory like the zoom picture, so the file stays free.
+                            Obj.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "ErrorWMF.wmf")))
                         Else
                             If DwgVorhanden = False Then
-                                Obj.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "ErrorDWG.wmf")
+                                Obj.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "ErrorDWG.wmf")))
                             Else
-                                Obj.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "Error.wmf")
+                                Obj.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "Error.wmf")))
                             End If
                         End If
                     End If

@@ -139,7 +139,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
             TextMnuAnzeigen()
 
             If ZoomWmf.Visible = True Then
-                ZoomWmf.Bild.Image = Image.FromFile(BildObj.Tag & ".WMF")
+                ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(BildObj.Tag & ".WMF")))
                 ZoomWmf.Bild.BackColor = Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
             End If
 
@@ -489,7 +489,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
         Dim InfoTxT As Array
         Dim iiTexT As Boolean
         Dim Back As Boolean = True
-        Dim AktuAll As Boolean = aktuall
+        Dim AktuallVorher As Boolean = aktuall
 
         Try
             Dim Dia_Info_Name As String = DiaSelectObj.Tag & ".INFO"
@@ -513,9 +513,9 @@ ende:       Fu.FensterEinAus(Me, True, True)
                     InfoEditTeileText.Text = ""
                     TT.SetToolTip(InfoEditTeileText, Sp.BuS(50))
             End Select
-            aktuall = AktuAll
+            aktuall = AktuallVorher
         Catch ex As Exception
-            aktuall = AktuAll
+            aktuall = AktuallVorher
         End Try
     End Sub
 #End Region

@@ -302,6 +302,9 @@ Partial Public Class DwgDatenEditor
 
         End If
 
+        ' The current cell may already be in edit mode (EditOnEnter) from before it got its value;
+        ' its editor is brought up to date so that leaving the cell keeps the value.
+        L1.RefreshEdit()
         aktuall = aktuallMerken
 
     End Sub

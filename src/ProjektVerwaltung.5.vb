@@ -357,6 +357,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L0_Ts_Download_Click(sender As Object, e As EventArgs) Handles L0_Ts_Download.Click
         Reg.Schreiben("OB", "Programm", "PM") : OnlineBibliothek.ShowDialog()
         L0_ProjekteEinlesen()
+        ProjektAnzeigen()
     End Sub
 #End Region
 

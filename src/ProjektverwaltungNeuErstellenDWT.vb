@@ -126,9 +126,8 @@ Public Class ProjektverwaltungNeuErstellenDWT
             Dim DBN As String
             For X = 0 To Files.Count - 1             'Name und Index in den Speicher einlesen
                 DBN = Files.Item(X).ToString                                            'Speicher die Datei im Verzeichnis
-                ' InStrRev is 1-based and Substring is 0-based, so "C:\D\Vorlage.dwt" gives
-                ' "Vorlage.dwt" and then "Vorlage".
-                DBN = DBN.Substring(InStrRev(DBN, "\"))                                 'Streichen der Pfadbeschreibung bis zum letzten "\" , Name übrig
+                ' "C:\D\Vorlage.dwt" gives "Vorlage.dwt" (with the system's own separator) and then "Vorlage".
+                DBN = IO.Path.GetFileName(DBN)                                          'Streichen der Pfadbeschreibung, Name übrig
                 DBN = DBN.Substring(0, InStrRev(DBN, ".") - 1)                         'Streichen der Endung ab dem letzen Punkt
                 ZX = FL.Rows.Add(DBN)
             Next

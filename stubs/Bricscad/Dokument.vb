@@ -201,7 +201,9 @@ Namespace BricscadApp
             End Get
         End Property
 
+        ''' <summary>Items: an array of entities, as BricsCAD takes it; a single entity raises an error.</summary>
         Public Sub AddItems(Items As Object)
+            If Not TypeOf Items Is Array Then Throw New ArgumentException("Invalid argument Items in AddItems")
             For Each E In Einzeln(Items)
                 If Not Liste.Contains(E) Then Liste.Add(E)
             Next
@@ -228,7 +230,7 @@ Namespace BricscadApp
         Public Sub SelectOnScreen(Optional FilterType As Object = Nothing, Optional FilterData As Object = Nothing)
             For Each H In Sitzung.Antwort("SelectOnScreen " & Name).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 Dim E = Doc.Objekt(H)
-                If E.Passt(FilterType, FilterData) Then AddItems(E)
+                If E.Passt(FilterType, FilterData) Then AddItems({E})
             Next
         End Sub
 

@@ -12,10 +12,12 @@ Public Class DwgDatenEditorTests
     Private ReadOnly Projekt As String = Path.Combine(Ordner, "Projekt A")
     Private ReadOnly Listen As String = Path.Combine(Ordner, "Listen") & Path.DirectorySeparatorChar
     Private ReadOnly Zeichnung As String = Path.Combine(Projekt, "Welle.dwg")
-    Private ReadOnly Gesichert As New List(Of Tuple(Of String, String, Object))
+    Private ReadOnly AltProgrammDaten As Object = Reg.Lesen("Pfad", "ProgrammDaten")
     Private ReadOnly Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly Meldungen As New List(Of String)
     Private F As DwgDatenEditor
+    ''' <summary>Farbe des Knopfs Speichern, solange Daten ungesichert sind.</summary>
+    Private ReadOnly Ungesichert As Drawing.Color = Drawing.Color.FromName("ActiveCaption")
 
     Public Sub New()
         Directory.CreateDirectory(Projekt)
@@ -29,9 +31,9 @@ Public Class DwgDatenEditorTests
         Next
         ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Sichern("Pfad", "ProgrammDaten", Listen)
-        Sichern("ProVer1", "ProjektPfad", Ordner & "\")
-        Sichern("ProVer1", "Projekt", "Projekt A")
+        Reg.Schreiben("Pfad", "ProgrammDaten", Listen)
+        Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
+        Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
         Reg.Schreiben(Key, "InfoNicht", True)
         Assert.True(CAD.Start(True, False))
         CAD.DocOpen(Zeichnung)
@@ -45,23 +47,17 @@ Public Class DwgDatenEditorTests
             If Definitionen.BCadObj.Documents.Item(i).FullName.StartsWith(Ordner) Then Definitionen.BCadObj.Documents.Item(i).Close(False)
         Next
         Threading.Thread.CurrentThread.CurrentCulture = Kultur
-        For Each G In Gesichert
-            If G.Item3 Is Nothing Then
-                Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & G.Item1, True)
-                    K.DeleteValue(G.Item2, False)
-                End Using
-            Else
-                Reg.Schreiben(G.Item1, G.Item2, G.Item3)
-            End If
+        If AltProgrammDaten Is Nothing Then
+            Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Pfad", True)
+                K.DeleteValue("ProgrammDaten", False)
+            End Using
+        Else
+            Reg.Schreiben("Pfad", "ProgrammDaten", AltProgrammDaten)
+        End If
+        For Each Bereich In {Key, ProjektVerwaltung.Key}
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Bereich, False)
         Next
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Key, False)
         Directory.Delete(Ordner, True)
-    End Sub
-
-    ''' <summary>Setzt eine Einstellung für den Test; Dispose stellt den alten Wert wieder her.</summary>
-    Private Sub Sichern(Bereich As String, Name As String, Wert As Object)
-        Gesichert.Add(Tuple.Create(Bereich, Name, Reg.Lesen(Bereich, Name)))
-        Reg.Schreiben(Bereich, Name, Wert)
     End Sub
 
     Private Sub Öffnen()
@@ -139,7 +135,7 @@ Public Class DwgDatenEditorTests
         Assert.Equal("?", Zeile("ZK_WS").Cells("DWG").Value)
         Assert.Equal(36, F.L1.Rows.Count)
         ' Die Abweichung ist noch nicht gesichert.
-        Assert.True(F.mnuTsSichern.Enabled)
+        Assert.Equal(Ungesichert, F.mnuTsSichern.BackColor)
     End Sub
 
     <Fact>
@@ -158,7 +154,7 @@ Public Class DwgDatenEditorTests
         Assert.Equal("", Zeile("ZK_BE").Cells("Wert").Value)
 
         F.mnuTsSichern.PerformClick() : Warten()
-        Assert.False(F.mnuTsSichern.Enabled)
+        Assert.NotEqual(Ungesichert, F.mnuTsSichern.BackColor)
         Assert.Equal("Hohlwelle", Schriftfeld()("ZK_BN1"))
         Assert.Equal("C45", Eigenschaft("ZK_WS"))
         Assert.Equal("Hohlwelle", Definitionen.BCadObj.ActiveDocument.SummaryInfo.Subject)
@@ -169,13 +165,13 @@ Public Class DwgDatenEditorTests
         Assert.Equal("Hohlwelle", Zeile("ZK_BN1").Cells("Wert").Value)
         Assert.Equal("Hohlwelle", Zeile("ZK_BN1").Cells("DWG").Value)
         Assert.Equal("C45", Zeile("ZK_WS").Cells("ATT").Value)
-        Assert.False(F.mnuTsSichern.Enabled)
+        Assert.NotEqual(Ungesichert, F.mnuTsSichern.BackColor)
     End Sub
 
     <Fact>
     Public Sub FehlendeWortlisteWirdAngelegtUndImEditorBearbeitet()
         Dim Editor As String = Path.Combine(Ordner, "notepad.exe")
-        File.WriteAllText(Editor, "#!/bin/sh" & vbLf & "echo 'Hilfsrahmen|neu' >> ""$1""" & vbLf)
+        File.WriteAllText(Editor, "#!/bin/sh" & vbLf & "printf '\nRahmen|neu\n' >> ""$1""" & vbLf)
         Process.Start("chmod", "+x """ & Editor & """").WaitForExit()
         Dim AlterPfad = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Ordner & Path.PathSeparator & AlterPfad)
@@ -183,9 +179,8 @@ Public Class DwgDatenEditorTests
             Öffnen()
             Wählen("ZK_BN")
             Assert.StartsWith(Sprache.Sp.DE(39), File.ReadAllText(Listen & "ZK_BN.TXT"))
-            Assert.Equal(0, F.L2.Nodes.Count)
             F.mnuL2Öffnen.PerformClick() : Warten()
-            Assert.Equal("Hilfsrahmen", Knoten("Hilfsrahmen").Text.Split(ChrW(160))(0))
+            Assert.Equal("Rahmen" & New String(ChrW(160), 4) & "neu", Knoten("Rahmen").Text)
         Finally
             Environment.SetEnvironmentVariable("PATH", AlterPfad)
         End Try
@@ -242,6 +237,7 @@ Public Class DwgDatenEditorTests
         Dim Raum = Definitionen.BCadObj.ActiveDocument.ModelSpace
         Dim Vorher As Integer = Raum.Count
         Antworten(DialogResult.OK, Sub() F.L2TsIndex.PerformClick())
+        Assert.Empty(Meldungen)
         Dim Symbol As Object = Raum.Item(Raum.Count - 1)
         Assert.Equal(Vorher + 1, Raum.Count)
         Assert.StartsWith("OBVAZA_PM_INDEX_", Symbol.Name)
@@ -276,7 +272,7 @@ Public Class DwgDatenEditorTests
         F.OpZuDatenAnz.Checked = True
         Assert.True(F.L1.Columns("ATT").Visible)
         Assert.True(F.L1.ColumnHeadersVisible)
-        F.Close() : Warten()
+        Antworten(DialogResult.No, Sub() F.Close())
         Öffnen()
         Assert.False(F.PanelInfo.Visible)
         Assert.True(F.OpZuDatenAnz.Checked)

@@ -22,7 +22,9 @@ Public Class EinstellungenTests
             End Using
         End Sub
         Public Sub Dispose() Implements IDisposable.Dispose
-            For Each F In Application.OpenForms.Cast(Of Form).ToList : F.Close() : Next
+            For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is Einstellungen OrElse TypeOf x Is Übersicht OrElse TypeOf x Is CADmenuHinweis).ToList
+                F.Close()
+            Next
             Application.DoEvents()
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey.TrimEnd("\"c), False)
             For Each W In Werte

@@ -173,6 +173,22 @@ Public Class ProjektVerwaltungTests
     End Sub
 
     <Fact>
+    Public Sub NeueZeichnungAusVorlage()
+        Dim Daten = Reg.Lesen("Pfad", "ProgrammDaten")
+        Reg.Schreiben("Pfad", "ProgrammDaten", Wurzel & "\")
+        File.WriteAllText(Path.Combine(Wurzel, "Blech.dwt"), "Vorlage")
+        Try
+            Wählen("Welle")
+            Bedienen(Sub(Fenster) If TypeOf Fenster Is ProjektverwaltungNeuErstellenDWT Then CType(Fenster, ProjektverwaltungNeuErstellenDWT).OK_Button.PerformClick(),
+                     Sub() F.L1_Ts_DWT.PerformClick())
+            Assert.Equal("Vorlage", File.ReadAllText(Path.Combine(A, "Blech_0001.DWG")))
+            PrüfenGleich("Blech_0001", "Flansch", "Lager", "Welle")
+        Finally
+            Reg.Schreiben("Pfad", "ProgrammDaten", Daten)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ÖffnenSchließenEinfügenUndKonstruktionselementImCad()
         Wählen("Welle")
         Dim Datei = Wurzel & "\Projekt A\Welle.dwg"

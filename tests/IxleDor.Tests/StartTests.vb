@@ -5,7 +5,7 @@ Public Class StartTests
 
     ''' <summary>Start wie das Programm, ohne FA und CAD-Menü-Hinweis; die Ordner in einem Testordner.</summary>
     Private Sub Starten(ParamArray Argumente As String())
-        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, AppDomain.CurrentDomain.BaseDirectory & "ProgrammDaten\") : Next
+        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
         For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Ordner) : Next
         Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
         Reg.Schreiben("CAD", "MenuHinweis", True)
