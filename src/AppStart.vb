@@ -62,6 +62,8 @@ Public Class AppStart
         Reg.Vorgabe("PosEi", "Umranden", True)
         Reg.Vorgabe("PosEi", "FarbeAnpassen", True)
         Reg.Vorgabe("PosEi", "WA", 2)
+        ' Zeilen der Positionsdaten (Alias|Sichtbar|PosHinzu|Rechtsbündig): alle sichtbar, die Nummer im Text.
+        For Zeile = 0 To 22 : Reg.Vorgabe("PosEi", "Li" & Zeile, "|True|" & (Zeile = 1) & "|False") : Next
         Reg.Vorgabe("O_RE", "RefPM", False)
         Reg.Vorgabe("O_RE", "NormW", 0)
 

@@ -568,8 +568,10 @@ Partial Friend Class BuS
 
         Try
             SeitenNr = SNL.SelectedCells(0).RowIndex
+            ' The selected page is edited, also when the current cell is still on another row.
             ' False starts editing without selecting the whole cell text. SLD stays disabled until
             ' SNL_CellEndEdit re-enables it.
+            SNL.CurrentCell = SNL.Rows(SeitenNr).Cells("SNL_SP1")
             SNL.BeginEdit(False)
             SLD.Enabled = False
         Catch ex As Exception

@@ -172,8 +172,9 @@ Partial Friend Class BuS
 
     Private Sub mnuTsSVL_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mnuTsSVL.SelectedIndexChanged
         If aktuall Then
-            ' The combo items must be in the same order as the SVL rows.
-            SVL.Rows(mnuTsSVL.SelectedIndex).Selected = True
+            ' The combo items must be in the same order as the SVL rows. The folder becomes the
+            ' current cell, as a click on it does, so that only its row is selected under Mono too.
+            SVL.CurrentCell = SVL.Rows(mnuTsSVL.SelectedIndex).Cells("SVL_Bezeichnung")
         End If
     End Sub
 
@@ -183,8 +184,9 @@ Partial Friend Class BuS
 
     Private Sub mnuTsSNL_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mnuTsSNL.SelectedIndexChanged
         If aktuall Then
-            ' Same order rule as for mnuTsSVL, against the SNL rows.
-            SNL.Rows(mnuTsSNL.SelectedIndex).Cells("SNL_SP1").Selected = True
+            ' Same order rule as for mnuTsSVL, against the SNL rows. The page becomes the current
+            ' cell, as a click on it does, so that its row is selected under Mono too.
+            SNL.CurrentCell = SNL.Rows(mnuTsSNL.SelectedIndex).Cells("SNL_SP1")
         End If
     End Sub
 

@@ -176,6 +176,8 @@ ende:       Fu.FensterEinAus(Me, True, True)
             ' Stored paths always end in "\", so the new path gets one before the comparison.
             If SelectedPath & "\" = SVL.Rows(i).Cells("SVL_Pfad").Value.ToString Then
                 Gibbs = True
+                ' Only this row stays selected (Mono's grid keeps the others selected otherwise).
+                SVL.ClearSelection()
                 SVL.Rows(i).Selected = True
                 If SVL_ListeAK(False) = True Then
                     If SNL_ListeAK() = True Then DIA_ListeAk()
@@ -262,7 +264,9 @@ ende:       Fu.FensterEinAus(Me, True, True)
                         End If
                     Next
                     Ri = Reg.Lesen(Key, "VerzeichnisListeIndex")
-                    ' A stored index past the end selects the last row instead.
+                    ' A stored index past the end selects the last row instead. Only that row stays
+                    ' selected (Mono's grid keeps the first row selected otherwise).
+                    SVL.ClearSelection()
                     If Ri < SVL.Rows.Count Then
                         SVL.Rows(Ri).Selected = True
                     Else
@@ -390,6 +394,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
                 Dim Sp1THK As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
                 For i = 0 To SNL.Rows.Count - 1
                     If SNL.Rows(i).Cells("SNL_SP1").Value.ToString = Sp1THK Then
+                        SNL.ClearSelection()
                         SNL.Rows(i).Selected = True
                         SNL.Rows(i).Cells("SNL_SP1").Selected = True
                         SNL_EingabeLesen()

@@ -4,9 +4,9 @@ Partial Public Class Pos
     ''' <summary>
     ''' Liest die Zeilensteuerung der Positionsdaten (Zeile 0 bis 22) aus den Einstellungen
     ''' "PosEi", Eintrag "Li" &amp; Zeile = "Alias|Sichtbar|PosHinzu|Rechtsbündig".
-    ''' Zeile 1 bis 22 gehören zu E_1 bis E_22.
+    ''' Zeile 1 bis 22 gehören zu E_1 bis E_22 (auch die Spalten der Stückliste Stk).
     ''' </summary>
-    Private Sub LiWahlLesen()
+    Friend Shared Sub LiWahlLesen()
         ReDim PosDatenSteuerung.Zeile(22)
         For i = 0 To 22
             Dim W() As String = (CStr(Reg.Lesen("PosEi", "Li" & i)) & "|||").Split("|"c)
@@ -23,7 +23,7 @@ Partial Public Class Pos
     ''' Text der Positionsnummer: die Felder der Zeilen, deren Merker in WahlPositionsText "1" ist
     ''' (Merker i gehört zu Zeile i), verbunden mit dem Trennzeichen. Leere Felder entfallen.
     ''' </summary>
-    Private Function PositionsTextErstellen(Satz As Definitionen.PosNrSatz) As String
+    Friend Shared Function PositionsTextErstellen(Satz As Definitionen.PosNrSatz) As String
         Dim Merker() As String = (Satz.WahlPositionsText & "").Split("|"c)
         ' Noch ohne Wahl (neue Eingabe): die Zeilen, die beim Einfügen gewählt würden.
         If Satz.WahlPositionsText = "" Then Merker = PosDatenSteuerung.Zeile.Select(Function(Z) If(Z.PosHinzu, "1", "0")).ToArray

@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Partial Public Class Stk
     Inherits System.Windows.Forms.Form
 
@@ -85,8 +84,6 @@ Partial Public Class Stk
     End Sub
 
     Private Sub Stk_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        ProgrammRefListeLesen(ProListeTeile)
-        KundenRefListeLesen(KuListeTeile)
         ListeLesen()
         aktuall = True
     End Sub
@@ -100,7 +97,7 @@ Partial Public Class Stk
         SchließePmKomplett()
     End Sub
 
-    Private Sub Stk_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub Stk_HelpButtonClicked(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         HilfeDateiStart("stueckliste.html")
     End Sub
 
@@ -155,8 +152,6 @@ Partial Public Class Stk
         StarteBefehl(Me, "O_RE")
     End Sub
     Private Sub mnuTsAktu_Click(sender As Object, e As EventArgs) Handles mnuTsAktu.Click
-        ProgrammRefListeLesen(ProListeTeile)
-        KundenRefListeLesen(KuListeTeile)
         ListeLesen()
     End Sub
 #End Region

@@ -7,7 +7,6 @@ Public Class BuSTests
     Implements IDisposable
 
     Private ReadOnly Bib As String = Path.Combine(Path.GetTempPath(), "BuSTest" & Guid.NewGuid.ToString("N"))
-    Private ReadOnly Meldungen As New List(Of String)
     Private F As BuS
 
     Public Sub New()
@@ -43,36 +42,6 @@ Public Class BuSTests
             Bild.Save(Datei, Drawing.Imaging.ImageFormat.Png)
         End Using
         If Info IsNot Nothing Then File.WriteAllText(Basis & ".INFO", Info)
-    End Sub
-
-    Private Shared Sub Warten()
-        For i = 1 To 20 : Application.DoEvents() : Next
-    End Sub
-
-    ''' <summary>Löst das Ereignis Name des Steuerelements aus, wie es Windows Forms tut (On...).</summary>
-    Private Shared Sub Auslösen(Ziel As Control, Name As String, e As EventArgs)
-        Ziel.GetType.GetMethod("On" & Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(Ziel, {e})
-        Warten()
-    End Sub
-
-    ''' <summary>Führt Aktion aus und beantwortet jede Meldung dabei mit Antwort; ihre Texte kommen nach Meldungen.</summary>
-    Private Sub Antworten(Antwort As DialogResult, Aktion As Action)
-        Dim Uhr As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fenster In Application.OpenForms.Cast(Of Form).ToArray
-                                     If Fenster.GetType.Name = "MessageBoxForm" AndAlso Fenster.DialogResult = DialogResult.None Then
-                                         Meldungen.Add(CStr(Fenster.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenster)))
-                                         Fenster.DialogResult = Antwort
-                                     End If
-                                 Next
-                             End Sub
-        Uhr.Start()
-        Try
-            Aktion()
-            Warten()
-        Finally
-            Uhr.Dispose()
-        End Try
     End Sub
 
     <Fact>
@@ -204,7 +173,7 @@ Public Class BuSTests
     <Fact>
     Public Sub BildEinfügenEndetOhneLizenzMitDerMeldung()
         Auslösen(F.PB1, "Click", EventArgs.Empty)
-        Antworten(DialogResult.OK, Sub() Auslösen(F.PB1, "DoubleClick", EventArgs.Empty))
+        Dim Meldungen = Antworten(DialogResult.OK, Sub() Auslösen(F.PB1, "DoubleClick", EventArgs.Empty))
         Assert.Equal({Sprache.Sp.Fe(6)}, Meldungen)
         Assert.DoesNotContain(Definitionen.BCadObj.ActiveDocument.Befehle, Function(b) b.Contains("_insert"))
         Assert.True(F.Visible)

@@ -12,7 +12,7 @@ Public Class DwgDatenEditorTests
     Private ReadOnly Projekt As String = Path.Combine(Ordner, "Projekt A")
     Private ReadOnly Listen As String = Path.Combine(Ordner, "Listen") & Path.DirectorySeparatorChar
     Private ReadOnly Zeichnung As String = Path.Combine(Projekt, "Welle.dwg")
-    Private ReadOnly AltProgrammDaten As Object = Reg.Lesen("Pfad", "ProgrammDaten")
+    Private ReadOnly Werte As New List(Of Tuple(Of String, String, Object))
     Private ReadOnly Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly Meldungen As New List(Of String)
     Private F As DwgDatenEditor
@@ -20,6 +20,7 @@ Public Class DwgDatenEditorTests
     Private ReadOnly Ungesichert As Drawing.Color = Drawing.Color.FromName("ActiveCaption")
 
     Public Sub New()
+        Sichern(AppSubKey.TrimEnd("\"c))
         Directory.CreateDirectory(Projekt)
         Directory.CreateDirectory(Listen)
         File.WriteAllLines(Zeichnung, {
@@ -31,6 +32,7 @@ Public Class DwgDatenEditorTests
         Next
         ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
         Reg.Schreiben("Pfad", "ProgrammDaten", Listen)
         Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
         Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
@@ -47,17 +49,20 @@ Public Class DwgDatenEditorTests
             If Definitionen.BCadObj.Documents.Item(i).FullName.StartsWith(Ordner) Then Definitionen.BCadObj.Documents.Item(i).Close(False)
         Next
         Threading.Thread.CurrentThread.CurrentCulture = Kultur
-        If AltProgrammDaten Is Nothing Then
-            Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Pfad", True)
-                K.DeleteValue("ProgrammDaten", False)
-            End Using
-        Else
-            Reg.Schreiben("Pfad", "ProgrammDaten", AltProgrammDaten)
-        End If
-        For Each Bereich In {Key, ProjektVerwaltung.Key}
-            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Bereich, False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey.TrimEnd("\"c), False)
+        For Each W In Werte
+            Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\" & W.Item1, W.Item2, W.Item3)
         Next
         Directory.Delete(Ordner, True)
+    End Sub
+
+    ''' <summary>Merkt die Einstellungen des Programms; Dispose stellt sie wieder her.</summary>
+    Private Sub Sichern(Pfad As String)
+        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Pfad)
+            If K Is Nothing Then Exit Sub
+            For Each N In K.GetValueNames : Werte.Add(Tuple.Create(Pfad, N, K.GetValue(N))) : Next
+            For Each U In K.GetSubKeyNames : Sichern(Pfad & "\" & U) : Next
+        End Using
     End Sub
 
     Private Sub Öffnen()

@@ -48,7 +48,7 @@ Public Class FuTests
             F.mnuTsErw.PerformClick() : Warten()
             Assert.Equal(New Drawing.Size(900, 650), F.Size)
             F.SC1.SplitterDistance = 222 : Warten()
-            F.Close() : Warten()
+            Antworten(DialogResult.No, Sub() F.Close())
 
             F = Öffnen()
             Assert.True(F.mnuTsErw.Checked)
@@ -65,7 +65,7 @@ Public Class FuTests
             F.mnuTsFix.PerformClick()
             F.Location = New Drawing.Point(300, 300) : Warten()
             Assert.Equal(New Drawing.Point(130, 70), F.Location)
-            F.Close() : Warten()
+            Antworten(DialogResult.No, Sub() F.Close())
         Finally
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
             If AltPos IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", AltPos)
@@ -77,8 +77,4 @@ Public Class FuTests
         F.Show() : Warten()
         Return F
     End Function
-
-    Private Shared Sub Warten()
-        For i = 1 To 20 : Application.DoEvents() : Next
-    End Sub
 End Class
