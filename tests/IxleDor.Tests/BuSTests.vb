@@ -7,27 +7,30 @@ Public Class BuSTests
     Implements IDisposable
 
     Private ReadOnly Bib As String = Path.Combine(Path.GetTempPath(), "BuSTest" & Guid.NewGuid.ToString("N"))
-    Private F As BuS
+    Private ReadOnly F As BuS
 
+    ''' <summary>Start wie das Programm mit dem StartCode P_BS, ohne FA und CAD-Menü-Hinweis.</summary>
     Public Sub New()
         Directory.CreateDirectory(Bib)
         SeiteAnlegen(Bib, "Teile")
         BildAnlegen(Bib & "\ObvazaPbl_Teile_00000", "Flansch|12-300|DN50")
         BildAnlegen(Bib & "\ObvazaPbl_Teile_00001", Nothing)
         Reg.Schreiben("BuS", "VerzeichnisListe", "Bib|" & Bib & "\|Teile")
-        Reg.Schreiben("BuS", "VerzeichnisListeIndex", 0)
+        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
+        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Bib & "\") : Next
+        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
+        Reg.Schreiben("CAD", "MenuHinweis", True)
+        IxleDor.My.MyProject.Forms.AppStart.Starten({BuS.StartCode})
         F = IxleDor.My.MyProject.Forms.BuS
-        F.Show()
         Warten()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        F.Dispose()
+        F.Close()
+        Warten()
+        Reg.RegLösAll()
         For Each Ordner In {Bib, Bib & "2"}
             If Directory.Exists(Ordner) Then Directory.Delete(Ordner, True)
-        Next
-        For Each Key In {"BuS", "OB", "CAD", "Einstellungen"}
-            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Key, False)
         Next
     End Sub
 
@@ -164,7 +167,7 @@ Public Class BuSTests
     Public Sub BildAnlegenSchicktDasLispAnBricsCAD()
         Auslösen(F.PB3, "Click", EventArgs.Empty)
         Auslösen(F.PB3, "DoubleClick", EventArgs.Empty)
-        Dim Befehle = String.Join(vbLf, Definitionen.BCadObj.ActiveDocument.Befehle)
+        Dim Befehle = String.Join(vbLf, BCadObj.ActiveDocument.Befehle)
         Assert.Contains("(defun BS_MakeBlock", Befehle)
         Assert.Contains("_wblock"" """ & (Bib & "\ObvazaPbl_Teile_00002.DWG").Replace("\", "/"), Befehle)
         Assert.True(F.Visible)
@@ -175,7 +178,7 @@ Public Class BuSTests
         Auslösen(F.PB1, "Click", EventArgs.Empty)
         Dim Meldungen = Antworten(DialogResult.OK, Sub() Auslösen(F.PB1, "DoubleClick", EventArgs.Empty))
         Assert.Equal({Sprache.Sp.Fe(6)}, Meldungen)
-        Assert.DoesNotContain(Definitionen.BCadObj.ActiveDocument.Befehle, Function(b) b.Contains("_insert"))
+        Assert.DoesNotContain(BCadObj.ActiveDocument.Befehle, Function(b) b.Contains("ObvazaPbl_Teile_00000"))
         Assert.True(F.Visible)
     End Sub
 

@@ -28,6 +28,7 @@ Public Class StratoTests
         Strato.Schliesen()
         Server_("stop")
         For Each F In Application.OpenForms.Cast(Of Form).ToList : F.Close() : Next
+        Forms.BuS = Nothing
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey.TrimEnd("\"c), False)
         Directory.Delete(Ordner, True)
     End Sub
