@@ -183,7 +183,7 @@ Partial Public Class Stk
 
 #Region "Spalten (Kontextmenü)"
     Private Sub mnuSpLiStandard_Click(sender As Object, e As EventArgs) Handles mnuSpLiStandard.Click
-        LiWahlLesen()
+        Pos.LiWahlLesen()
         SpaltenEinstellen()
     End Sub
     Private Sub mnuSpLiAlleSpalten_Click(sender As Object, e As EventArgs) Handles mnuSpLiAlleSpaltenEin.Click, mnuSpLiAlleSpaltenAus.Click,

@@ -13,23 +13,6 @@ Partial Public Class Stk
         Return Spalten(i)
     End Function
 
-    ''' <summary>
-    ''' Liest die Zeilensteuerung der Positionsdaten (Zeile 0 bis 22) aus den Einstellungen
-    ''' "PosEi", Eintrag "Li" &amp; Zeile = "Alias|Sichtbar|PosHinzu|Rechtsbündig" (wie Pos).
-    ''' </summary>
-    Private Sub LiWahlLesen()
-        ReDim PosDatenSteuerung.Zeile(22)
-        For i = 0 To 22
-            Dim W() As String = (CStr(Reg.Lesen("PosEi", "Li" & i)) & "|||").Split("|"c)
-            With PosDatenSteuerung.Zeile(i)
-                .NamenAlias = W(0)
-                .Sichtbar = W(1) = "True"
-                .PosHinzu = W(2) = "True"
-                .Rechtsbündig = W(3) = "True"
-            End With
-        Next
-    End Sub
-
     ''' <summary>Kopf, Sichtbarkeit und Ausrichtung der Spalten nach PosDatenSteuerung; ein leerer Alias nimmt PosListe.</summary>
     Private Sub SpaltenEinstellen()
         PositionsAnzeige.HeaderText = Sp.PosSt(31)
@@ -42,29 +25,11 @@ Partial Public Class Stk
         Next
     End Sub
 
-    ''' <summary>
-    ''' Text der Positionsnummer in der Zeichnung: die Felder der Zeilen, deren Merker in
-    ''' WahlPositionsText "1" ist, verbunden mit dem Trennzeichen (wie Pos).
-    ''' </summary>
-    Private Function PositionsTextErstellen(Satz As Definitionen.PosNrSatz) As String
-        Dim Merker() As String = (Satz.WahlPositionsText & "").Split("|"c)
-        If Satz.WahlPositionsText = "" Then Merker = PosDatenSteuerung.Zeile.Select(Function(Z) If(Z.PosHinzu, "1", "0")).ToArray
-        Dim Teile As New List(Of String)
-        With Satz
-            Dim Felder() As Object = {Nothing, .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2, .Stückzahl, .Länge, .Breite, .Höhe,
-                .LängenEinheit, .Gewicht, .GewichtsEinheit, .PreisStück, .PreisStückEinheit, .PreisLGF, .PreisLGFEinheit, .Bemerkung}
-            For i = 1 To Math.Min(Merker.Length, Felder.Length) - 1
-                If Merker(i) = "1" AndAlso CStr(Felder(i)) <> "" Then Teile.Add(CStr(Felder(i)))
-            Next
-        End With
-        Return String.Join(CStr(Satz.Trennzeichen), Teile)
-    End Function
-
     ''' <summary>Füllt StkListe mit allen Positionsnummern der Zeichnung (ihre XData), sortiert nach Positionsnummer.</summary>
     Private Sub ListeLesen()
         Dim akt As Boolean = aktuall
         aktuall = False
-        LiWahlLesen()
+        Pos.LiWahlLesen()
         SpaltenEinstellen()
         StkListe.Rows.Clear()
         ZeileListe.Rows.Clear()
@@ -76,7 +41,7 @@ Partial Public Class Stk
                 TI = OBVAZA_PosNrLesen(Satz.Item(i))
                 If TI.Fehler Then Continue For
                 With TI
-                    Dim Nr As Integer = StkListe.Rows.Add(PositionsTextErstellen(TI), .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2,
+                    Dim Nr As Integer = StkListe.Rows.Add(Pos.PositionsTextErstellen(TI), .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2,
                         .Stückzahl, .Länge, .Breite, .Höhe, .LängenEinheit, .Gewicht, .GewichtsEinheit, .PreisStück, .PreisStückEinheit, .PreisLGF,
                         .PreisLGFEinheit, .Bemerkung, .TeileNr, .TeileMaß, .Texthöhe, .WahlPositionsText, .TextPosition, .Symbol, .Trennzeichen,
                         .Umranden, .FarbeAnpassen, .UmrandungsArt, .Volumen, .VolumenEinheit, .Dichte, .DichteEinheit, .Material, .Objekthöhe)
@@ -171,7 +136,7 @@ Partial Public Class Stk
         TI = ZeileNachTI(R)
         With TI
             OBVAZA_PosNrSchreiben(.Objekt, .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2, .Stückzahl, .Länge, .Breite, .Höhe, .LängenEinheit, .Gewicht, .GewichtsEinheit, .PreisStück, .PreisStückEinheit, .PreisLGF, .PreisLGFEinheit, .Bemerkung, .TeileNr, .TeileMaß, .Texthöhe, .WahlPositionsText, .TextPosition, .Symbol, .Trennzeichen, .Umranden, .FarbeAnpassen, .UmrandungsArt, .Volumen, .VolumenEinheit, .Dichte, .DichteEinheit, .Material, .Objekthöhe)
-            .PosAnzeige = PositionsTextErstellen(TI)
+            .PosAnzeige = Pos.PositionsTextErstellen(TI)
             .Objekt.TextString = .PosAnzeige
             R.Cells("PositionsAnzeige").Value = .PosAnzeige
         End With

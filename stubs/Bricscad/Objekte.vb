@@ -337,10 +337,31 @@ Namespace BricscadDb
 
     Public Class AcadTable
         Inherits AcadEntity
+        Private ReadOnly Zellen As New Dictionary(Of String, String)
+        Private ReadOnly Breiten As New Dictionary(Of Integer, Double)
         Public Sub New()
             MyBase.New("AcDbTable")
         End Sub
         Public Property Columns As Integer
+        Public Property Rows As Integer
+        Public Sub SetText(nRow As Integer, nCol As Integer, pStr As String)
+            Zellen(nRow & "," & nCol) = pStr
+            Melden("cell " & nRow & "," & nCol, pStr)
+        End Sub
+        Public Function GetText(nRow As Integer, nCol As Integer) As String
+            Dim T As String = ""
+            Zellen.TryGetValue(nRow & "," & nCol, T)
+            Return T
+        End Function
+        Public Sub SetColumnWidth(col As Integer, Width As Double)
+            Breiten(col) = Width
+            Melden("column width " & col, Width)
+        End Sub
+        Public Function GetColumnWidth(col As Integer) As Double
+            Dim B As Double
+            Breiten.TryGetValue(col, B)
+            Return B
+        End Function
     End Class
 
     Public Class AcadMLeader
@@ -450,6 +471,12 @@ Namespace BricscadDb
         End Function
         Public Function AddCircle(Center As Object, Radius As Double) As AcadCircle
             Return Neu(New AcadCircle With {.Radius = Radius}, Center)
+        End Function
+        Public Function AddLine(StartPoint As Object, EndPoint As Object) As AcadLine
+            Return Neu(New AcadLine With {.Ende = CType(CType(EndPoint, Array).Clone, Double())}, StartPoint)
+        End Function
+        Public Function AddTable(InsertionPoint As Object, NumRows As Integer, NumColumns As Integer, RowHeight As Double, ColWidth As Double) As AcadTable
+            Return Neu(New AcadTable With {.Rows = NumRows, .Columns = NumColumns}, InsertionPoint)
         End Function
         Public Function AddText(TextString As String, InsertionPoint As Object, Height As Double) As AcadText
             Return Neu(New AcadText With {.TextString = TextString, .Height = Height}, InsertionPoint)
