@@ -1,4 +1,3 @@
-Imports BricscadDb
 Partial Module CAD
     '###################################################################
     ' Elemente, Auswahlsätze, Programmdaten (XData), Positionen ...

@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports System.IO
-
 Partial Public Class ProjektVerwaltung
     Inherits System.Windows.Forms.Form
 

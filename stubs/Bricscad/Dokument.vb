@@ -1,6 +1,5 @@
 ' Stand-in for BricsCAD's automation objects (the host program): a drawing, the user's input and
 ' selection sets. It records what it receives and prints each as a "BricsCAD:" line. It is not BricsCAD.
-Imports BricscadDb
 Namespace BricscadApp
 
     Public Class AcadDocument

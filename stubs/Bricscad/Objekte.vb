@@ -1,7 +1,6 @@
 ' Stand-in for BricsCAD's automation objects (the host program): entities and the blocks that hold
 ' them (model space, paper space, block definitions). Each addition or change is printed as a
 ' "BricsCAD:" line. It is not BricsCAD and computes no geometry beyond what the program reads back.
-Imports BricscadApp
 Namespace BricscadDb
 
     Public Class AcadObject

@@ -1,7 +1,6 @@
 ' Stand-in for BricsCAD's automation objects (the host program): the drawing's tables (layers,
 ' linetypes, groups, dictionaries, registered applications), its summary information and the
 ' enumerations the program names. Changes are printed as "BricsCAD:" lines. It is not BricsCAD.
-Imports BricscadApp
 Namespace BricscadDb
 
     Public Class AcadLayers

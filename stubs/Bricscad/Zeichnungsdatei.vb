@@ -10,8 +10,6 @@
 '   keys:  Layer=, Space=Paper, At=x,y,z, Name= (block), Text=, Radius=, To=x,y,z (line end),
 '          Points=x,y;x,y;... and Closed=1 (polylines), Columns= (table),
 '          Att.TAG=value (attributes, in order), XData.APP=v1;v2;... (strings after the application name)
-Imports BricscadApp
-Imports BricscadDb
 Friend Module Zeichnungsdatei
 
     Friend Sub Laden(Doc As AcadDocument, Datei As String)

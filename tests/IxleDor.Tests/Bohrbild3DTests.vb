@@ -1,5 +1,3 @@
-Imports BricscadDb
-
 ''' <summary>
 ''' Bohrbild3D (3_BB), die 3D-Bohrbilder: jede Aufgabe über den Start des Programms und die Handler
 ''' des Standardfensters, auf einer Bibliothek (Pfad/DWG3D), die der Test anlegt: "Flansch 4xM8" und

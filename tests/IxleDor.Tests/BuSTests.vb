@@ -160,7 +160,8 @@ Public Class BuSTests
         Auslösen(F.PB3, "Click", EventArgs.Empty)
         F.mnuTeEinfügen.PerformClick()
         Assert.Equal("DN80", F.InfoEditTeileMaß.Text)
-        Assert.True(F.mnuTeSichern.Enabled)
+        Antworten(DialogResult.Yes, Sub() F.mnuTeSichern.PerformClick())
+        Assert.Equal("Flansch|12-300|DN80", File.ReadAllText(Bib & "\ObvazaPbl_Teile_00002.INFO"))
     End Sub
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports BricscadDb
-
 ''' <summary>
 ''' CAD module and Layer against the BricsCAD stand-in. All tests that drive the stand-in share one
 ''' collection, because BricsCAD is one running program for the whole test run.

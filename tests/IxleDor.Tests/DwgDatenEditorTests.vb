@@ -32,8 +32,8 @@ Public Class DwgDatenEditorTests
         Next
         ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
         Reg.Schreiben("Pfad", "ProgrammDaten", Listen)
+        GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
         Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
         Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
         Reg.Schreiben(Key, "InfoNicht", True)
