@@ -190,7 +190,6 @@ Partial Class BuS
         Me.SLD_InfoText.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SLD_InfoText.Location = New System.Drawing.Point(10, 10)
         Me.SLD_InfoText.Name = "SLD_InfoText"
-        Me.SLD_InfoText.Padding = New System.Windows.Forms.Padding(2)
         Me.SLD_InfoText.Visible = False
         '
         'SLD: 8 Spalten x 8 Zeilen zu je 12,5 %; DIA_ListeAk setzt ungenutzte auf 0
@@ -386,6 +385,7 @@ Partial Class BuS
         'SNL_Eingabe: Einfügeoptionen der Seite; oben bis 175 Raster und Einfügeart, darunter die
         'Optionen für SP9_0/SP9_1 (SP_EingabeAK kürzt die Höhe für SP9_2 bis SP9_4 auf 175)
         '
+        Me.SNL_Eingabe.Anchor = CType(System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.SNL_Eingabe.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SNL_Eingabe.Controls.Add(Me.SNL_Eingabe_Überschrift)
         Me.SNL_Eingabe.Controls.Add(Me.SP5_T)
@@ -404,19 +404,19 @@ Partial Class BuS
         Me.SNL_Eingabe.Controls.Add(Me.SP3)
         Me.SNL_Eingabe.Controls.Add(Me.SP4)
         Me.SNL_Eingabe.Controls.Add(Me.LG)
-        Me.SNL_Eingabe.Location = New System.Drawing.Point(234, 2)
+        Me.SNL_Eingabe.Location = New System.Drawing.Point(186, 2)
         Me.SNL_Eingabe.Name = "SNL_Eingabe"
-        Me.SNL_Eingabe.Size = New System.Drawing.Size(242, 274)
+        Me.SNL_Eingabe.Size = New System.Drawing.Size(290, 270)
         Me.SNL_Eingabe.TabIndex = 1
         Me.SNL_Eingabe_Überschrift.BackColor = System.Drawing.SystemColors.ActiveCaption
         Me.SNL_Eingabe_Überschrift.Dock = System.Windows.Forms.DockStyle.Top
         Me.SNL_Eingabe_Überschrift.Name = "SNL_Eingabe_Überschrift"
-        Me.SNL_Eingabe_Überschrift.Size = New System.Drawing.Size(240, 20)
+        Me.SNL_Eingabe_Überschrift.Size = New System.Drawing.Size(288, 20)
         Me.SNL_Eingabe_Überschrift.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.SP5_T.Location = New System.Drawing.Point(4, 26)
         Me.SP5_T.Name = "SP5_T"
-        Me.SP5_T.Size = New System.Drawing.Size(160, 18)
-        Me.SP5.Location = New System.Drawing.Point(170, 24)
+        Me.SP5_T.Size = New System.Drawing.Size(220, 18)
+        Me.SP5.Location = New System.Drawing.Point(226, 24)
         Me.SP5.Maximum = New Decimal(New Integer() {8, 0, 0, 0})
         Me.SP5.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.SP5.Name = "SP5"
@@ -425,8 +425,8 @@ Partial Class BuS
         Me.SP5.Value = New Decimal(New Integer() {4, 0, 0, 0})
         Me.SP6_T.Location = New System.Drawing.Point(4, 52)
         Me.SP6_T.Name = "SP6_T"
-        Me.SP6_T.Size = New System.Drawing.Size(160, 18)
-        Me.SP6.Location = New System.Drawing.Point(170, 50)
+        Me.SP6_T.Size = New System.Drawing.Size(220, 18)
+        Me.SP6.Location = New System.Drawing.Point(226, 50)
         Me.SP6.Maximum = New Decimal(New Integer() {8, 0, 0, 0})
         Me.SP6.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.SP6.Name = "SP6"
@@ -435,75 +435,75 @@ Partial Class BuS
         Me.SP6.Value = New Decimal(New Integer() {4, 0, 0, 0})
         Me.SP9_0.Location = New System.Drawing.Point(4, 76)
         Me.SP9_0.Name = "SP9_0"
-        Me.SP9_0.Size = New System.Drawing.Size(232, 19)
+        Me.SP9_0.Size = New System.Drawing.Size(280, 19)
         Me.SP9_0.TabIndex = 3
         Me.SP9_1.Checked = True
         Me.SP9_1.Location = New System.Drawing.Point(4, 95)
         Me.SP9_1.Name = "SP9_1"
-        Me.SP9_1.Size = New System.Drawing.Size(232, 19)
+        Me.SP9_1.Size = New System.Drawing.Size(280, 19)
         Me.SP9_1.TabIndex = 4
         Me.SP9_1.TabStop = True
         Me.SP9_2.Location = New System.Drawing.Point(4, 114)
         Me.SP9_2.Name = "SP9_2"
-        Me.SP9_2.Size = New System.Drawing.Size(232, 19)
+        Me.SP9_2.Size = New System.Drawing.Size(280, 19)
         Me.SP9_2.TabIndex = 5
         Me.SP9_3.Location = New System.Drawing.Point(4, 133)
         Me.SP9_3.Name = "SP9_3"
-        Me.SP9_3.Size = New System.Drawing.Size(232, 19)
+        Me.SP9_3.Size = New System.Drawing.Size(280, 19)
         Me.SP9_3.TabIndex = 6
         Me.SP9_4.Location = New System.Drawing.Point(4, 152)
         Me.SP9_4.Name = "SP9_4"
-        Me.SP9_4.Size = New System.Drawing.Size(232, 19)
+        Me.SP9_4.Size = New System.Drawing.Size(280, 19)
         Me.SP9_4.TabIndex = 7
         Me.SP7.Location = New System.Drawing.Point(4, 178)
         Me.SP7.Name = "SP7"
-        Me.SP7.Size = New System.Drawing.Size(110, 19)
+        Me.SP7.Size = New System.Drawing.Size(166, 19)
         Me.SP7.TabIndex = 8
-        Me.SP8_T.Location = New System.Drawing.Point(116, 180)
+        Me.SP8_T.Location = New System.Drawing.Point(170, 180)
         Me.SP8_T.Name = "SP8_T"
-        Me.SP8_T.Size = New System.Drawing.Size(54, 18)
-        Me.SP8.Location = New System.Drawing.Point(170, 177)
+        Me.SP8_T.Size = New System.Drawing.Size(66, 18)
+        Me.SP8.Location = New System.Drawing.Point(236, 177)
         Me.SP8.Maximum = New Decimal(New Integer() {360, 0, 0, 0})
         Me.SP8.Minimum = New Decimal(New Integer() {360, 0, 0, -2147483648})
         Me.SP8.Name = "SP8"
-        Me.SP8.Size = New System.Drawing.Size(60, 20)
+        Me.SP8.Size = New System.Drawing.Size(50, 20)
         Me.SP8.TabIndex = 9
         Me.SP2.Location = New System.Drawing.Point(4, 200)
         Me.SP2.Name = "SP2"
-        Me.SP2.Size = New System.Drawing.Size(232, 19)
+        Me.SP2.Size = New System.Drawing.Size(280, 19)
         Me.SP2.TabIndex = 10
         Me.SP3.Location = New System.Drawing.Point(4, 222)
         Me.SP3.Name = "SP3"
-        Me.SP3.Size = New System.Drawing.Size(110, 19)
+        Me.SP3.Size = New System.Drawing.Size(140, 19)
         Me.SP3.TabIndex = 11
-        Me.SP4.Location = New System.Drawing.Point(120, 222)
+        Me.SP4.Location = New System.Drawing.Point(4, 246)
         Me.SP4.Name = "SP4"
-        Me.SP4.Size = New System.Drawing.Size(116, 19)
+        Me.SP4.Size = New System.Drawing.Size(280, 19)
         Me.SP4.TabIndex = 12
         '
-        'LG: Höhe für Extrusion/Objekthöhe (nur mit SP3)
+        'LG: Höhe zum Extrudieren, neben SP3 (nur mit SP3)
         '
         Me.LG.Controls.Add(Me.LG_Text)
         Me.LG.Controls.Add(Me.LG_Wert)
         Me.LG.Controls.Add(Me.LG_Messen)
-        Me.LG.Location = New System.Drawing.Point(2, 244)
+        Me.LG.Location = New System.Drawing.Point(146, 219)
         Me.LG.Name = "LG"
-        Me.LG.Size = New System.Drawing.Size(236, 26)
+        Me.LG.Size = New System.Drawing.Size(140, 26)
         Me.LG.TabIndex = 13
         Me.LG.Visible = False
-        Me.LG_Text.Location = New System.Drawing.Point(2, 5)
+        Me.LG_Text.Location = New System.Drawing.Point(0, 5)
         Me.LG_Text.Name = "LG_Text"
-        Me.LG_Text.Size = New System.Drawing.Size(100, 18)
+        Me.LG_Text.Size = New System.Drawing.Size(40, 18)
         Me.LG_Wert.DecimalPlaces = 2
-        Me.LG_Wert.Location = New System.Drawing.Point(104, 3)
+        Me.LG_Wert.Location = New System.Drawing.Point(40, 3)
         Me.LG_Wert.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
         Me.LG_Wert.Minimum = New Decimal(New Integer() {99999, 0, 0, -2147483648})
         Me.LG_Wert.Name = "LG_Wert"
-        Me.LG_Wert.Size = New System.Drawing.Size(90, 20)
+        Me.LG_Wert.Size = New System.Drawing.Size(68, 20)
         Me.LG_Wert.TabIndex = 0
-        Me.LG_Messen.Location = New System.Drawing.Point(198, 1)
+        Me.LG_Messen.Location = New System.Drawing.Point(110, 1)
         Me.LG_Messen.Name = "LG_Messen"
-        Me.LG_Messen.Size = New System.Drawing.Size(34, 23)
+        Me.LG_Messen.Size = New System.Drawing.Size(28, 23)
         Me.LG_Messen.TabIndex = 1
         Me.LG_Messen.Text = "↔"
         '

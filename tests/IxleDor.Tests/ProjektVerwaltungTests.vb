@@ -184,7 +184,14 @@ Public Class ProjektVerwaltungTests
             Assert.Equal("Vorlage", File.ReadAllText(Path.Combine(A, "Blech_0001.DWG")))
             PrüfenGleich("Blech_0001", "Flansch", "Lager", "Welle")
         Finally
-            Reg.Schreiben("Pfad", "ProgrammDaten", Daten)
+            ' The dialog stays as the default instance; its list is let go without storing a selection.
+            IxleDor.My.MyProject.Forms.ProjektverwaltungNeuErstellenDWT.aktuall = False
+            IxleDor.My.MyProject.Forms.ProjektverwaltungNeuErstellenDWT = Nothing
+            If Daten Is Nothing Then
+                Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Pfad", True).DeleteValue("ProgrammDaten")
+            Else
+                Reg.Schreiben("Pfad", "ProgrammDaten", Daten)
+            End If
         End Try
     End Sub
 
