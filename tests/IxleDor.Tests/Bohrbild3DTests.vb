@@ -7,6 +7,7 @@ Public Class Bohrbild3DTests
     Implements IDisposable
 
     Private ReadOnly Ordner As String = Path.Combine(Path.GetTempPath, "Bohrbild3DTest_" & Guid.NewGuid.ToString("N")) & "\"
+    Private ReadOnly Registry As New RegistrySicherung
     Private ReadOnly F As Bohrbild3D
 
     ''' <summary>Start wie das Programm mit dem StartCode 3_BB, ohne FA und CAD-Menü-Hinweis; alle Ordner im Testordner.</summary>
@@ -14,20 +15,15 @@ Public Class Bohrbild3DTests
         Directory.CreateDirectory(Ordner)
         Bohrbild("Flansch 4xM8", "BB|Gewinde|M8|Durchgang|T|12_5♪BB|Senkung|D15|90°")
         Bohrbild("Platte 2xD10", "BB|Bohrung|D10|Passung H7")
-        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
-        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Ordner) : Next
-        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
-        Reg.Schreiben("CAD", "MenuHinweis", True)
-        IxleDor.My.MyProject.Forms.AppStart.Starten({Bohrbild3D.StartCode})
+        ProgrammStarten(Ordner, Bohrbild3D.StartCode)
         F = IxleDor.My.MyProject.Forms.Bohrbild3D
-        Warten()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Nothing)
-        F.Close()
-        Warten()
-        Reg.RegLösAll()
+        Schließen(GetType(Bohrbild3D))
+        ZeichnungenSchließen(Ordner)
+        Registry.Dispose()
         Directory.Delete(Ordner, True)
     End Sub
 
@@ -42,10 +38,7 @@ Public Class Bohrbild3DTests
 
     ''' <summary>Öffnet in BricsCAD eine neue Zeichnung mit diesen Zeilen; ihre Elemente haben die Handles 20, 21 ...</summary>
     Private Sub ZeichnungÖffnen(ParamArray Zeilen() As String)
-        Dim Datei As String = Ordner & Guid.NewGuid.ToString("N") & ".txt"
-        File.WriteAllLines(Datei, Zeilen)
-        Assert.True(CAD.Start(True, False))
-        CAD.DocOpen(Datei)
+        Fensterbedienung.ZeichnungÖffnen(Ordner & Guid.NewGuid.ToString("N") & ".txt", Zeilen)
     End Sub
 
     Private Function Liste() As String()
@@ -85,8 +78,7 @@ Public Class Bohrbild3DTests
         ZeichnungÖffnen("3DSOLID" & vbTab & "Layer=BIM_SUBTRACT", "3DSOLID" & vbTab & "Layer=BIM_SUBTRACT",
                         "INSERT" & vbTab & "Name=Bohrung" & vbTab & "XData.OBVAZA_PM_3D_ZEICHNEN=BB|Bohrung|D10|Durchgang",
                         "3DSOLID" & vbTab & "Layer=0")
-        File.WriteAllLines(Ordner & "Eingabe.txt", {"10,20,0", "20 21 22"})
-        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Ordner & "Eingabe.txt")
+        Eingaben(Ordner & "Eingabe.txt", "10,20,0", "20 21 22")
         F.W2.PerformClick()
         F.Namen.Text = "Lochkreis"
         F.mnuTsOK.PerformClick()
@@ -168,11 +160,7 @@ Public Class Bohrbild3DTests
         Directory.CreateDirectory(Bib)
         File.WriteAllText(Path.Combine(Bib, "Lochkreis 6xM10.DWG"), "")
         File.WriteAllText(Path.Combine(Bib, "Lochkreis 6xM10.TXT"), "BB|Gewinde|M10")
-        Dim Einstellungen = IxleDor.My.MySettings.Default
-        Einstellungen("StratoServer") = "127.0.0.1" : Einstellungen("StratoPort") = 2222
-        Einstellungen("StratoBenutzer") = "ixlesftp" : Einstellungen("StratoPasswort") = "ixlesftp"
-        Dim SftpServer = Sub(Befehl As String) Process.Start("bash", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SftpServer.sh") & """ " & Befehl & " """ & Server & """").WaitForExit()
-        SftpServer("start")
+        SftpServer("start", Server)
         Try
             Bedienen(Sub(Fenster)
                          Dim Bibliothek = TryCast(Fenster, OnlineBibliothek)
@@ -183,7 +171,7 @@ Public Class Bohrbild3DTests
                      End Sub, Sub() F.mnuTsOnlineBil.PerformClick())
         Finally
             Strato.Schliesen()
-            SftpServer("stop")
+            SftpServer("stop", Server)
         End Try
         Assert.Equal("BB|Gewinde|M10", File.ReadAllText(Ordner & "Lochkreis 6xM10.TXT"))
         WartenBis(Function() Liste.Contains("Lochkreis 6xM10"))

@@ -6,30 +6,22 @@
 Public Class CadTests
     Implements IDisposable
 
-    Private ReadOnly Dateien As New List(Of String)
+    Private ReadOnly Ordner As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath, "CadTest_" & Guid.NewGuid.ToString("N"))).FullName & "\"
 
     ''' <summary>Connects (starting BricsCAD if needed) and opens a new drawing holding these lines.</summary>
     Private Sub ZeichnungÖffnen(ParamArray Zeilen() As String)
-        Dim Datei As String = Path.Combine(Path.GetTempPath, "CadTest_" & Guid.NewGuid.ToString("N") & ".dwg")
-        File.WriteAllLines(Datei, Zeilen)
-        Dateien.Add(Datei)
-        Assert.True(CAD.Start(True, False))
-        CAD.DocOpen(Datei)
+        Fensterbedienung.ZeichnungÖffnen(Ordner & Guid.NewGuid.ToString("N") & ".dwg", Zeilen)
     End Sub
 
     ''' <summary>What the user picks or types next, one answer a line.</summary>
     Private Sub Eingaben(ParamArray Zeilen() As String)
-        Dim Datei As String = Path.Combine(Path.GetTempPath, "CadTestEingabe_" & Guid.NewGuid.ToString("N") & ".txt")
-        File.WriteAllLines(Datei, Zeilen)
-        Dateien.Add(Datei)
-        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Datei)
+        Fensterbedienung.Eingaben(Ordner & Guid.NewGuid.ToString("N") & ".txt", Zeilen)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Nothing)
-        For Each Datei In Dateien
-            File.Delete(Datei)
-        Next
+        ZeichnungenSchließen(Ordner)
+        Directory.Delete(Ordner, True)
     End Sub
 
     <Fact>
@@ -144,8 +136,7 @@ Public Class CadTests
         ZeichnungÖffnen()
         Dim Werte = {({"Layerverwaltung", "L03", "-VERDECKTE_KANTE_|  3|  3|251|  CONTINUOUS|0.70|0.50|0.35|0.25|0.18| 0| True|Verdeckt"}),
                      ({"Layerverwaltung", "W", "1"}), ({"Layerverwaltung", "LinieGruppe", "0"}), ({"LSNr", "NZ", "01"})}
-        Dim Alt = Werte.Select(Function(W) Reg.Lesen(W(0), W(1))).ToArray
-        Try
+        Using New RegistrySicherung
             For Each W In Werte
                 Reg.Schreiben(W(0), W(1), W(2))
             Next
@@ -157,17 +148,7 @@ Public Class CadTests
             Dim Prüfung = LSV.SeitenNamenPrüfen(Aktuell.Name)
             Assert.True(Prüfung.LayerInPmLayerSystem)
             Assert.Equal({3S, 1S}, {Prüfung.LN, Prüfung.LSN})
-        Finally
-            For i = 0 To Werte.Length - 1
-                If Alt(i) Is Nothing Then
-                    Using Schlüssel = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & Werte(i)(0), True)
-                        Schlüssel?.DeleteValue(Werte(i)(1), False)
-                    End Using
-                Else
-                    Reg.Schreiben(Werte(i)(0), Werte(i)(1), Alt(i))
-                End If
-            Next
-        End Try
+        End Using
     End Sub
 
     <Fact>

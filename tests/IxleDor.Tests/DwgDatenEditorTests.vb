@@ -12,57 +12,37 @@ Public Class DwgDatenEditorTests
     Private ReadOnly Projekt As String = Path.Combine(Ordner, "Projekt A")
     Private ReadOnly Listen As String = Path.Combine(Ordner, "Listen") & Path.DirectorySeparatorChar
     Private ReadOnly Zeichnung As String = Path.Combine(Projekt, "Welle.dwg")
-    Private ReadOnly Werte As New List(Of Tuple(Of String, String, Object))
+    Private ReadOnly Registry As New RegistrySicherung
     Private ReadOnly Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-    Private ReadOnly Meldungen As New List(Of String)
     Private F As DwgDatenEditor
     ''' <summary>Farbe des Knopfs Speichern, solange Daten ungesichert sind.</summary>
     Private ReadOnly Ungesichert As Drawing.Color = Drawing.Color.FromName("ActiveCaption")
 
     Public Sub New()
-        Sichern(AppSubKey.TrimEnd("\"c))
         Directory.CreateDirectory(Projekt)
         Directory.CreateDirectory(Listen)
-        File.WriteAllLines(Zeichnung, {
-            String.Join(vbTab, "INSERT", "Name=FOR_A3", "At=0,0,0", "Att.ZK_BN1=Welle", "Att.ZK_BN2=Antrieb", "Att.ZK_ZN=4711",
-                        "Att.ZK_WS=S235JR", "Att.ZK_RG=", "Att.ZK_INFO=", "Att.ZK_AE_NR_1="),
-            String.Join(vbTab, "INFO", "Custom.ZK_BN1=Welle", "Custom.ZK_BN2=Abtrieb", "Custom.ZK_ZN=4711")})
         For Each Liste In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten", "ProgramData"), "ZK_*.TXT")
             File.Copy(Liste, Listen & Path.GetFileName(Liste))
         Next
         ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Reg.Schreiben("Pfad", "ProgrammDaten", Listen)
-        GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
+        Vorgaben()
         Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
         Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
         Reg.Schreiben(Key, "InfoNicht", True)
-        Assert.True(CAD.Start(True, False))
-        CAD.DocOpen(Zeichnung)
+        ZeichnungÖffnen(Zeichnung,
+            String.Join(vbTab, "INSERT", "Name=FOR_A3", "At=0,0,0", "Att.ZK_BN1=Welle", "Att.ZK_BN2=Antrieb", "Att.ZK_ZN=4711",
+                        "Att.ZK_WS=S235JR", "Att.ZK_RG=", "Att.ZK_INFO=", "Att.ZK_AE_NR_1="),
+            String.Join(vbTab, "INFO", "Custom.ZK_BN1=Welle", "Custom.ZK_BN2=Abtrieb", "Custom.ZK_ZN=4711"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Fenster In {F, IxleDor.My.MyProject.Forms.ProjektVerwaltung}
-            If Fenster IsNot Nothing AndAlso Not Fenster.IsDisposed Then Antworten(DialogResult.No, Sub() Fenster.Close())
-        Next
-        For i = Definitionen.BCadObj.Documents.Count - 1 To 0 Step -1
-            If Definitionen.BCadObj.Documents.Item(i).FullName.StartsWith(Ordner) Then Definitionen.BCadObj.Documents.Item(i).Close(False)
-        Next
+        Schließen(GetType(DwgDatenEditor), GetType(ProjektVerwaltung))
+        ZeichnungenSchließen(Ordner)
         Threading.Thread.CurrentThread.CurrentCulture = Kultur
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey.TrimEnd("\"c), False)
-        For Each W In Werte
-            Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\" & W.Item1, W.Item2, W.Item3)
-        Next
+        Registry.Dispose()
         Directory.Delete(Ordner, True)
-    End Sub
-
-    ''' <summary>Merkt die Einstellungen des Programms; Dispose stellt sie wieder her.</summary>
-    Private Sub Sichern(Pfad As String)
-        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Pfad)
-            If K Is Nothing Then Exit Sub
-            For Each N In K.GetValueNames : Werte.Add(Tuple.Create(Pfad, N, K.GetValue(N))) : Next
-            For Each U In K.GetSubKeyNames : Sichern(Pfad & "\" & U) : Next
-        End Using
     End Sub
 
     Private Sub Öffnen()
@@ -70,30 +50,6 @@ Public Class DwgDatenEditorTests
         Fu.StarteBefehl(Nothing, DwgDatenEditor.StartCode)
         Warten()
         Assert.True(F.aktuall)
-    End Sub
-
-    Private Shared Sub Warten()
-        For i = 1 To 20 : Application.DoEvents() : Next
-    End Sub
-
-    ''' <summary>Führt Aktion aus und beantwortet jede Meldung dabei mit Antwort; ihre Texte kommen nach Meldungen.</summary>
-    Private Sub Antworten(Antwort As DialogResult, Aktion As Action)
-        Dim Uhr As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fenster In Application.OpenForms.Cast(Of Form).ToArray
-                                     If Fenster.GetType.Name = "MessageBoxForm" AndAlso Fenster.DialogResult = DialogResult.None Then
-                                         Meldungen.Add(CStr(Fenster.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenster)))
-                                         Fenster.DialogResult = Antwort
-                                     End If
-                                 Next
-                             End Sub
-        Uhr.Start()
-        Try
-            Aktion()
-            Warten()
-        Finally
-            Uhr.Dispose()
-        End Try
     End Sub
 
     Private Function Zeile(AttBez As String) As DataGridViewRow
@@ -224,8 +180,7 @@ Public Class DwgDatenEditorTests
     Public Sub SchließenFragtNachUngesichertenDaten()
         Öffnen()
         Tippen("ZK_BN1", "Achse")
-        Antworten(DialogResult.Cancel, Sub() F.Close())
-        Assert.Equal({Sprache.Sp.DE(54)}, Meldungen)
+        Assert.Equal({Sprache.Sp.DE(54)}, Antworten(DialogResult.Cancel, Sub() F.Close()))
         Assert.True(F.Visible)
         Antworten(DialogResult.Yes, Sub() F.Close())
         Assert.True(F.IsDisposed)
@@ -241,8 +196,7 @@ Public Class DwgDatenEditorTests
         Assert.True(F.L2TsIndex.Enabled)
         Dim Raum = Definitionen.BCadObj.ActiveDocument.ModelSpace
         Dim Vorher As Integer = Raum.Count
-        Antworten(DialogResult.OK, Sub() F.L2TsIndex.PerformClick())
-        Assert.Empty(Meldungen)
+        Assert.Empty(Antworten(DialogResult.OK, Sub() F.L2TsIndex.PerformClick()))
         Dim Symbol As Object = Raum.Item(Raum.Count - 1)
         Assert.Equal(Vorher + 1, Raum.Count)
         Assert.StartsWith("OBVAZA_PM_INDEX_", Symbol.Name)
@@ -298,11 +252,5 @@ Public Class DwgDatenEditorTests
         Dim Felder = File.ReadAllLines(Path.Combine(Projekt, "PV.DBF"))(1).Replace("||", "|").Split("|"c)
         Assert.Equal({"Welle", "Antriebswelle", "Antrieb", "4711"}, Felder.Skip(1).Take(4).ToArray)
         Assert.Equal("Antriebswelle", PV.L1.Rows(0).Cells("L1_CadBezeichnung1").Value)
-    End Sub
-
-    ''' <summary>Löst das Ereignis Name des Steuerelements aus, wie es Windows Forms tut (On...).</summary>
-    Private Shared Sub Auslösen(Ziel As Control, Name As String, e As EventArgs)
-        Ziel.GetType.GetMethod("On" & Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(Ziel, {e})
-        Warten()
     End Sub
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Hilfen der Fenstertests: warten, Ereignisse auslösen und modale Fenster (Meldungen, Dialoge)
-''' bedienen, während eine Aktion läuft.
+''' bedienen, während eine Aktion läuft; dazu, was mehrere Testklassen vorbereiten und aufräumen
+' (Start wie das Programm, Zeichnung und Eingaben im BricsCAD-Ersatz, Registry sichern).
 ''' </summary>
 Friend Module Fensterbedienung
     Friend Sub Warten()
@@ -49,4 +50,89 @@ Friend Module Fensterbedienung
                  End Sub, Aktion)
         Return Texte
     End Function
+
+    ''' <summary>Setzt die Vorgaben, wie AppStart sie beim Start setzt.</summary>
+    Friend Sub Vorgaben()
+        GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
+    End Sub
+
+    ''' <summary>Start wie das Programm (AppStart.Starten), ohne FA und CAD-Menü-Hinweis; die Ordner des Benutzers sind Ordner.</summary>
+    Friend Sub ProgrammStarten(Ordner As String, ParamArray Argumente As String())
+        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
+        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Ordner) : Next
+        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
+        Reg.Schreiben("CAD", "MenuHinweis", True)
+        IxleDor.My.MyProject.Forms.AppStart.Starten(Argumente)
+        Warten()
+    End Sub
+
+    ''' <summary>Startet BricsCAD (den Ersatz), wenn nötig, und öffnet darin die Zeichnung Datei mit diesen Zeilen; sie wird die aktive.</summary>
+    Friend Sub ZeichnungÖffnen(Datei As String, ParamArray Zeilen() As String)
+        File.WriteAllLines(Datei, Zeilen)
+        Assert.True(CAD.Start(True, False))
+        CAD.DocOpen(Datei)
+    End Sub
+
+    ''' <summary>Schließt die Zeichnungen unter Ordner, die der Test in BricsCAD geöffnet hat, ohne zu sichern.</summary>
+    Friend Sub ZeichnungenSchließen(Ordner As String)
+        If BCadObj Is Nothing Then Exit Sub
+        Ordner = Ordner.Replace("\", "/").TrimEnd("/"c) & "/"
+        For i = BCadObj.Documents.Count - 1 To 0 Step -1
+            If BCadObj.Documents.Item(i).FullName.Replace("\", "/").StartsWith(Ordner) Then BCadObj.Documents.Item(i).Close(False)
+        Next
+    End Sub
+
+    ''' <summary>Was der Benutzer in BricsCAD wählt oder eingibt, eine Antwort je Zeile (in der Datei Datei).</summary>
+    Friend Sub Eingaben(Datei As String, ParamArray Zeilen() As String)
+        File.WriteAllLines(Datei, Zeilen)
+        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Datei)
+    End Sub
+
+    ''' <summary>Die Elemente des Typs T im Modellbereich der aktiven Zeichnung.</summary>
+    Friend Function Elemente(Of T)() As List(Of T)
+        Dim Raum = BCadObj.ActiveDocument.ModelSpace
+        Return Enumerable.Range(0, Raum.Count).Select(Function(i) Raum.Item(i)).OfType(Of T).ToList
+    End Function
+
+    ''' <summary>Schließt die offenen Fenster dieser Typen; Fragen nach ungesicherten Daten beantwortet es mit Nein.</summary>
+    Friend Sub Schließen(ParamArray Typen() As Type)
+        For Each Fenster In Application.OpenForms.Cast(Of Form).Where(Function(x) Typen.Contains(x.GetType)).ToList
+            Antworten(DialogResult.No, Sub() Fenster.Close())
+        Next
+    End Sub
+
+    ''' <summary>Startet (Befehl "start") oder beendet ("stop") den OpenSSH-Server auf 127.0.0.1 (SftpServer.sh) mit dem Ordner Server; der Start richtet Strato auf ihn aus.</summary>
+    Friend Sub SftpServer(Befehl As String, Server As String)
+        If Befehl = "start" Then
+            Dim Einstellungen = IxleDor.My.MySettings.Default
+            Einstellungen("StratoServer") = "127.0.0.1" : Einstellungen("StratoPort") = 2222
+            Einstellungen("StratoBenutzer") = "ixlesftp" : Einstellungen("StratoPasswort") = "ixlesftp"
+        End If
+        Process.Start("bash", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SftpServer.sh") & """ " & Befehl & " """ & Server & """").WaitForExit()
+    End Sub
 End Module
+
+''' <summary>Merkt alle Einstellungen des Programms (Registry); Dispose stellt genau sie wieder her.</summary>
+Friend Class RegistrySicherung
+    Implements IDisposable
+    Private ReadOnly Werte As New List(Of Tuple(Of String, String, Object))
+
+    Friend Sub New()
+        Lesen(AppSubKey.TrimEnd("\"c))
+    End Sub
+
+    Private Sub Lesen(Pfad As String)
+        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Pfad)
+            If K Is Nothing Then Exit Sub
+            For Each N In K.GetValueNames : Werte.Add(Tuple.Create(Pfad, N, K.GetValue(N))) : Next
+            For Each U In K.GetSubKeyNames : Lesen(Pfad & "\" & U) : Next
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reg.RegLösAll()
+        For Each W In Werte
+            Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\" & W.Item1, W.Item2, W.Item3)
+        Next
+    End Sub
+End Class

@@ -34,13 +34,12 @@ Public Class FuTests
     <Fact>
     Public Sub FensterAnpassen_SichertUndStelltWiederHer_DwgDatenEditor()
         ' Fensterposition aus L/T, nicht aus einer Vorgabeposition der Einstellungen.
-        Dim AltPos = Reg.Lesen("Einstellungen", "FensterPos")
-        If AltPos IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", 0)
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
-        Reg.Schreiben("DE", "InfoNicht", True) : Reg.Schreiben("DE", "TsErw", False)
-        Reg.Schreiben("DE", "Wmin", 700) : Reg.Schreiben("DE", "Hmin", 500)
-        Reg.Schreiben("DE", "Wmax", 900) : Reg.Schreiben("DE", "Hmax", 650)
-        Try
+        Using New RegistrySicherung
+            If Reg.Lesen("Einstellungen", "FensterPos") IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", 0)
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
+            Reg.Schreiben("DE", "InfoNicht", True) : Reg.Schreiben("DE", "TsErw", False)
+            Reg.Schreiben("DE", "Wmin", 700) : Reg.Schreiben("DE", "Hmin", 500)
+            Reg.Schreiben("DE", "Wmax", 900) : Reg.Schreiben("DE", "Hmax", 650)
             Dim F = Öffnen()
             Assert.Equal(New Drawing.Size(700, 500), F.Size)
             F.Location = New Drawing.Point(130, 70) : F.Size = New Drawing.Size(760, 520) : Warten()
@@ -66,10 +65,7 @@ Public Class FuTests
             F.Location = New Drawing.Point(300, 300) : Warten()
             Assert.Equal(New Drawing.Point(130, 70), F.Location)
             Antworten(DialogResult.No, Sub() F.Close())
-        Finally
-            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & "DE", False)
-            If AltPos IsNot Nothing Then Reg.Schreiben("Einstellungen", "FensterPos", AltPos)
-        End Try
+        End Using
     End Sub
 
     Private Shared Function Öffnen() As DwgDatenEditor

@@ -9,6 +9,7 @@ Public Class ProjektVerwaltungTests
     Private Const Key As String = ProjektVerwaltung.Key
     Private ReadOnly Wurzel As String = Path.Combine(Path.GetTempPath(), "PVTest" & Guid.NewGuid.ToString("N"))
     Private ReadOnly A As String = Path.Combine(Wurzel, "Projekt A")
+    Private ReadOnly Registry As New RegistrySicherung
     Private F As ProjektVerwaltung
 
     Public Sub New()
@@ -26,17 +27,10 @@ Public Class ProjektVerwaltungTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not F.IsDisposed Then F.Close()
-        Warten()
-        ' Drawings the test opened in the stand-in are closed again.
-        If Definitionen.BCadObj IsNot Nothing Then
-            For i = Definitionen.BCadObj.Documents.Count - 1 To 0 Step -1
-                Dim Dokument = Definitionen.BCadObj.Documents.Item(i)
-                If Dokument.FullName.StartsWith(Wurzel) Then Dokument.Close(False)
-            Next
-        End If
+        Schließen(GetType(ProjektVerwaltung), GetType(DwgDatenEditor))
+        ZeichnungenSchließen(Wurzel)
         Directory.Delete(Wurzel, True)
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey & Key, False)
+        Registry.Dispose()
     End Sub
 
     Private Sub Öffnen()
@@ -45,38 +39,16 @@ Public Class ProjektVerwaltungTests
         Warten()
     End Sub
 
-    Private Shared Sub Warten()
-        For i = 1 To 20 : Application.DoEvents() : Next
-    End Sub
-
-    ''' <summary>Löst das Ereignis Name des Steuerelements aus, wie es Windows Forms tut (On...).</summary>
-    Private Shared Sub Auslösen(Ziel As Control, Name As String, e As EventArgs)
-        Ziel.GetType.GetMethod("On" & Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(Ziel, {e})
-        Warten()
-    End Sub
-
-    ''' <summary>
-    ''' Führt Aktion aus und beantwortet dabei jede Meldung mit Antwort und jede Eingabe mit Text.
-    ''' </summary>
+    ''' <summary>Führt Aktion aus und beantwortet dabei jede Meldung mit Antwort und jede Eingabe (InputBox) mit Text.</summary>
     Private Shared Sub Antworten(Antwort As DialogResult, Text As String, Aktion As Action)
-        Dim Uhr As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fenster In Application.OpenForms.Cast(Of Form).ToArray
-                                     If Fenster.GetType.Name = "MessageBoxForm" AndAlso Fenster.DialogResult = DialogResult.None Then
-                                         Fenster.DialogResult = Antwort
-                                     ElseIf Fenster.Modal AndAlso Fenster.AcceptButton IsNot Nothing AndAlso Fenster.Controls.OfType(Of TextBox).Any Then
-                                         Fenster.Controls.OfType(Of TextBox).First.Text = Text
-                                         Fenster.AcceptButton.PerformClick()
-                                     End If
-                                 Next
-                             End Sub
-        Uhr.Start()
-        Try
-            Aktion()
-            Warten()
-        Finally
-            Uhr.Dispose()
-        End Try
+        Bedienen(Sub(Fenster)
+                     If Fenster.GetType.Name = "MessageBoxForm" Then
+                         Fenster.DialogResult = Antwort
+                     ElseIf Fenster.AcceptButton IsNot Nothing AndAlso Fenster.Controls.OfType(Of TextBox).Any Then
+                         Fenster.Controls.OfType(Of TextBox).First.Text = Text
+                         Fenster.AcceptButton.PerformClick()
+                     End If
+                 End Sub, Aktion)
     End Sub
 
     Private Function Namen() As String()
@@ -174,7 +146,6 @@ Public Class ProjektVerwaltungTests
 
     <Fact>
     Public Sub NeueZeichnungAusVorlage()
-        Dim Daten = Reg.Lesen("Pfad", "ProgrammDaten")
         Reg.Schreiben("Pfad", "ProgrammDaten", Wurzel & "\")
         File.WriteAllText(Path.Combine(Wurzel, "Blech.dwt"), "Vorlage")
         Try
@@ -187,11 +158,6 @@ Public Class ProjektVerwaltungTests
             ' The dialog stays as the default instance; its list is let go without storing a selection.
             IxleDor.My.MyProject.Forms.ProjektverwaltungNeuErstellenDWT.aktuall = False
             IxleDor.My.MyProject.Forms.ProjektverwaltungNeuErstellenDWT = Nothing
-            If Daten Is Nothing Then
-                Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Pfad", True).DeleteValue("ProgrammDaten")
-            Else
-                Reg.Schreiben("Pfad", "ProgrammDaten", Daten)
-            End If
         End Try
     End Sub
 
@@ -241,7 +207,7 @@ Public Class ProjektVerwaltungTests
 
     <Fact>
     Public Sub AbblendenSetztXDWGFADECTL()
-        CAD.Start(True, True)
+        ZeichnungÖffnen(Path.Combine(A, "Welle.dwg"))
         F.XDWGFADECTL.Value = 30
         Auslösen(F.XDWGFADECTL, "Scroll", EventArgs.Empty)
         Assert.Equal(30, CInt(Reg.Lesen(Key, "XDWGFADECTL")))

@@ -2,18 +2,10 @@ Public Class StartTests
     Implements IDisposable
     Private ReadOnly Forms As IxleDor.My.MyProject.MyForms = IxleDor.My.MyProject.Forms
     Private ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath, "IxleDorStartTests") & "\"
-
-    ''' <summary>Start wie das Programm, ohne FA und CAD-Menü-Hinweis; die Ordner in einem Testordner.</summary>
-    Private Sub Starten(ParamArray Argumente As String())
-        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
-        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Ordner) : Next
-        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
-        Reg.Schreiben("CAD", "MenuHinweis", True)
-        Forms.AppStart.Starten(Argumente)
-    End Sub
+    Private ReadOnly Registry As New RegistrySicherung
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Reg.RegLösAll()
+        Registry.Dispose()
         If IO.Directory.Exists(Ordner) Then IO.Directory.Delete(Ordner, True)
     End Sub
 
@@ -21,7 +13,7 @@ Public Class StartTests
     Public Sub OhneStartCodeÜbersichtDerenKnopfDasWerkzeugÖffnetUndDasLetzteFensterBeendet()
         Dim Start = Forms.AppStart
         Dim Griff = Start.Handle
-        Starten()
+        ProgrammStarten(Ordner)
         Assert.True(Forms.Übersicht.Visible)
         Forms.Übersicht.UePos.PerformClick()
         Assert.True(Forms.Pos.Visible)
@@ -36,7 +28,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartCodeÖffnetSeinWerkzeugStattDerÜbersicht()
-        Starten("V_PO")
+        ProgrammStarten(Ordner, "V_PO")
         Try
             Assert.True(Forms.Pos.Visible)
             Assert.False(Application.OpenForms.OfType(Of Übersicht).Any)

@@ -5,11 +5,9 @@ Public Class StratoTests
     Private ReadOnly Ordner As String = Path.Combine(Path.GetTempPath, "StratoTest_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Server As String = Path.Combine(Ordner, "Server")
     Private ReadOnly Lokal As String = Path.Combine(Ordner, "Lokal") & "\"
+    Private ReadOnly Registry As New RegistrySicherung
 
     Public Sub New()
-        Dim Einstellungen = IxleDor.My.MySettings.Default
-        Einstellungen("StratoServer") = "127.0.0.1" : Einstellungen("StratoPort") = 2222
-        Einstellungen("StratoBenutzer") = "ixlesftp" : Einstellungen("StratoPasswort") = "ixlesftp"
         Directory.CreateDirectory(Path.Combine(Server, "home", "Download"))
         Directory.CreateDirectory(Path.Combine(Server, "home", "Bibliothek", "BS", "Normteile"))
         File.WriteAllText(Path.Combine(Server, "home", "Download", "PmMechanical.Info"),
@@ -17,19 +15,15 @@ Public Class StratoTests
         File.WriteAllText(Path.Combine(Server, "home", "Bibliothek", "BS", "Normteile", "ObvazaPbl_Norm_00001.INFO"), "Schraube")
         Directory.CreateDirectory(Lokal)
         Reg.Schreiben("Pfad", "Temp", Lokal) : Reg.Schreiben("Pfad", "Block", Lokal)
-        Server_("start")
-    End Sub
-
-    Private Sub Server_(Befehl As String)
-        Process.Start("bash", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SftpServer.sh") & """ " & Befehl & " """ & Server & """").WaitForExit()
+        SftpServer("start", Server)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Strato.Schliesen()
-        Server_("stop")
+        SftpServer("stop", Server)
         For Each F In Application.OpenForms.Cast(Of Form).ToList : F.Close() : Next
-        Forms.BuS = Nothing
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey.TrimEnd("\"c), False)
+        Forms.BuS = Nothing : Forms.Einstellungen = Nothing
+        Registry.Dispose()
         Directory.Delete(Ordner, True)
     End Sub
 
@@ -40,7 +34,7 @@ Public Class StratoTests
         Prüfen()
         Assert.Equal("99.0.0.0", F.UpdateVV.Text)
         Assert.Contains("Neu: Stückliste", F.UpdateBeschreibung.Text)
-        Server_("stop")
+        SftpServer("stop", Server)
         Prüfen()
         Assert.Contains("Das Update kann nicht geprüft werden", F.UpdateBeschreibung.Text)
     End Sub
@@ -56,7 +50,7 @@ Public Class StratoTests
         Assert.Equal("Schraube", File.ReadAllText(Lokal & "Normteile\ObvazaPbl_Norm_00001.INFO"))
         Assert.Contains(Forms.BuS.SVL.Rows.Cast(Of DataGridViewRow), Function(Zeile) Zeile.Cells("SVL_Pfad").Value = Lokal & "Normteile\")
         F.Close()
-        Server_("stop")
+        SftpServer("stop", Server)
         F = Forms.OnlineBibliothek
         F.Show() : Application.DoEvents()
         Assert.Equal(Sprache.Sp.OB(3), F.Status.Text)
