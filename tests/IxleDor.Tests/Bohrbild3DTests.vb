@@ -21,7 +21,7 @@ Public Class Bohrbild3DTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Nothing)
-        Schließen(GetType(Bohrbild3D))
+        Aufräumen()
         ZeichnungenSchließen(Ordner)
         Registry.Dispose()
         Directory.Delete(Ordner, True)

@@ -7,6 +7,7 @@ Public Class BuSTests
     Implements IDisposable
 
     Private ReadOnly Bib As String = Path.Combine(Path.GetTempPath(), "BuSTest" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly Registry As New RegistrySicherung
     Private ReadOnly F As BuS
 
     ''' <summary>Start wie das Programm mit dem StartCode P_BS, ohne FA und CAD-Menü-Hinweis.</summary>
@@ -16,20 +17,17 @@ Public Class BuSTests
         BildAnlegen(Bib & "\ObvazaPbl_Teile_00000", "Flansch|12-300|DN50")
         BildAnlegen(Bib & "\ObvazaPbl_Teile_00001", Nothing)
         Reg.Schreiben("BuS", "VerzeichnisListe", "Bib|" & Bib & "\|Teile")
-        For Each Eintrag In {"App", "APP"} : Reg.Schreiben("Pfad", Eintrag, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\") : Next
-        For Each Eintrag In {"ProgrammDaten", "ProDaten", "DocPf", "Block", "DWG", "DWG3D", "Temp"} : Reg.Schreiben("Pfad", Eintrag, Bib & "\") : Next
-        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
-        Reg.Schreiben("CAD", "MenuHinweis", True)
-        IxleDor.My.MyProject.Forms.AppStart.Starten({BuS.StartCode})
+        ' BricsCAD hat eine eigene Zeichnung des Tests offen.
+        ZeichnungÖffnen(Directory.CreateDirectory(Bib & "Dwg").FullName & "\Zeichnung.dwg")
+        ProgrammStarten(Bib & "\", BuS.StartCode)
         F = IxleDor.My.MyProject.Forms.BuS
-        Warten()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        F.Close()
-        Warten()
-        Reg.RegLösAll()
-        For Each Ordner In {Bib, Bib & "2"}
+        Aufräumen()
+        ZeichnungenSchließen(Bib & "Dwg")
+        Registry.Dispose()
+        For Each Ordner In {Bib, Bib & "2", Bib & "Dwg"}
             If Directory.Exists(Ordner) Then Directory.Delete(Ordner, True)
         Next
     End Sub

@@ -26,8 +26,7 @@ Public Class DwgDatenEditorTests
         Next
         ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Reg.Schreiben("Pfad", "ProgrammDaten", Listen)
-        Vorgaben()
+        Vorgaben(Listen)
         Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
         Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
         Reg.Schreiben(Key, "InfoNicht", True)
@@ -38,7 +37,7 @@ Public Class DwgDatenEditorTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Schließen(GetType(DwgDatenEditor), GetType(ProjektVerwaltung))
+        Aufräumen()
         ZeichnungenSchließen(Ordner)
         Threading.Thread.CurrentThread.CurrentCulture = Kultur
         Registry.Dispose()
@@ -46,10 +45,7 @@ Public Class DwgDatenEditorTests
     End Sub
 
     Private Sub Öffnen()
-        F = IxleDor.My.MyProject.Forms.DwgDatenEditor
-        Fu.StarteBefehl(Nothing, DwgDatenEditor.StartCode)
-        Warten()
-        Assert.True(F.aktuall)
+        F = WerkzeugStarten(Of DwgDatenEditor)(DwgDatenEditor.StartCode)
     End Sub
 
     Private Function Zeile(AttBez As String) As DataGridViewRow

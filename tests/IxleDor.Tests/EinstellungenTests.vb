@@ -12,7 +12,7 @@ Public Class EinstellungenTests
 
     ''' <summary>Schließt die Fenster, stellt die Registry des Programms wieder her und räumt den Testordner weg.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Schließen(GetType(Einstellungen), GetType(Übersicht), GetType(CADmenuHinweis))
+        Aufräumen()
         ZeichnungenSchließen(Ordner)
         Registry.Dispose()
         Directory.Delete(Ordner, True)

@@ -51,8 +51,10 @@ Friend Module Fensterbedienung
         Return Texte
     End Function
 
-    ''' <summary>Setzt die Vorgaben, wie AppStart sie beim Start setzt.</summary>
-    Friend Sub Vorgaben()
+    ''' <summary>Setzt die Vorgaben, wie AppStart sie beim Start setzt; die Programmdaten des Benutzers liegen in ProgrammDaten, die mitgelieferten beim Test.</summary>
+    Friend Sub Vorgaben(ProgrammDaten As String)
+        Reg.Schreiben("Pfad", "APP", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten") & "\")
+        Reg.Schreiben("Pfad", "ProgrammDaten", ProgrammDaten)
         GetType(AppStart).GetMethod("Vorgaben", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(IxleDor.My.MyProject.Forms.AppStart, Nothing)
     End Sub
 
@@ -65,6 +67,15 @@ Friend Module Fensterbedienung
         IxleDor.My.MyProject.Forms.AppStart.Starten(Argumente)
         Warten()
     End Sub
+
+    ''' <summary>Öffnet das Werkzeug über seinen StartCode, wie das Programm, und gibt sein Standardfenster zurück.</summary>
+    Friend Function WerkzeugStarten(Of T As Form)(StartCode As String) As T
+        StarteBefehl(Nothing, StartCode)
+        Warten()
+        Dim F = Application.OpenForms.OfType(Of T).Single
+        Assert.True(CObj(F).aktuall)
+        Return F
+    End Function
 
     ''' <summary>Startet BricsCAD (den Ersatz), wenn nötig, und öffnet darin die Zeichnung Datei mit diesen Zeilen; sie wird die aktive.</summary>
     Friend Sub ZeichnungÖffnen(Datei As String, ParamArray Zeilen() As String)
@@ -94,11 +105,19 @@ Friend Module Fensterbedienung
         Return Enumerable.Range(0, Raum.Count).Select(Function(i) Raum.Item(i)).OfType(Of T).ToList
     End Function
 
-    ''' <summary>Schließt die offenen Fenster dieser Typen; Fragen nach ungesicherten Daten beantwortet es mit Nein.</summary>
-    Friend Sub Schließen(ParamArray Typen() As Type)
-        For Each Fenster In Application.OpenForms.Cast(Of Form).Where(Function(x) Typen.Contains(x.GetType)).ToList
-            Antworten(DialogResult.No, Sub() Fenster.Close())
+    ''' <summary>
+    ''' Nach jedem Fenstertest: schließt die offenen Fenster (Fragen nach ungesicherten Daten mit Nein,
+    ''' liegengebliebene Meldungen und Dialoge zuerst) und gibt die Standardinstanzen frei, damit der
+    ''' nächste Test frische Fenster bekommt; AppStart bleibt.
+    ''' </summary>
+    Friend Sub Aufräumen()
+        For Each Fenster In Application.OpenForms.Cast(Of Form).OrderBy(Function(x) Not x.Modal).ToList
+            If Not TypeOf Fenster Is AppStart AndAlso Not Fenster.IsDisposed Then Antworten(DialogResult.No, Sub() Fenster.Close())
         Next
+        For Each Eintrag In GetType(IxleDor.My.MyProject.MyForms).GetProperties.Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType) AndAlso x.PropertyType IsNot GetType(AppStart))
+            Eintrag.SetValue(IxleDor.My.MyProject.Forms, Nothing)
+        Next
+        Warten()
     End Sub
 
     ''' <summary>Startet (Befehl "start") oder beendet ("stop") den OpenSSH-Server auf 127.0.0.1 (SftpServer.sh) mit dem Ordner Server; der Start richtet Strato auf ihn aus.</summary>

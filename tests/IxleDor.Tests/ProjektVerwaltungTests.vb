@@ -27,7 +27,7 @@ Public Class ProjektVerwaltungTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Schließen(GetType(ProjektVerwaltung), GetType(DwgDatenEditor))
+        Aufräumen()
         ZeichnungenSchließen(Wurzel)
         Directory.Delete(Wurzel, True)
         Registry.Dispose()

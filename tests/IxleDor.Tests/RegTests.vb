@@ -17,8 +17,10 @@ Public Class RegTests
 
     <Fact>
     Public Sub RegLösAllEntferntDenBaum()
-        Reg.Schreiben(Key, "Wert", "x")
-        Reg.RegLösAll()
-        Assert.Null(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey.TrimEnd("\"c)))
+        Using New RegistrySicherung
+            Reg.Schreiben(Key, "Wert", "x")
+            Reg.RegLösAll()
+            Assert.Null(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey.TrimEnd("\"c)))
+        End Using
     End Sub
 End Class

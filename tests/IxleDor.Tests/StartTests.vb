@@ -1,10 +1,11 @@
 Public Class StartTests
     Implements IDisposable
     Private ReadOnly Forms As IxleDor.My.MyProject.MyForms = IxleDor.My.MyProject.Forms
-    Private ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath, "IxleDorStartTests") & "\"
+    Private ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath, "StartTest_" & Guid.NewGuid.ToString("N")) & "\"
     Private ReadOnly Registry As New RegistrySicherung
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Aufräumen()
         Registry.Dispose()
         If IO.Directory.Exists(Ordner) Then IO.Directory.Delete(Ordner, True)
     End Sub

@@ -21,8 +21,7 @@ Public Class StratoTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Strato.Schliesen()
         SftpServer("stop", Server)
-        For Each F In Application.OpenForms.Cast(Of Form).ToList : F.Close() : Next
-        Forms.BuS = Nothing : Forms.Einstellungen = Nothing
+        Aufräumen()
         Registry.Dispose()
         Directory.Delete(Ordner, True)
     End Sub
