@@ -226,7 +226,7 @@ Public Class EinstellungenTests
     <Fact>
     Public Sub Info_ZeigtVersionUndWerkzeuge()
         Dim F = Öffnen()
-        Assert.Contains(Application.ProductVersion, F.InfoBeschreibung.Text)
+        Assert.Contains(F.ProductVersion, F.InfoBeschreibung.Text)
         Assert.Contains("O_EI", F.InfoBeschreibung.Text)
     End Sub
 
