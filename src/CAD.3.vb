@@ -13,15 +13,7 @@ Partial Module CAD
     Public Sub MenüErstellen()
         Dim ExeDatei As String = Application.ExecutablePath.Replace("\", "/")
         Dim Datei As String = Reg.Lesen("Pfad", "ProgrammDaten") & MenüGruppe & ".mnu"
-        Dim Einträge(,) As String = {
-            {"UE", MenüGruppe},
-            {"V_OE", Sp.ZPv(0)},
-            {"V_PO", Sp.PosER(0)},
-            {"V_ST", Sp.PosSt(0)},
-            {"P_BS", Sp.BuS(0)},
-            {"3_BB", Sp.BB3(0)},
-            {"V_DE", Sp.DE(0)},
-            {"O_EI", Sp.Einstell(0)}}
+        Dim Einträge(,) As String = Fu.WerkzeugListe()
         Dim Menü As New System.Text.StringBuilder
         Dim Werkzeuge As New System.Text.StringBuilder
         Dim i As Integer
@@ -36,8 +28,7 @@ Partial Module CAD
                              If(CBool(Reg.Lesen("Einstellungen", "CAD_WKon")), "_Show", "_Hide") & ", 0, 0, 1)]")
 
         For i = 0 To Einträge.GetUpperBound(0)
-            ' Fenstertitel enden mit " - " vor Programm.Überschrift.
-            Namen = Einträge(i, 1).Trim.TrimEnd("-"c).Trim.Replace("[", "(").Replace("]", ")")
+            Namen = Einträge(i, 1).Replace("[", "(").Replace("]", ")")
             Makro = "^C^C(startapp """ & ExeDatei & """ """ & Einträge(i, 0) & """)"
             Menü.AppendLine("ID_" & Einträge(i, 0) & " [" & Namen.Replace("&", "&&") & "]" & Makro)
             Werkzeuge.AppendLine("ID_TB_" & Einträge(i, 0) & " [_Button(""" & Namen.Replace("""", "'") & """, """", """")]" & Makro)

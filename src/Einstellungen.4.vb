@@ -19,9 +19,9 @@ Partial Class Einstellungen
         T.AppendLine("Blöcke und Symbole, 3D-Bohrbilder und Schriftkopfdaten.")
         T.AppendLine()
         T.AppendLine("Werkzeuge (StartCode):")
-        For Each W In {"UE|" & My.Application.Info.AssemblyName, "V_OE|" & Sp.ZPv(0), "V_PO|" & Sp.PosER(0), "V_ST|" & Sp.PosSt(0),
-                       "P_BS|" & Sp.BuS(0), "3_BB|" & Sp.BB3(0), "V_DE|" & Sp.DE(0), "O_EI|" & Sp.Einstell(0)}
-            T.AppendLine("    " & W.Split("|")(0).PadRight(6) & W.Split("|")(1).Trim.TrimEnd("-"c).Trim)
+        Dim Werkzeuge(,) As String = Fu.WerkzeugListe()
+        For i = 0 To Werkzeuge.GetUpperBound(0)
+            T.AppendLine("    " & Werkzeuge(i, 0).PadRight(6) & Werkzeuge(i, 1))
         Next
         T.AppendLine()
         T.AppendLine("BricsCAD: " & BcadSchlüsselNamen)

@@ -22,6 +22,26 @@ Partial Module Fu
         Fenster.Activate()
     End Sub
 
+    ''' <summary>
+    ''' StartCode und Name jedes Werkzeugs, wie im CAD-Menü (Übersicht zuerst): die Namen ohne das
+    ''' "-", mit dem manche Fenstertitel vor Programm.Überschrift enden.
+    ''' </summary>
+    Public Function WerkzeugListe() As String(,)
+        Dim Liste(,) As String = {
+            {Übersicht.StartCode, My.Application.Info.AssemblyName},
+            {ProjektVerwaltung.StartCode, Sp.ZPv(0)},
+            {Pos.StartCode, Sp.PosER(0)},
+            {Stk.StartCode, Sp.PosSt(0)},
+            {BuS.StartCode, Sp.BuS(0)},
+            {Bohrbild3D.StartCode, Sp.BB3(0)},
+            {DwgDatenEditor.StartCode, Sp.DE(0)},
+            {Einstellungen.StartCode, Sp.Einstell(0)}}
+        For i = 0 To Liste.GetUpperBound(0)
+            Liste(i, 1) = Liste(i, 1).Trim.TrimEnd("-"c).Trim
+        Next
+        Return Liste
+    End Function
+
     Private Function Werkzeug(Befehl As String) As Form
         Select Case Befehl
             Case Pos.StartCode : Return Pos

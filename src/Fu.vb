@@ -28,8 +28,7 @@ Partial Module Fu
             Dim Erw As Boolean = LesenJa(Key, "TsErw")
             Dim W As Integer = LesenZahl(Key, If(Erw, "Wmax", "Wmin"), Fenster.Width)
             Dim H As Integer = LesenZahl(Key, If(Erw, "Hmax", "Hmin"), Fenster.Height)
-            Dim Bereich As Rectangle = Screen.FromControl(Fenster).WorkingArea
-            If Modus = "" Then Bereich = Screen.FromPoint(New Point(LesenZahl(Key, "L", 0), LesenZahl(Key, "T", 0))).WorkingArea
+            Dim Bereich As Rectangle = If(Modus = "", Screen.FromPoint(New Point(LesenZahl(Key, "L", 0), LesenZahl(Key, "T", 0))), Screen.FromControl(Fenster)).WorkingArea
             Fenster.Size = New Size(Math.Min(W, Bereich.Width), Math.Min(H, Bereich.Height))
         End If
 
@@ -290,13 +289,7 @@ Partial Module Fu
     ''' <summary>0 Datei fehlt, 1 frei, 2 von einem anderen Programm geöffnet, 3 im CAD geöffnet.</summary>
     Public Function IstDateiGeöffnet(Datei As String) As Short
         If Not IO.File.Exists(Datei) Then Return 0
-        If BCadObj IsNot Nothing AndAlso BCadObj.Documents IsNot Nothing Then
-            Dim Voll As String = IO.Path.GetFullPath(Datei)
-            For i = 0 To BCadObj.Documents.Count - 1
-                Dim Name As String = BCadObj.Documents.Item(i).FullName
-                If Name <> "" AndAlso String.Equals(IO.Path.GetFullPath(Name), Voll, StringComparison.OrdinalIgnoreCase) Then Return 3
-            Next
-        End If
+        If OffeneZeichnung(Datei) IsNot Nothing Then Return 3
         Try
             Using New IO.FileStream(Datei, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
             End Using
@@ -304,6 +297,17 @@ Partial Module Fu
         Catch ex As IO.IOException
             Return 2
         End Try
+    End Function
+
+    ''' <summary>Die im CAD geöffnete Zeichnung dieser Datei; Nothing, wenn sie dort nicht offen ist.</summary>
+    Public Function OffeneZeichnung(Datei As String) As Object
+        If BCadObj Is Nothing OrElse BCadObj.Documents Is Nothing Then Return Nothing
+        Dim Voll As String = IO.Path.GetFullPath(Datei)
+        For i = 0 To BCadObj.Documents.Count - 1
+            Dim Name As String = BCadObj.Documents.Item(i).FullName
+            If Name <> "" AndAlso String.Equals(IO.Path.GetFullPath(Name), Voll, StringComparison.OrdinalIgnoreCase) Then Return BCadObj.Documents.Item(i)
+        Next
+        Return Nothing
     End Function
 #End Region
 

@@ -104,10 +104,9 @@ Partial Public Class ProjektVerwaltung
         mnuTS.Cursor = Cursors.Hand
         mnuTsErw.Checked = Reg.Lesen(Key, "TsErw")
         mnuTsFix.Checked = Reg.Lesen(Key, "TsFix")
+        ' The splitters SC1 to SC3 are set by FensterAnpassen (their names are the keys).
         Try
             TabOp.SelectedIndex = CInt(Reg.Lesen(Key, "TabOp"))
-            SC2.SplitterDistance = CInt(Reg.Lesen(Key, "SC2"))
-            SC3.SplitterDistance = CInt(Reg.Lesen(Key, "SC3"))
         Catch ex As Exception
         End Try
         OptionenEinlesen()

@@ -18,16 +18,9 @@ Partial Public Class ProjektVerwaltung
             Case 2
                 MsgBox("Die Zeichnung wird von einer anderen Anwendung verwendet." & vbNewLine & Datei, MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, Me.Text) : Return 2
         End Select
-        For i = 0 To Definitionen.BCadObj.Documents.Count - 1
-            If IstDieZeichnung(Definitionen.BCadObj.Documents.Item(i).FullName, Datei) Then
-                Definitionen.BCadObj.Documents.Item(i).Activate()
-                Exit For
-            End If
-        Next
+        Dim Zeichnung As Object = Fu.OffeneZeichnung(Datei)
+        If Zeichnung IsNot Nothing Then Zeichnung.Activate()
         Return Zustand
-    End Function
-    Private Function IstDieZeichnung(Dokument As String, Datei As String) As Boolean
-        Return Dokument <> "" AndAlso String.Equals(Path.GetFullPath(Dokument), Path.GetFullPath(Datei), StringComparison.OrdinalIgnoreCase)
     End Function
     ''' <summary>Asks a drawing name; "" when cancelled, taken or not allowed.</summary>
     Private Function ZeichnungsNamenAbfragen(Vorgabe As String) As String
@@ -67,14 +60,11 @@ Partial Public Class ProjektVerwaltung
     Private Sub L1_Ts_Schließen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Schließen.Click
         Dim Zeile As DataGridViewRow = L1_GewählteZeile()
         If Zeile Is Nothing OrElse CAD.ObjektSuchen() = 0 Then Exit Sub
-        Dim Datei As String = L1_DateiPfad(Zeile)
-        For i = Definitionen.BCadObj.Documents.Count - 1 To 0 Step -1
-            If IstDieZeichnung(Definitionen.BCadObj.Documents.Item(i).FullName, Datei) Then
-                Definitionen.BCadObj.Documents.Item(i).Activate()
-                CAD.DocClose(Nothing)
-                Exit For
-            End If
-        Next
+        Dim Zeichnung As Object = Fu.OffeneZeichnung(L1_DateiPfad(Zeile))
+        If Zeichnung IsNot Nothing Then
+            Zeichnung.Activate()
+            CAD.DocClose(Nothing)
+        End If
         DWL_Timer.Stop() : DWL_Timer.Start()
     End Sub
     Private Sub L1_Ts_Umbenennen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Umbenennen.Click

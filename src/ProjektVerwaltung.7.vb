@@ -309,13 +309,19 @@ Partial Public Class ProjektVerwaltung
         Next
         Return Liste
     End Function
-    ''' <summary>Lists, by kind, the files that the clean-up would remove (the chosen kinds).</summary>
-    Private Sub BereinigungAnzeigen()
+    ''' <summary>Lists, by kind, the files that the clean-up would remove (the chosen kinds), and returns them.</summary>
+    Private Function BereinigungAnzeigen() As List(Of String)
+        Dim Alle As New List(Of String)
         OP_DateienInfo.Items.Clear()
         For i = 0 To 6
-            If WahlKästen(i).Checked Then ArtAnzeigen(i, BereinigungsDateien(i))
+            If WahlKästen(i).Checked Then
+                Dim Dateien As List(Of String) = BereinigungsDateien(i)
+                ArtAnzeigen(i, Dateien)
+                Alle.AddRange(Dateien)
+            End If
         Next
-    End Sub
+        Return Alle
+    End Function
     Private Sub ArtAnzeigen(Art As Integer, Dateien As List(Of String))
         OP_DateienInfo.Items.Add(BereinigungsArten(Art) & ": " & Dateien.Count)
         For Each Datei In Dateien
@@ -352,11 +358,7 @@ Partial Public Class ProjektVerwaltung
         End If
     End Sub
     Private Sub BereinigungStart_Click(sender As Object, e As EventArgs) Handles BereinigungStart.Click
-        Dim Dateien As New List(Of String)
-        For i = 0 To 6
-            If WahlKästen(i).Checked Then Dateien.AddRange(BereinigungsDateien(i))
-        Next
-        BereinigungAnzeigen()
+        Dim Dateien As List(Of String) = BereinigungAnzeigen()
         If Dateien.Count = 0 Then Exit Sub
         If MsgBox(Sp.ZPv(53) & "?" & vbNewLine & Dateien.Count & vbNewLine & L0_GewähltesProjektVerzeichnis(), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground, Me.Text) <> MsgBoxResult.Yes Then Exit Sub
         DateienEntfernen(Dateien)
