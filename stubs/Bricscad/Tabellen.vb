@@ -151,64 +151,60 @@ Namespace BricscadDb
         Public ReadOnly Property Name As String
     End Class
 
-    Public Class AcadTextStyles
-        Private ReadOnly Liste As New List(Of AcadTextStyle)
+    ''' <summary>The style tables (text and dimension styles): by position or by name (any case).</summary>
+    Public Class AcadStile(Of T As {AcadStil, New})
+        Private ReadOnly Liste As New List(Of T)
+        Private ReadOnly Art As String
+        Friend Sub New(Art As String)
+            Me.Art = Art
+        End Sub
         Public ReadOnly Property Count As Integer
             Get
                 Return Liste.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(Index As Object) As AcadTextStyle
+        Default Public ReadOnly Property Item(Index As Object) As T
             Get
-                If TypeOf Index Is String Then Return Liste.First(Function(T) T.Name.ToUpper = CStr(Index).ToUpper)
+                If TypeOf Index Is String Then Return Liste.First(Function(S) S.Name.ToUpper = CStr(Index).ToUpper)
                 Return Liste(CInt(Index))
             End Get
         End Property
         ''' <summary>Returns the existing style when the name is taken.</summary>
-        Public Function Add(Name As String) As AcadTextStyle
-            Dim T = Liste.FirstOrDefault(Function(x) x.Name.ToUpper = Name.ToUpper)
-            If T Is Nothing Then
-                T = New AcadTextStyle With {.Name = Name}
-                Liste.Add(T)
-                Sitzung.Melden("text style add " & Name)
+        Public Function Add(Name As String) As T
+            Dim S = Liste.FirstOrDefault(Function(x) x.Name.ToUpper = Name.ToUpper)
+            If S Is Nothing Then
+                S = New T With {.Name = Name}
+                Liste.Add(S)
+                Sitzung.Melden(Art & " add " & Name)
             End If
-            Return T
+            Return S
         End Function
     End Class
-    Public Class AcadTextStyle
+    Public Class AcadStil
         Inherits AcadObject
         Public Property Name As String
+    End Class
+
+    Public Class AcadTextStyles
+        Inherits AcadStile(Of AcadTextStyle)
+        Public Sub New()
+            MyBase.New("text style")
+        End Sub
+    End Class
+    Public Class AcadTextStyle
+        Inherits AcadStil
         Public Property fontFile As String = "txt.shx"
         Public Property Height As Double
     End Class
 
     Public Class AcadDimStyles
-        Private ReadOnly Liste As New List(Of AcadDimStyle)
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Liste.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(Index As Object) As AcadDimStyle
-            Get
-                If TypeOf Index Is String Then Return Liste.First(Function(T) T.Name.ToUpper = CStr(Index).ToUpper)
-                Return Liste(CInt(Index))
-            End Get
-        End Property
-        ''' <summary>Returns the existing style when the name is taken.</summary>
-        Public Function Add(Name As String) As AcadDimStyle
-            Dim D = Liste.FirstOrDefault(Function(x) x.Name.ToUpper = Name.ToUpper)
-            If D Is Nothing Then
-                D = New AcadDimStyle With {.Name = Name}
-                Liste.Add(D)
-                Sitzung.Melden("dim style add " & Name)
-            End If
-            Return D
-        End Function
+        Inherits AcadStile(Of AcadDimStyle)
+        Public Sub New()
+            MyBase.New("dim style")
+        End Sub
     End Class
     Public Class AcadDimStyle
-        Inherits AcadObject
-        Public Property Name As String
+        Inherits AcadStil
         ''' <summary>Takes the drawing's current dimension variables into the style.</summary>
         Public Sub CopyFrom(StyleSource As Object)
             Sitzung.Melden("dim style " & Name & " copy from drawing")
