@@ -425,8 +425,8 @@ Partial Friend Class BuS
         ' re-enabled on both paths too, since mSNL_Umbenennen disabled it when the edit began.
         aktuall = False
         Dim FilePfad As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Pfad").Value.ToString
-        ' The folder listing is taken before the new name is applied and is used only for the
-        ' duplicate check.
+        ' The folder listing is taken before the new name is applied; it serves the duplicate
+        ' check and the renaming of the page's files.
         Dim vDatei As Array = Directory.GetFiles(FilePfad, "*.*")
         SeitennamenNach = SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value
 

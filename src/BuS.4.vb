@@ -287,7 +287,7 @@ Partial Friend Class BuS
                         DiaVonFileEinladen(Part & FileExtensionDialogList(0), Obj, HintergrundB)
                     Else
                         If WmfVorhanden = False Then
-                            ' Read through memory like the zoom picture, so the file stays free.
+                            ' Read through memory like the zoom picture, so that a path with "\" also loads under Mono.
                             Obj.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "ErrorWMF.wmf")))
                         Else
                             If DwgVorhanden = False Then

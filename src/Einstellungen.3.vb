@@ -393,7 +393,6 @@ Partial Class Einstellungen
     End Sub
     Private Sub DunklesFarbschema()
         Dim K As Short
-        If CoTe.HD Is Nothing Then FarbschemaFüllen()
         ' HD(0) holds the dark colours and HD(1) the light ones.
         If Reg.Lesen(Key, "FensterDunkel") Then K = 0 Else K = 1
 

@@ -1,13 +1,6 @@
 Partial Class Einstellungen
     Inherits System.Windows.Forms.Form
 
-    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
-        If aktuall Then
-            Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Fu.FensterAnpassen(Me, Key, 1, StartCode, "E")
-        End If
-    End Sub
-
     ''' <summary>
     ''' Text des Registers Info: Programm, Version, Werkzeuge mit ihren StartCodes, BricsCAD und die
     ''' Verzeichnisse des Programms.
@@ -32,21 +25,5 @@ Partial Class Einstellungen
         T.Append("Homepage: " & UrlHomepage)
         Return T.ToString
     End Function
-
-    ''' <summary>
-    ''' Farben der Fensterschemata: HD(0) dunkel (wie BricsCADs dunkles COLORTHEME), HD(1) hell (die
-    ''' Farben der Fenster).
-    ''' </summary>
-    Private Sub FarbschemaFüllen()
-        ReDim CoTe.HD(1)
-        CoTe.HD(0).BC1 = Color.FromArgb(44, 52, 63)
-        CoTe.HD(0).BC2 = Color.FromArgb(59, 68, 83)
-        CoTe.HD(0).BC3 = Color.FromArgb(33, 40, 48)
-        CoTe.HD(0).FC1 = Color.FromArgb(230, 230, 230)
-        CoTe.HD(1).BC1 = Color.FromArgb(230, 230, 230)
-        CoTe.HD(1).BC2 = Color.FromArgb(230, 230, 230)
-        CoTe.HD(1).BC3 = Color.FromArgb(224, 224, 224)
-        CoTe.HD(1).FC1 = SystemColors.ControlText
-    End Sub
 
 End Class

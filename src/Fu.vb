@@ -28,8 +28,7 @@ Partial Module Fu
             Dim Erw As Boolean = LesenJa(Key, "TsErw")
             Dim W As Integer = LesenZahl(Key, If(Erw, "Wmax", "Wmin"), Fenster.Width)
             Dim H As Integer = LesenZahl(Key, If(Erw, "Hmax", "Hmin"), Fenster.Height)
-            Dim Bereich As Rectangle = If(Modus = "", Screen.FromPoint(New Point(LesenZahl(Key, "L", 0), LesenZahl(Key, "T", 0))), Screen.FromControl(Fenster)).WorkingArea
-            Fenster.Size = New Size(Math.Min(W, Bereich.Width), Math.Min(H, Bereich.Height))
+            Fenster.Size = New Size(W, H)
         End If
 
         If Modus = "" Then
@@ -37,10 +36,7 @@ Partial Module Fu
             If Pos >= 1 And Pos <= 10 And Not LesenJa(Key, "TsFix") Then
                 Fenster.Location = VorgabePosition(Pos, Fenster.Size)
             Else
-                Dim Ort As New Point(LesenZahl(Key, "L", 0), LesenZahl(Key, "T", 0))
-                ' Liegt das Fenster auf keinem Bildschirm (z.B. zweiter Bildschirm fehlt), kommt es auf den ersten.
-                If Not Screen.AllScreens.Any(Function(S) S.WorkingArea.IntersectsWith(New Rectangle(Ort, Fenster.Size))) Then Ort = Screen.PrimaryScreen.WorkingArea.Location
-                Fenster.Location = Ort
+                Fenster.Location = New Point(LesenZahl(Key, "L", 0), LesenZahl(Key, "T", 0))
             End If
             For Each SC In SplitContainerListe(Fenster)
                 Dim Abstand = Reg.Lesen(Key, SC.Name)

@@ -105,10 +105,7 @@ Partial Public Class ProjektVerwaltung
         mnuTsErw.Checked = Reg.Lesen(Key, "TsErw")
         mnuTsFix.Checked = Reg.Lesen(Key, "TsFix")
         ' The splitters SC1 to SC3 are set by FensterAnpassen (their names are the keys).
-        Try
-            TabOp.SelectedIndex = CInt(Reg.Lesen(Key, "TabOp"))
-        Catch ex As Exception
-        End Try
+        TabOp.SelectedIndex = CInt(Reg.Lesen(Key, "TabOp"))
         OptionenEinlesen()
 
         ' aktuall stays False until Shown has filled the tree, so the selection made there is not

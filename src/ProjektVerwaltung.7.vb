@@ -59,9 +59,9 @@ Partial Public Class ProjektVerwaltung
         OP_BildEin.Checked = CBool(Reg.Lesen(Key, "BildEin"))
         OP_VerzeichnissEin.Checked = CBool(Reg.Lesen(Key, "VerzeichnisEin"))
         AnsichtEinAus()
-        OP_IconGröße.Value = Math.Max(OP_IconGröße.Minimum, Math.Min(OP_IconGröße.Maximum, CInt(Reg.Lesen(Key, "IconGröße"))))
+        OP_IconGröße.Value = CInt(Reg.Lesen(Key, "IconGröße"))
         IconGrößeSetzen()
-        XDWGFADECTL.Value = Math.Max(XDWGFADECTL.Minimum, Math.Min(XDWGFADECTL.Maximum, CInt(Reg.Lesen(Key, "XDWGFADECTL"))))
+        XDWGFADECTL.Value = CInt(Reg.Lesen(Key, "XDWGFADECTL"))
         XDWGFADECTL_text.Text = Sp.ZPv(46) & " " & XDWGFADECTL.Value & " %"
         OP_Programm_3dDruckerPfad.Text = Reg.Lesen(Key, "3dDrucker") & ""
         For Each Knopf As RadioButton In {OP_GbHintergrundFarbe0, OP_GbHintergrundFarbe1, OP_GbHintergrundFarbe2, OP_GbHintergrundFarbe3}

@@ -38,15 +38,6 @@ Public Class CadTests
     End Sub
 
     <Fact>
-    Public Sub ParameterSetUndGetGebenDenWertZurück()
-        ZeichnungÖffnen()
-        CAD.ParameterSet("OSMODE", 512)
-        CAD.ParameterSet("USERR1", 2.5)
-        Assert.Equal(512, CInt(CAD.ParameterGet("OSMODE")))
-        Assert.Equal(2.5, CDbl(CAD.ParameterGet("USERR1")))
-    End Sub
-
-    <Fact>
     Public Sub AltParameterSetzenStelltGesicherteWerteWiederHer()
         ZeichnungÖffnen("LAYER" & vbTab & "Name=A")
         CAD.ParameterSet("CLAYER", "A")

@@ -181,7 +181,7 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
-    Public Sub Fenster_WerteBleibenUndDasDunkleSchemaFärbt()
+    Public Sub Fenster_WerteBleiben()
         Dim F = Öffnen()
         F.FensterP_3.Checked = True
         F.FensterIO.Checked = True
@@ -189,21 +189,12 @@ Public Class EinstellungenTests
         F.FensterRand.Value = 15
         F.FensterÜberblendung.Value = 4
         Assert.True(F.TopMost)
-        Expert = True
-        Try
-            F.FensterDunkel.Checked = True
-            Assert.Equal(CoTe.HD(0).BC1, F.tabFen.BackColor)
-            F = Wiederöffnen(F)
-            Assert.True(F.FensterP_3.Checked)
-            Assert.True(F.FensterIO.Checked)
-            Assert.True(F.FensterMagnet.Checked)
-            Assert.Equal(15D, F.FensterRand.Value)
-            Assert.Equal(4, F.FensterÜberblendung.Value)
-            Assert.True(F.FensterDunkel.Checked)
-            Assert.NotEqual(CoTe.HD(1).BC1, CoTe.HD(0).BC1)
-        Finally
-            Expert = False
-        End Try
+        F = Wiederöffnen(F)
+        Assert.True(F.FensterP_3.Checked)
+        Assert.True(F.FensterIO.Checked)
+        Assert.True(F.FensterMagnet.Checked)
+        Assert.Equal(15D, F.FensterRand.Value)
+        Assert.Equal(4, F.FensterÜberblendung.Value)
     End Sub
 
     <Fact>
@@ -237,12 +228,5 @@ Public Class EinstellungenTests
         Antworten(DialogResult.Yes, Sub() F.VaRegZurück.PerformClick())
         Assert.Null(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & E))
         Assert.True(F.IsDisposed)
-    End Sub
-
-    <Fact>
-    Public Sub Erweitern_MerktDenSchalter()
-        Dim F = Öffnen()
-        F.mnuTsErw.PerformClick()
-        Assert.True(CBool(Reg.Lesen(E, "TsErw")))
     End Sub
 End Class

@@ -56,10 +56,6 @@ Public Class FuTests
             Assert.Equal(222, F.SC1.SplitterDistance)
             F.mnuTsErw.PerformClick() : Warten()
             Assert.Equal(New Drawing.Size(760, 520), F.Size)
-            ' Höchstens so groß wie der Bildschirm.
-            Reg.Schreiben("DE", "Wmax", 50000)
-            F.mnuTsErw.PerformClick() : Warten()
-            Assert.Equal(Screen.FromControl(F).WorkingArea.Width, F.Width)
             ' Fest (TsFix): das Fenster bleibt an seiner Position.
             F.mnuTsFix.PerformClick()
             F.Location = New Drawing.Point(300, 300) : Warten()

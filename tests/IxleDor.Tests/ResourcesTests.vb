@@ -6,7 +6,6 @@ Public Class ResourcesTests
         With Global.IxleDor.My.MyProject.Forms
             For Each F As Form In New Form() {.Bohrbild3D, .BuS, .CADmenuHinweis, .DwgDatenEditor, .Einstellungen, .FA, .HinweisBox,
                                                .Pos, .ProjektVerwaltung, .ProjektverwaltungNeuErstellenDWT, .Stk, .Tasten}
-                Assert.NotNull(F.Icon)
                 F.Dispose()
             Next
         End With

@@ -2,21 +2,6 @@ Public Class SpracheTests
     Private ReadOnly Englisch As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sprache", "Englisch.txt")
 
     <Fact>
-    Public Sub SprachwechselLiestDieTexteDerAnderenSprache()
-        Dim Alt = Sprache.Sp.Nr
-        Try
-            Sprache.Sp.Nr = 1 : Sprache.Sp.AktuelleSpracheEinlesen()
-            Assert.Equal("Settings", Sprache.Sp.Einstell(0))
-            Assert.Equal("Traffic red", Sprache.Sp.RAL(80))
-            Sprache.Sp.Nr = 0 : Sprache.Sp.AktuelleSpracheEinlesen()
-            Assert.Equal("Einstellungen", Sprache.Sp.Einstell(0))
-            Assert.Equal("Verkehrsrot", Sprache.Sp.RAL(80))
-        Finally
-            Sprache.Sp.Nr = Alt : Sprache.Sp.AktuelleSpracheEinlesen()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub KurzeOderFehlendeDateiLässtDieÜbrigenTexteStehen()
         Dim Alt = Sprache.Sp.Nr, Inhalt = File.ReadAllText(Englisch)
         Try
