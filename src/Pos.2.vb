@@ -277,7 +277,7 @@ Partial Public Class Pos
 			E_4.Text = C_4.Text
 		End If
 		If PanelC5.Visible = True Then
-			E_5.Text = C_5.Text
+			E_5.Value = C_5.Text
 		End If
 		If PanelC6.Visible = True Then
 			E_6.Text = C_6.Text
@@ -288,6 +288,7 @@ Partial Public Class Pos
 		End If
 
 		If PanelC8.Visible = True Then
+			E_9.Text = C_9b.Text
 			E_8.Text = C_8.Text
 			E_9b.Text = C_9b.Text
 		End If

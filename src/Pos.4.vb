@@ -160,9 +160,11 @@ Partial Public Class Pos
                                 ' Nummer PM und BS
 
                                 ' Setzen TSW
+                                aktuall = False
                                 E_6.Value = TI.Länge
                                 E_7.Value = TI.Breite
                                 E_8.Value = TI.Höhe
+                                aktuall = True
 
                                 ' Kundennummer immer auslesen damit in der Positionsnrdatei die Werte aufgenommen werden 
                                 AuslesenRefKunden(TI)
@@ -317,12 +319,6 @@ Partial Public Class Pos
                             ' A cancelled or declined selection also ends repetition.
                             Go4 = False
                         End If
-                        ' Snap and other parameters and the UCS are restored on every pass, not
-                        ' only when the loop ends.
-                        CAD.AltParameterSetzen()
-
-                        CAD.BksSetzen()
-
                         CAD.StatusAnzeige("", False)
                         LeaderObjAK = ObjPD
                         ' The new balloon stays highlighted until the next pass or the end of the
@@ -333,6 +329,10 @@ Partial Public Class Pos
                         ' leave the loop.
                         Go4 = False
                     End If
+                    ' Snap and other parameters and the UCS are restored on every pass, not
+                    ' only when the loop ends.
+                    CAD.AltParameterSetzen()
+                    CAD.BksSetzen()
                 Loop
 #End Region
 #End Region

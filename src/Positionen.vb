@@ -41,10 +41,9 @@ Partial Public Class Pos
                 If P4.Visible And .Bezeichnung2 <> "" Then PanelC4.Visible = True : C_4.Text = .Bezeichnung2 Else PanelC4.Visible = False
                 If P5.Visible And .Stückzahl <> 0 Then PanelC5.Visible = True : C_5.Text = .Stückzahl Else PanelC5.Visible = False
                 If P6.Visible And .Länge <> 0 Then PanelC6.Visible = True : C_6.Text = .Länge : C_9.Text = .LängenEinheit Else PanelC6.Visible = False
-                ' Breite and Höhe share the unit label C_9a. Both write the same LängenEinheit, so
-                ' the order does not matter.
+                ' Breite and Höhe have their own unit labels C_9a and C_9b, both showing LängenEinheit.
                 If P7.Visible And .Breite <> 0 Then PanelC7.Visible = True : C_7.Text = .Breite : C_9a.Text = .LängenEinheit Else PanelC7.Visible = False
-                If P8.Visible And .Höhe <> 0 Then PanelC8.Visible = True : C_8.Text = .Höhe : C_9a.Text = .LängenEinheit Else PanelC8.Visible = False
+                If P8.Visible And .Höhe <> 0 Then PanelC8.Visible = True : C_8.Text = .Höhe : C_9b.Text = .LängenEinheit Else PanelC8.Visible = False
                 If P10.Visible And .Gewicht <> 0 Then PanelC10.Visible = True : C_10.Text = .Gewicht : C_11.Text = .GewichtsEinheit Else PanelC10.Visible = False
                 If P12.Visible And .PreisStück <> 0 Then PanelC12.Visible = True : C_12.Text = .PreisStück : C_13.Text = .PreisStückEinheit Else PanelC12.Visible = False
                 If P14.Visible And .PreisLGF <> 0 Then PanelC14.Visible = True : C_14.Text = .PreisLGF : C_15.Text = .PreisLGFEinheit Else PanelC14.Visible = False
