@@ -46,8 +46,9 @@ Partial Module CAD
 
     ''' <summary>
     ''' Macht die Elemente VonElement bis BisElement - 1 des Bereichs zu einem Block (Name: BlockNamen
-    ''' und eine Zeitmarke, Basispunkt Nothing = 0,0,0) und fügt ihn dort ein; Löschen entfernt die
-    ''' Einzelelemente. Art, Text1, Text2 und Auflösen ändern daran nichts.
+    ''' und eine Zeitmarke) und fügt ihn am Basispunkt ein; ohne Basispunkt ist 0,0,0 der Basispunkt
+    ''' des Blocks und der Anwender zeigt den Einfügepunkt (Abbruch fügt nichts ein). Löschen entfernt
+    ''' die Einzelelemente. Art, Text1, Text2 und Auflösen ändern daran nichts.
     ''' </summary>
     Public Sub Insert2D3D(VonElement As Integer, BisElement As Integer, BlockNamen As String, Art As Integer, Text1 As String, Text2 As String,
                           Basispunkt As Object, Auflösen As Boolean, Löschen As Boolean)
@@ -58,6 +59,7 @@ Partial Module CAD
             Teile(i - VonElement) = Raum.Item(i)
         Next
         Dim Namen As String = BlockNamen & Date.Now.Ticks.ToString
+        Dim Einfügepunkt As Object = Basispunkt
         If Basispunkt Is Nothing Then Basispunkt = New Double() {0, 0, 0}
         Dim Block = BCadObj.ActiveDocument.Blocks.Add(Basispunkt, Namen)
         BCadObj.ActiveDocument.CopyObjects(Teile, Block)
@@ -66,7 +68,9 @@ Partial Module CAD
                 Teil.Delete()
             Next
         End If
-        Raum.InsertBlock(Basispunkt, Namen, 1.0, 1.0, 1.0, 0.0)
+        If Einfügepunkt Is Nothing Then Einfügepunkt = GetPoint(Nothing, Sp.CAD(13))
+        If Einfügepunkt Is Nothing Then Exit Sub
+        Raum.InsertBlock(Einfügepunkt, Namen, 1.0, 1.0, 1.0, 0.0)
     End Sub
 
     ''' <summary>Erste Blockreferenz mit diesem Blocknamen in der Zeichnung, sonst Nothing.</summary>

@@ -224,10 +224,10 @@ Partial Public Class DwgDatenEditor
         End If
 
         ' The fifth flag is set only when both folders are known and the drawing folder equals the
-        ' project folder.
+        ' project folder, compared as paths ("/" and "\" alike, as Fu.OffeneZeichnung does).
         If L1.Rows(0).Cells("DWG").ToolTipText <> "" And
             L1.Rows(0).Cells("DBF").ToolTipText <> "" Then
-            If L1.Rows(0).Cells("DWG").ToolTipText = L1.Rows(0).Cells("DBF").ToolTipText Then
+            If String.Equals(Path.GetFullPath(L1.Rows(0).Cells("DWG").ToolTipText), Path.GetFullPath(L1.Rows(0).Cells("DBF").ToolTipText), StringComparison.OrdinalIgnoreCase) Then
                 CadZustand += "1"
             Else
                 CadZustand += "0"
@@ -303,8 +303,10 @@ Partial Public Class DwgDatenEditor
         End If
 
         ' The current cell may already be in edit mode (EditOnEnter) from before it got its value;
-        ' its editor is brought up to date so that leaving the cell keeps the value.
+        ' its editor is brought up to date so that leaving the cell keeps the value, and that value
+        ' is what CellEndEdit compares with, so filling the list is no change.
         L1.RefreshEdit()
+        EditWertVorher = CStr(L1.CurrentCell?.Value)
         aktuall = aktuallMerken
 
     End Sub

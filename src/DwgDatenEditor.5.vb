@@ -147,10 +147,10 @@ Partial Public Class DwgDatenEditor
                         DBTeileArray = DBZeileArray(i).ToString.Replace("||", "|").Split("|")
                         If DBTeileArray(1) = DB_Datei Then
 
-                            ' Rows 0 to 10 of L1 go into fields 1 to 11. A line with fewer than 12
-                            ' fields, or a grid with fewer than 11 rows, throws; the file is then
-                            ' left unwritten.
-                            For j = 0 To 10
+                            ' Rows 0 to 11 of L1 go into fields 1 to 12, as they are read. A line
+                            ' with fewer than 13 fields, or a grid with fewer than 12 rows, throws;
+                            ' the file is then left unwritten.
+                            For j = 0 To 11
                                 AbW = L1.Rows(j).Cells("Wert").Value
                                 AbW = StringIfNothing(AbW)
                                 AbW = AbW.Replace("|", "-")
@@ -420,9 +420,9 @@ Partial Public Class DwgDatenEditor
         Dim Gewicht As Double = "0"
         Try
             Dim Eingabe As String = L2.SelectedNode.Text
-            ' The density is the node text before the first non-breaking space, with "." turned
-            ' into ",". No node, or no such space, gives 0, and so a weight of 0.
-            SpGe = CDbl(Eingabe.Substring(0, InStr(Eingabe, ChrW(160)) - 1).Replace(".", ","))
+            ' The density is the node text before the first non-breaking space, read with either
+            ' decimal separator. No node, or no such space, gives 0, and so a weight of 0.
+            SpGe = Fu.StringInDouble(Eingabe.Substring(0, InStr(Eingabe, ChrW(160)) - 1))
         Catch ex As Exception
             SpGe = 0
         End Try

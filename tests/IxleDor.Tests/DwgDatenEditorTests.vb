@@ -24,8 +24,8 @@ Public Class DwgDatenEditorTests
         For Each Liste In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProgrammDaten", "ProgramData"), "ZK_*.TXT")
             File.Copy(Liste, Listen & Path.GetFileName(Liste))
         Next
-        ' Die Gewichte und Dichten der Listen sind deutsch geschrieben (Komma).
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        ' Eine Kultur mit Punkt als Dezimalzeichen, wie die Dichten der Listen (7.85|Stahl).
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         Vorgaben(Listen)
         Reg.Schreiben(ProjektVerwaltung.Key, "ProjektPfad", Ordner & "\")
         Reg.Schreiben(ProjektVerwaltung.Key, "Projekt", "Projekt A")
@@ -37,6 +37,7 @@ Public Class DwgDatenEditorTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("BRICSCAD_INPUT", Nothing)
         Aufräumen()
         ZeichnungenSchließen(Ordner)
         Threading.Thread.CurrentThread.CurrentCulture = Kultur
@@ -122,6 +123,8 @@ Public Class DwgDatenEditorTests
         Assert.Equal("Hohlwelle", Zeile("ZK_BN1").Cells("Wert").Value)
         Assert.Equal("Hohlwelle", Zeile("ZK_BN1").Cells("DWG").Value)
         Assert.Equal("C45", Zeile("ZK_WS").Cells("ATT").Value)
+        ' Die Zelle, die beim Füllen in Bearbeitung war, verlassen ändert nichts.
+        Wählen("ZK_WS")
         Assert.NotEqual(Ungesichert, F.mnuTsSichern.BackColor)
     End Sub
 
@@ -151,12 +154,12 @@ Public Class DwgDatenEditorTests
         F.L2.SelectedNode = Knoten("7.85")
         F.TabBe.SelectedIndex = 0 : Warten()
         F.E_Rd_1.Value = 20 : F.E_Rd_2.Value = 1000 : Warten()
-        Assert.Equal("2,466 kg", F.TabBerKopie.Text)
+        Assert.Equal("2.466 kg", F.TabBerKopie.Text)
         F.TabBerKopie.PerformClick() : Warten()
-        Assert.Equal("2,466 kg", Zeile("ZK_RG").Cells("Wert").Value)
+        Assert.Equal("2.466 kg", Zeile("ZK_RG").Cells("Wert").Value)
         F.mnuTsSichern.PerformClick() : Warten()
-        Assert.Equal("2,466 kg", Schriftfeld()("ZK_RG"))
-        Assert.Equal("2,466 kg", Eigenschaft("ZK_RG"))
+        Assert.Equal("2.466 kg", Schriftfeld()("ZK_RG"))
+        Assert.Equal("2.466 kg", Eigenschaft("ZK_RG"))
         Assert.Equal("1000", Reg.Lesen(Key, "E_Rd_2"))
     End Sub
 
@@ -192,11 +195,18 @@ Public Class DwgDatenEditorTests
         Assert.True(F.L2TsIndex.Enabled)
         Dim Raum = Definitionen.BCadObj.ActiveDocument.ModelSpace
         Dim Vorher As Integer = Raum.Count
+        Eingaben(Path.Combine(Ordner, "Eingabe.txt"), "120,80")
         Assert.Empty(Antworten(DialogResult.OK, Sub() F.L2TsIndex.PerformClick()))
         Dim Symbol As Object = Raum.Item(Raum.Count - 1)
         Assert.Equal(Vorher + 1, Raum.Count)
         Assert.StartsWith("OBVAZA_PM_INDEX_", Symbol.Name)
+        Dim AmPunkt = CAD.AuswahlSatzLeerErstellen("DDETest")
+        AmPunkt.SelectAtPoint(New Double() {120, 80, 0})
+        Assert.Equal(1, AmPunkt.Count)
         Assert.True(F.Visible)
+        ' Abbruch beim Einfügepunkt (keine Eingabe mehr): nichts kommt dazu.
+        F.L2TsIndex.PerformClick() : Warten()
+        Assert.Equal(Vorher + 1, Raum.Count)
     End Sub
 
     <Fact>
@@ -243,10 +253,13 @@ Public Class DwgDatenEditorTests
         F = IxleDor.My.MyProject.Forms.DwgDatenEditor
         Assert.True(F.Visible)
         Assert.Equal("Welle", Zeile("DN").Cells("DBF").Value)
+        Assert.DoesNotContain("nicht gleich", F.Info.Text)
         Tippen("ZK_BN1", "Antriebswelle")
+        Tippen("ZK_BE", "entgratet")
         F.mnuTsSichern.PerformClick() : Warten()
         Dim Felder = File.ReadAllLines(Path.Combine(Projekt, "PV.DBF"))(1).Replace("||", "|").Split("|"c)
         Assert.Equal({"Welle", "Antriebswelle", "Antrieb", "4711"}, Felder.Skip(1).Take(4).ToArray)
+        Assert.Equal("entgratet", Felder(12))
         Assert.Equal("Antriebswelle", PV.L1.Rows(0).Cells("L1_CadBezeichnung1").Value)
     End Sub
 End Class
