@@ -337,6 +337,7 @@ Partial Public Class ProjektVerwaltung
                 ' This registry value is written before the library dialog opens.
                 Reg.Schreiben("OB", "Programm", "PM")
                 OnlineBibliothek.ShowDialog()
+                L0_ProjekteEinlesen() : ProjektAnzeigen()
             End If
         End If
     End Sub

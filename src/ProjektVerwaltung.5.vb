@@ -476,6 +476,7 @@ Partial Public Class ProjektVerwaltung
                 R.DefaultCellStyle.ForeColor = Color.Empty
             End If
         Next
+        L1.Invalidate()
     End Sub
     ''' <summary>Index of the leftmost visible column, for CurrentCell.</summary>
     Private Function L1_ErsteSpalte() As Integer

@@ -40,10 +40,10 @@ Public Class ProjektverwaltungNeuErstellenDWT
 
             Do
 
-                ' The first free number is used, e.g. template "A" with A_0001.DWG present gives
-                ' A_0002.DWG. Past 9999 the number has five digits, and past 32767 the Short
+                ' The first free number is used, e.g. template "A" with A_0001.dwg present gives
+                ' A_0002.dwg. Past 9999 the number has five digits, and past 32767 the Short
                 ' overflows, which the Catch handles.
-                NamenN = PfadU & NamenA & "_" & FZX.ToString.PadLeft(4, "0"c) & ".DWG"
+                NamenN = PfadU & NamenA & "_" & FZX.ToString.PadLeft(4, "0"c) & ".dwg"
 
 
                 If IO.File.Exists(NamenN) = True Then

@@ -123,6 +123,32 @@ Public Class ProjektVerwaltungTests
         Assert.Equal({"Unterprojekt"}, F.L0.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToArray)
         Assert.Equal(Neu & "\Unterprojekt\", F.L0_GewähltesProjektVerzeichnis())
     End Sub
+
+    <Fact>
+    Public Sub ProjektbeispieleVomErstenStartStehenGleichImBaum()
+        Dim Server = Path.Combine(Wurzel, "Server")
+        Dim Beispiel = Path.Combine(Server, "home", "Bibliothek", "PM", "Beispiel")
+        Directory.CreateDirectory(Beispiel)
+        File.WriteAllText(Path.Combine(Beispiel, "Platte.dwg"), "")
+        F.Close() : Warten()
+        Reg.Schreiben(Key, "ProjektPfad", Path.Combine(Wurzel, "Leer") & "\")
+        Dim Gefragt As Boolean
+        SftpServer("start", Server)
+        Try
+            Bedienen(Sub(Fenster)
+                         If Fenster.GetType.Name = "MessageBoxForm" Then Fenster.DialogResult = If(Gefragt, DialogResult.No, DialogResult.Yes) : Gefragt = True
+                         If Not TypeOf Fenster Is OnlineBibliothek Then Exit Sub
+                         CType(Fenster, OnlineBibliothek).Liste.SetItemChecked(0, True)
+                         CType(Fenster, OnlineBibliothek).Laden.PerformClick()
+                         Fenster.Close()
+                     End Sub, AddressOf Öffnen)
+        Finally
+            Strato.Schliesen()
+            SftpServer("stop", Server)
+        End Try
+        Assert.Equal({"Beispiel"}, F.L0.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToArray)
+        Assert.Equal({"Platte"}, Namen())
+    End Sub
 #End Region
 
 #Region "Zeichnungen"
@@ -152,7 +178,10 @@ Public Class ProjektVerwaltungTests
             Wählen("Welle")
             Bedienen(Sub(Fenster) If TypeOf Fenster Is ProjektverwaltungNeuErstellenDWT Then CType(Fenster, ProjektverwaltungNeuErstellenDWT).OK_Button.PerformClick(),
                      Sub() F.L1_Ts_DWT.PerformClick())
-            Assert.Equal("Vorlage", File.ReadAllText(Path.Combine(A, "Blech_0001.DWG")))
+            Assert.Equal("Vorlage", File.ReadAllText(Path.Combine(A, "Blech_0001.dwg")))
+            PrüfenGleich("Blech_0001", "Flansch", "Lager", "Welle")
+            F.TabOp.SelectedTab = F.TabOpDatenbank
+            F.mo_OK.PerformClick() : Warten()
             PrüfenGleich("Blech_0001", "Flansch", "Lager", "Welle")
         Finally
             ' The dialog stays as the default instance; its list is let go without storing a selection.
@@ -218,12 +247,12 @@ Public Class ProjektVerwaltungTests
     Public Sub SperrdateiMarkiertIhreZeichnung()
         File.WriteAllText(Path.Combine(A, "Lager.DWL2"), "<whoami><username>Anna</username></whoami>")
         Dim Zeile = F.L1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("L1_DateiNamen").Value) = "Lager")
-        For i = 1 To 50
-            If Zeile.Cells("L1_S").ToolTipText <> "" Then Exit For
-            Threading.Thread.Sleep(100) : Application.DoEvents()
-        Next
+        ' Rot gilt erst, wenn die Liste den Namen von Lager rot neu zeichnet.
+        Dim Rot As Boolean
+        AddHandler F.L1.CellPainting, Sub(s, e) Rot = Rot OrElse (e.RowIndex = Zeile.Index AndAlso e.ColumnIndex = F.L1_DateiNamen.Index AndAlso e.CellStyle.ForeColor = Drawing.Color.Red AndAlso e.ClipBounds.IntersectsWith(e.CellBounds))
+        WartenBis(Function() Rot)
+        Assert.True(Rot)
         Assert.Equal("Anna", Zeile.Cells("L1_S").ToolTipText)
-        Assert.Equal(Drawing.Color.Red, Zeile.DefaultCellStyle.ForeColor)
     End Sub
 
     <Fact>
