@@ -187,7 +187,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
         Next
         If Gibbs = False Then
             Reg.Schreiben(Key, "SVLhinzuPfad", SelectedPath & "\")
-            AZ = SelectedPath.Split("\")
+            AZ = SelectedPath.Split("\"c, "/"c)
             aktuall = False
             i = SVL.Rows.Add()
             aktuall = True

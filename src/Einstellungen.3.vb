@@ -295,8 +295,9 @@ Partial Class Einstellungen
                     End If
                 End If
 
-                ' The download link can only be clicked when a newer version was found.
+                ' The download link is shown and can only be clicked when a newer version was found.
                 Update64Bit.Enabled = UpdateVorhanden
+                Update64Bit.Visible = UpdateVorhanden
                 If UpdateVorhanden Then
                     UpdateBeschreibung.Text &= vbNewLine & vbNewLine
                     For i = 9 To UpdateDaten.Length - 1

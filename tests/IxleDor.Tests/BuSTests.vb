@@ -65,6 +65,7 @@ Public Class BuSTests
         SeiteAnlegen(Bib & "2", "Norm")
         F.SVL_Hinzu(Bib & "2")
         Assert.Equal(2, F.SVL.Rows.Count)
+        Assert.Equal(Path.GetFileName(Bib) & "2", F.SVL.Rows(1).Cells("SVL_Bezeichnung").Value)
         F.mnuTsSVL.SelectedIndex = 1 : Warten()
         Assert.Equal("Norm", F.SVL.SelectedRows(0).Cells("SVL_SNgewählt").Value)
         Assert.Equal("Norm", F.SNL.Rows(0).Cells("SNL_SP1").Value)

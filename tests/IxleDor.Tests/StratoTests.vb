@@ -28,13 +28,25 @@ Public Class StratoTests
 
     <Fact>
     Public Sub UpdatePrüfungZeigtVersionUndHinweiseUndMeldetDenAusfall()
+        Reg.Schreiben("Einstellungen", "UpdatePrüfen", False)
         Dim F = Forms.Einstellungen
-        Dim Prüfen = Sub() F.GetType.GetMethod("UpdateDatenSucheUndEinstellen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {True})
-        Prüfen()
+        F.Show() : F.TAB.SelectedTab = F.tabUpdate : Warten()
+        F.UpdatePrüfenEinmal.PerformClick()
         Assert.Equal("99.0.0.0", F.UpdateVV.Text)
         Assert.Contains("Neu: Stückliste", F.UpdateBeschreibung.Text)
+        ' Mono gibt die Adresse (dritte Zeile) der Shell, die ein gleichnamiges Programm im PATH startet: hier eines, das Gestartet.txt anlegt.
+        Dim Browser = Path.Combine(Ordner, "https:", "127.0.0.1", "neu"), Gestartet = Path.Combine(Ordner, "Gestartet.txt"), AlterPfad = Environment.GetEnvironmentVariable("PATH")
+        Directory.CreateDirectory(Path.GetDirectoryName(Browser))
+        File.WriteAllText(Browser, "#!/bin/sh" & vbLf & "touch """ & Gestartet & """" & vbLf)
+        Process.Start("chmod", "+x """ & Browser & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Ordner & Path.PathSeparator & AlterPfad)
+        Assert.True(F.Update64Bit.Visible)
+        Auslösen(F.Update64Bit, "LinkClicked", New LinkLabelLinkClickedEventArgs(F.Update64Bit.Links(0)))
+        Environment.SetEnvironmentVariable("PATH", AlterPfad)
+        WartenBis(Function() File.Exists(Gestartet))
+        Assert.True(File.Exists(Gestartet))
         SftpServer("stop", Server)
-        Prüfen()
+        F.UpdatePrüfenEinmal.PerformClick()
         Assert.Contains("Das Update kann nicht geprüft werden", F.UpdateBeschreibung.Text)
     End Sub
 
