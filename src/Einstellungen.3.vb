@@ -217,7 +217,7 @@ Partial Class Einstellungen
             End If
             System.Diagnostics.Process.Start(DownLoadUri.AbsoluteUri)
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub UpdateDatenSucheUndEinstellen(ByVal MauellAusführen As Boolean)
