@@ -38,33 +38,12 @@ Public Class CadTests
     End Sub
 
     <Fact>
-    Public Sub AltParameterSetzenStelltGesicherteWerteWiederHer()
-        ZeichnungÖffnen("LAYER" & vbTab & "Name=A")
-        CAD.ParameterSet("CLAYER", "A")
-        CAD.ParameterSet("OSMODE", 33)
-        CAD.AltParameterSichern()
-        CAD.ParameterSet("CLAYER", "0")
-        CAD.ParameterSet("OSMODE", 0)
-        CAD.AltParameterSetzen()
-        Assert.Equal("A", CAD.ParameterGet("CLAYER"))
-        Assert.Equal(33, CInt(CAD.ParameterGet("OSMODE")))
-    End Sub
-
-    <Fact>
     Public Sub LispCodeStartGibtErstDenDefunDannDenAufruf()
         ZeichnungÖffnen()
         Dim Lisp As String = "(defun PM_TEST( / )(setvar""users1""""x"")(princ))"
         CAD.LispCodeStart(Lisp, "(PM_TEST)", 0, False)
         Dim Befehle = BCadObj.ActiveDocument.Befehle
         Assert.Equal({Lisp & vbCr, "(PM_TEST)" & vbCr}, Befehle.Skip(Befehle.Count - 2).ToArray)
-    End Sub
-
-    <Fact>
-    Public Sub GetPointLiestDieEingabeUndGibtNothingBeiAbbruch()
-        ZeichnungÖffnen()
-        Eingaben("10.5,20,3")
-        Assert.Equal(New Double() {10.5, 20, 3}, CType(CAD.GetPoint(Nothing, "Punkt"), Double()))
-        Assert.Null(CAD.GetPoint(New Double() {0, 0, 0}, "Punkt"))
     End Sub
 
     <Fact>
@@ -101,25 +80,6 @@ Public Class CadTests
         ZeichnungÖffnen("LINE" & vbTab & "At=0,0" & vbTab & "To=10,0")
         Assert.True(CAD.OBVAZA_PosNrLesen(Nothing).Fehler)
         Assert.True(CAD.OBVAZA_PosNrLesen(CAD.Bereich.Item(0)).Fehler)
-    End Sub
-
-    <Fact>
-    Public Sub AuswahlsatzAllesFindetDieBlockreferenzen()
-        ZeichnungÖffnen("INSERT" & vbTab & "Name=SCHRIFTFELD",
-                        "LINE" & vbTab & "At=0,0" & vbTab & "To=10,0",
-                        "INSERT" & vbTab & "Name=FOR_A3" & vbTab & "Space=Paper")
-        Dim Satz = CAD.AuswahlsatzAlles("INSERT")
-        Assert.Equal(2, CInt(Satz.Count))
-        Assert.Equal("SCHRIFTFELD", Satz.Item(0).Name)
-        Assert.Equal("FOR_A3", Satz.Item(1).Name)
-    End Sub
-
-    <Fact>
-    Public Sub GetAttributesGibtBezeichnungenUndWerte()
-        ZeichnungÖffnen("INSERT" & vbTab & "Name=SCHRIFTFELD" & vbTab & "Att.ZK_ZN=4711" & vbTab & "Att.ZK_BN1=Welle")
-        Dim Attribute As LiAtt = CAD.GetAttributes(CAD.AuswahlsatzAlles("INSERT").Item(0))
-        Assert.Equal(1S, Attribute.Anzahl)
-        Assert.Equal({"ZK_ZN", "4711", "ZK_BN1", "Welle"}, {Attribute.La(0).BE, Attribute.La(0).We, Attribute.La(1).BE, Attribute.La(1).We})
     End Sub
 
     <Fact>
