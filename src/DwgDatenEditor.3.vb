@@ -224,10 +224,10 @@ Partial Public Class DwgDatenEditor
         End If
 
         ' The fifth flag is set only when both folders are known and the drawing folder equals the
-        ' project folder, compared as paths ("/" and "\" alike, as Fu.OffeneZeichnung does).
+        ' project folder, compared as paths (Fu.GleicherPfad).
         If L1.Rows(0).Cells("DWG").ToolTipText <> "" And
             L1.Rows(0).Cells("DBF").ToolTipText <> "" Then
-            If String.Equals(Path.GetFullPath(L1.Rows(0).Cells("DWG").ToolTipText), Path.GetFullPath(L1.Rows(0).Cells("DBF").ToolTipText), StringComparison.OrdinalIgnoreCase) Then
+            If Fu.GleicherPfad(L1.Rows(0).Cells("DWG").ToolTipText, L1.Rows(0).Cells("DBF").ToolTipText) Then
                 CadZustand += "1"
             Else
                 CadZustand += "0"

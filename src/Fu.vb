@@ -298,12 +298,16 @@ Partial Module Fu
     ''' <summary>Die im CAD geöffnete Zeichnung dieser Datei; Nothing, wenn sie dort nicht offen ist.</summary>
     Public Function OffeneZeichnung(Datei As String) As Object
         If BCadObj Is Nothing OrElse BCadObj.Documents Is Nothing Then Return Nothing
-        Dim Voll As String = IO.Path.GetFullPath(Datei)
         For i = 0 To BCadObj.Documents.Count - 1
             Dim Name As String = BCadObj.Documents.Item(i).FullName
-            If Name <> "" AndAlso String.Equals(IO.Path.GetFullPath(Name), Voll, StringComparison.OrdinalIgnoreCase) Then Return BCadObj.Documents.Item(i)
+            If Name <> "" AndAlso GleicherPfad(Name, Datei) Then Return BCadObj.Documents.Item(i)
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>Ob A und B dieselbe Datei oder denselben Ordner nennen ("/" und "\" gleich, ohne Groß-/Kleinschreibung).</summary>
+    Public Function GleicherPfad(A As String, B As String) As Boolean
+        Return String.Equals(IO.Path.GetFullPath(A), IO.Path.GetFullPath(B), StringComparison.OrdinalIgnoreCase)
     End Function
 #End Region
 
