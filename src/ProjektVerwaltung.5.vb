@@ -201,19 +201,20 @@ Partial Public Class ProjektVerwaltung
     End Function
     Private Sub L0_ProjekteEinlesen()
         Dim Merker As Boolean = aktuall
+        Dim Pfad As String = ProjektPfad()
         aktuall = False
         L0.Nodes.Clear()
         L0.PathSeparator = "\"
         Try
-            If ProjektPfad() <> "" Then Directory.CreateDirectory(ProjektPfad())
+            If Pfad <> "" Then Directory.CreateDirectory(Pfad)
         Catch ex As Exception
         End Try
-        If ProjektPfad() = "" OrElse Not Directory.Exists(ProjektPfad()) Then
+        If Pfad = "" OrElse Not Directory.Exists(Pfad) Then
             L0Meldung.Text = Sp.ZPv(1)
             L0Meldung.Visible = True
         Else
             L0Meldung.Visible = False
-            L0_KnotenEinlesen(L0.Nodes, ProjektPfad())
+            L0_KnotenEinlesen(L0.Nodes, Pfad)
             ' The stored project is chosen again; if it is gone, the first one is taken.
             Dim Knoten As TreeNode = Nothing
             Dim Ebene As TreeNodeCollection = L0.Nodes
@@ -520,15 +521,7 @@ Partial Public Class ProjektVerwaltung
     Public Sub BildVorschauAnzeigen()
         Dim Zeile As DataGridViewRow = L1_GewählteZeile()
         VorSchauBild.BackColor = Hintergrundfarbe()
-        Try
-            If Zeile Is Nothing Then
-                Fu.BildAnzeigen("", VorSchauBild)
-            Else
-                Fu.BildAnzeigen(L0_GewähltesProjektVerzeichnis() & Zeile.Cells("L1_DateiNamen").Value, VorSchauBild)
-            End If
-        Catch ex As Exception
-            Fu.BildAnzeigen("", VorSchauBild)
-        End Try
+        Fu.BildAnzeigen(If(Zeile Is Nothing, "", L0_GewähltesProjektVerzeichnis() & Zeile.Cells("L1_DateiNamen").Value), VorSchauBild)
     End Sub
     Private Function Hintergrundfarbe() As Color
         Select Case CInt(Reg.Lesen(Key, "HintergrundFarbe"))
@@ -548,7 +541,7 @@ Partial Public Class ProjektVerwaltung
         Dim Layout As String = If(CBool(Reg.Lesen(Key, "NurModel")), "Model", Reg.Lesen(Key, "Layout") & "")
         Dim Lisp As String = "(defun C:PM_PV_Vorschau()" &
             "(if (or (= """ & Layout & """ ""Model"") (member """ & Layout & """ (layoutlist))) (setvar ""CTAB"" """ & If(Layout = "", "Model", Layout) & """))" &
-            "(command ""_.VSCURRENT"" """ & Stile(Math.Max(0, Math.Min(4, CInt(Reg.Lesen(Key, "WieAngezeigt"))))) & """)" &
+            "(command ""_.VSCURRENT"" """ & Stile(CInt(Reg.Lesen(Key, "WieAngezeigt"))) & """)" &
             If(CBool(Reg.Lesen(Key, "ZoomGrenzen")), "(command ""_.ZOOM"" ""_E"")", "") &
             "(command ""_.WMFOUT"" """ & Wmf & """ ""_ALL"" """")" &
             "(princ))"

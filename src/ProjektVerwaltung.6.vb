@@ -37,12 +37,6 @@ Partial Public Class ProjektVerwaltung
         MsgBox("Die Zeichnung ist geöffnet. Schließen Sie sie zuerst." & vbNewLine & Datei, MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, Me.Text)
         Return True
     End Function
-    ''' <summary>Lets go of the shown preview, so that its file can be moved or deleted.</summary>
-    Private Sub VorschauFreigeben()
-        Dim Bild As Image = VorSchauBild.Image
-        VorSchauBild.Image = Nothing
-        If Bild IsNot Nothing Then Bild.Dispose()
-    End Sub
     ''' <summary>Chooses row Zeile and stores it as the user's position.</summary>
     Private Sub L1_ZeileWählen(Zeile As DataGridViewRow)
         L1.ClearSelection()
@@ -75,7 +69,6 @@ Partial Public Class ProjektVerwaltung
         Dim Neu As String = ZeichnungsNamenAbfragen(Alt)
         If Neu = "" Then Exit Sub
         Try
-            VorschauFreigeben()
             File.Move(Pfad & Alt & ".dwg", Pfad & Neu & ".dwg")
             If File.Exists(Pfad & Alt & ".WMF") Then File.Move(Pfad & Alt & ".WMF", Pfad & Neu & ".WMF")
         Catch ex As Exception
@@ -103,7 +96,6 @@ Partial Public Class ProjektVerwaltung
         End Try
         Try
             ' The preview may be missing.
-            VorschauFreigeben()
             FileIO.FileSystem.DeleteFile(Datei & ".WMF", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
         Catch ex As Exception
         End Try
@@ -294,7 +286,6 @@ Partial Public Class ProjektVerwaltung
         Dim Datei As String = L1_DateiPfad(Zeile)
         Dim Zustand As Short = ZeichnungAktivieren(Datei)
         If Zustand = 1 OrElse Zustand = 3 Then
-            VorschauFreigeben()
             VorschauBildErzeugen(Datei)
             ' Only a drawing opened for the preview is closed again.
             If Zustand = 1 Then CAD.DocClose(Nothing)
@@ -304,7 +295,6 @@ Partial Public Class ProjektVerwaltung
     Private Sub TS_VSB_Löschen_Click(sender As Object, e As EventArgs) Handles TS_VSB_Löschen.Click
         Dim Zeile As DataGridViewRow = L1_GewählteZeile()
         If Zeile Is Nothing Then Exit Sub
-        VorschauFreigeben()
         Try
             File.Delete(L0_GewähltesProjektVerzeichnis() & Zeile.Cells("L1_DateiNamen").Value & ".WMF")
         Catch ex As Exception
