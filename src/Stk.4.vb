@@ -55,7 +55,7 @@ Partial Public Class Stk
         Next
     End Sub
 
-    Private Sub U_TextChanged(sender As Object, e As EventArgs) Handles U_B1.TextChanged, U_B2.TextChanged, U_D.ValueChanged, U_N.TextChanged, U_ZN.TextChanged
+    Private Sub U_TextChanged(sender As Object, e As EventArgs) Handles U_B1.TextChanged, U_B2.TextChanged, U_D.TextChanged, U_D.ValueChanged, U_N.TextChanged, U_ZN.TextChanged
         If aktuall And O_SchriftkopfAK.Checked Then SchriftkopfSchreiben(CType(sender, Control))
     End Sub
 
