@@ -119,14 +119,23 @@ Partial Friend Class BuS
                         ' Open polylines are left unchanged and return Nothing.
                         If obj.Closed Then
                             Dim parts = obj.explode
-                            obj.delete()
 
                             Dim arr(parts.Length - 1) As AcadObject
                             Dim js As Short = parts.Length - 1
                             For i As Short = 0 To js
                                 arr(i) = parts(i)
                             Next
-                            Dim result = CType(Definitionen.BCadObj.ActiveDocument.ModelSpace.AddRegion(arr), Array)
+                            Dim result As Array
+                            Try
+                                result = CType(Definitionen.BCadObj.ActiveDocument.ModelSpace.AddRegion(arr), Array)
+                            Catch
+                                ' Without a region the segments are removed and the polyline stays.
+                                For Each seg As AcadObject In arr
+                                    seg.Delete()
+                                Next
+                                Throw
+                            End Try
+                            obj.delete()
 
                             result(0).Layer = LayerName
                             result(0).Update()
