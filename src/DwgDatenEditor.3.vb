@@ -254,7 +254,7 @@ Partial Public Class DwgDatenEditor
                     "Die Daten sind nicht sichtbar." & vbCrLf &
                     "Die Daten können später wieder abgerufen werden." & vbCrLf
         If CadZustand = "11100" Then Info.Text += "Daten werden nur in der Zeichung und im Schriftkopf gespeichert oder geändert." & vbCrLf
-        If CadZustand = "11100" Or CadZustand = "11110" Then Info.Text += "Daten werden nur in der Zeichung und im Schriftkopf gespeichert oder geändert." & vbCrLf &
+        If CadZustand = "11110" Then Info.Text += "Daten werden nur in der Zeichung und im Schriftkopf gespeichert oder geändert." & vbCrLf &
                  "Jedoch nicht in der Projektverwaltung." & vbCrLf &
                  "Die Zeichnung der Projektverwaltung und in BricsCAD sind nicht gleich."
 
