@@ -293,8 +293,8 @@ Partial Public Class DwgDatenEditor
     Sub ListenAK()
         If AbfrageDatenSichern() Then
             L1_DatenInListeEinlesen()
-            ' Needs a selected row after reloading. SelectedRows(0) throws on an empty list.
-            LetztegewählteMenüZeile = CShort(L1.SelectedRows(0).Index)
+            ' Takes the selected row after reloading, if there is one.
+            If L1.SelectedRows.Count > 0 Then LetztegewählteMenüZeile = CShort(L1.SelectedRows(0).Index)
             L2_DatenSchreiben()
         End If
     End Sub
@@ -302,6 +302,7 @@ Partial Public Class DwgDatenEditor
     Private Sub L2TsIndex_Click(sender As Object, e As EventArgs) Handles L2TsIndex.Click
         Dim PktIN(0, 2), PktIN1(1, 3) As Double, x As Object
         Dim MI As Double, LetztesElement, BLOCKREFERENZ As Integer
+        Dim BksGesichert, ParGesichert As Boolean
 
         Try
             If CAD.Start(True, True) Then
@@ -313,7 +314,9 @@ Partial Public Class DwgDatenEditor
                 End If
 
                 CAD.BksSichernWsetzen()
+                BksGesichert = True
                 CAD.AltParameterSichern()
+                ParGesichert = True
                 Layer.Setzen(6)
                 ' Recorded before the text and circle are drawn, so together with LetztesElement
                 ' it spans the new entities for Insert2D3D.
@@ -332,7 +335,13 @@ Partial Public Class DwgDatenEditor
 
             End If
         Catch ex As Exception
+            Try
+                If ParGesichert Then CAD.AltParameterSetzen()
+                If BksGesichert Then CAD.BksSetzen()
+            Catch
+            End Try
             Me.Visible = True
+            MsgBox(ex.Message, vbExclamation, Me.Text)
             Exit Sub
         End Try
     End Sub
