@@ -96,7 +96,7 @@ Partial Public Class DwgDatenEditor
                                 "(command""_layer""""_M""ln"""")" +
                        "(command""_-PARAMETERS""""_D""pn)" +
                                 "(command""_-PARAMETERS""""_N""pn SpGe)" +
-                           "(setq as(ssget""X"" '((0 . ""circle"")(cons 8 ln))))" +
+                           "(setq as(ssget""X"" (list '(0 . ""circle"")(cons 8 ln))))" +
                                 "(if(/= as nil)" +
                                     "(if(/=(sslength as)0)" +
                                   "(command""_erase""(ssname as 0)""""))" +
@@ -259,9 +259,9 @@ Partial Public Class DwgDatenEditor
 
         Select Case von
             Case "RO1"
-                ' The inner diameter only shrinks when the outer one becomes too small. Example:
-                ' outer 50 and wall 5 give an inner diameter of 40.
-                If RoD < RoD2 + RoW + RoW Then RoD2 = RoD - RoW - RoW
+                ' The inner diameter only shrinks when the outer one becomes too small; otherwise
+                ' the wall follows. Example: outer 50 and wall 5 give an inner diameter of 40.
+                If RoD < RoD2 + RoW + RoW Then RoD2 = RoD - RoW - RoW Else RoW = (RoD - RoD2) / 2
             Case "RO2"
                 ' Example: outer 50 and inner 40 give a wall of 5.
                 RoW = (RoD - RoD2) / 2

@@ -161,6 +161,11 @@ Public Class DwgDatenEditorTests
         Assert.Equal("2.466 kg", Schriftfeld()("ZK_RG"))
         Assert.Equal("2.466 kg", Eigenschaft("ZK_RG"))
         Assert.Equal("1000", Reg.Lesen(Key, "E_Rd_2"))
+
+        ' Rohr: ein größerer Außendurchmesser ändert bei gleichem Innendurchmesser die Wand.
+        F.TabBe.SelectedIndex = 1 : Warten()
+        F.E_Ro_1.Value = 50 : F.E_Ro_2.Value = 40 : F.E_Ro_1.Value = 60 : Warten()
+        Assert.Equal({60D, 40D, 10D}, {F.E_Ro_1.Value, F.E_Ro_2.Value, F.E_Ro_3.Value})
     End Sub
 
     <Fact>
