@@ -29,9 +29,9 @@ Public Class FA
             Heute = CopyVonNach(Pfad & "ProgramData\", ProDaten)
             Gestern = CopyVonNach(Pfad & "Documente\", DocPf)
 
-            ' The flag is 1 only when both copies returned an error text. One failure alone stores
-            ' 0.
-            If Heute <> "" And Gestern <> "" Then
+            ' The flag is 1 when either copy returned an error text. Only two successful copies
+            ' store 0.
+            If Heute <> "" Or Gestern <> "" Then
                 MsgBox("Fehler beim Kopieren der 'Userdateien'!" & vbCrLf & "###1 " & Heute & vbCrLf & "###2. " & Gestern, , Me.Text)
 
                 Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 1)

@@ -37,4 +37,18 @@ Public Class StartTests
             Forms.Pos.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub FaKopiertDieProgrammdatenUndMeldetEinenFehlerBeimZweitenOrdner()
+        IO.Directory.CreateDirectory(Ordner & "APP\ProgramData\Vorlagen")
+        IO.File.WriteAllText(Ordner & "APP\ProgramData\Vorlagen\a.txt", "a")
+        Reg.Schreiben("Pfad", "APP", Ordner & "APP\")
+        Reg.Schreiben("Pfad", "ProDaten", Ordner & "Daten\")
+        Reg.Schreiben("Pfad", "DocPf", Ordner & "Dokumente\")
+        Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 0)
+        Dim Meldungen = Antworten(DialogResult.OK, Sub() Forms.FA.ShowDialog())
+        Assert.True(IO.File.Exists(Ordner & "Daten\Vorlagen\a.txt"))
+        Assert.Contains("###2. ", Assert.Single(Meldungen))
+        Assert.Equal(1, CInt(Reg.Lesen("Einstellungen", "BeimStartPrüfen1")))
+    End Sub
 End Class
