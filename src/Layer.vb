@@ -173,7 +173,7 @@ Public Class Layer
             AltLayer = RegLesen(Index).Namen
             NeuLayer = BCadObj.ActiveDocument.ActiveLayer.Name
             ' The current layer cannot be frozen, so "0" is made current first.
-            If AltLayer = NeuLayer Then
+            If InStr(NeuLayer, AltLayer) <> 0 Then
                 NullSetzen()
             End If
             Anzahl = BCadObj.ActiveDocument.Layers.Count
@@ -528,7 +528,6 @@ Public Class Layer
             ' and page code must therefore not contain "_".
             Dim NeuLayerName As String = "ObvazaPmTemp_" & LayerNamenNr.ToString.PadLeft(2, "0") & "_" & LayerSeitenNamenVorgabe
             Dim neuerLayer As AcadLayer = BCadObj.ActiveDocument.Layers.Add(NeuLayerName)
-            BCadObj.ActiveDocument.SetVariable("clayer", "LayerNamen")
             neuerLayer.Lock = False
             ' The temp layer is made current while switched off, so whatever is drawn on it stays
             ' hidden until Tempholen moves it.
@@ -663,7 +662,7 @@ Public Class Layer
                         LiNrAlt = RegLesen(CInt(Arr(1)))
                         ' The page number comes back from LayerSeitenNamenVorgabeSuchen as a
                         ' Short, so it carries no leading zero.
-                        LinrNeu = Arr(1).ToString & LiNrAlt.Namen & LayerSeitenNamenVorgabeSuchen(Arr(2).ToString)
+                        LinrNeu = Arr(1).ToString & LiNrAlt.Namen & LayerSeitenNamenVorgabeSuchen(Arr(2).ToString).ToString.PadLeft(2, "0")
                         Auswahlsatz.item(i).Layer = LinrNeu
                 End Select
             Catch ex As Exception
