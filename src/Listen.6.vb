@@ -93,6 +93,7 @@ Partial Module Listen
                 ' In VB, = Nothing is also true for an empty string, so a blank cell takes this
                 ' branch.
                 If .Cells("ProNorm0").Value = Nothing Then
+                    i = 1
                     .Cells("ProNorm0").Value = Sp.Ref(1)
                     .Cells("ProNorm0").Tag = 1
                 Else
@@ -116,7 +117,7 @@ Partial Module Listen
                             s = Sp.Ref(5)
                         Case Else
                             MsgBox("Wert gibt es nicht, auf Vorgabe gesetzt")
-                            i = "0"
+                            i = 1
                             s = Sp.Ref(1)
                     End Select
                     .Cells("ProNorm0").Value = s
@@ -226,7 +227,7 @@ Partial Module Listen
                 File.WriteAllText(sPfadUndName, "")
             End If
         Catch ex As Exception
-
+            MsgBox("Fehler in der Datei KundenNummern.txt")
         End Try
     End Sub
     ''' <summary>
