@@ -190,9 +190,9 @@ Partial Public Class Pos
                                 ' 21 times with 0.1 s pauses, about 2 seconds in all.
                                 Do
 
-                                    LeaderObj = CType(CAD.Bereich().item(CAD.LetztesElement - 1), BricscadDb.AcadMLeader)
+                                    LeaderObj = TryCast(CAD.Bereich().item(CAD.LetztesElement - 1), BricscadDb.AcadMLeader)
 
-                                    If LeaderObj.EntityName = "AcDbMLeader" Then
+                                    If LeaderObj IsNot Nothing AndAlso LeaderObj.EntityName = "AcDbMLeader" Then
 
                                         Exit Do
                                     End If
@@ -205,7 +205,7 @@ Partial Public Class Pos
 
                                 ' Either an MLeader was found or a balloon number was read; both
                                 ' are enough to fill the balloon.
-                                If LeaderObj.EntityName = "AcDbMLeader" Or .Positionsnummer <> "" Then
+                                If (LeaderObj IsNot Nothing AndAlso LeaderObj.EntityName = "AcDbMLeader") Or .Positionsnummer <> "" Then
 
                                     .Symbol = CInt(Reg.Lesen("PosEi", "Symbol"))
                                     .Texthöhe = Fu.StringInDouble(CStr(Reg.Lesen("PosEi", "Texthöhe")))
@@ -231,6 +231,12 @@ Partial Public Class Pos
 
                                     TextMenge = TextObvaza.Split(CChar("|"))
 
+                                    .Bezeichnung1 = "" : .ZeichnungNr = "" : .Bezeichnung2 = ""
+                                    .Stückzahl = Nothing : .Volumen = Nothing : .VolumenEinheit = ""
+                                    .Dichte = Nothing : .DichteEinheit = "" : .Gewicht = Nothing : .GewichtsEinheit = ""
+                                    .Material = "" : .Objekthöhe = Nothing : .Bemerkung = ""
+                                    .Breite = Nothing : .Höhe = Nothing : .Länge = Nothing
+
                                     ' Starts at Spl + Spl, so the first two rows of cells are
                                     ' never matched; each step moves one table row, and column 0
                                     ' of a row is compared with the balloon number.
@@ -251,14 +257,14 @@ Partial Public Class Pos
                                             ' balloon.
                                             Try : .Stückzahl = CInt(TextMenge(Sp1 + 2)) : Catch ex As Exception : .Stückzahl = Nothing : End Try
                                             Try : .Volumen = Fu.StringInDouble(TextMenge(Sp1 + 3)) : Catch ex As Exception : .Volumen = Nothing : End Try
-                                            ' Indexes 12, 13 and 14 are fixed and do not depend on
-                                            ' Spl. The unit is the text after the first comma of
+                                            ' The unit cells are columns 3, 4 and 5 of the header
+                                            ' row. The unit is the text after the first comma of
                                             ' that cell; with no comma the unit stays empty.
-                                            Try : Menge = TextMenge(12).ToString.Split(CChar(",")) : .VolumenEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .VolumenEinheit = "" : End Try
+                                            Try : Menge = TextMenge(Spl + 3).ToString.Split(CChar(",")) : .VolumenEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .VolumenEinheit = "" : End Try
                                             Try : .Dichte = Fu.StringInDouble(TextMenge(Sp1 + 4)) : Catch ex As Exception : .Dichte = Nothing : End Try
-                                            Try : Menge = TextMenge(13).ToString.Split(CChar(",")) : .DichteEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .DichteEinheit = "" : End Try
+                                            Try : Menge = TextMenge(Spl + 4).ToString.Split(CChar(",")) : .DichteEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .DichteEinheit = "" : End Try
                                             Try : .Gewicht = Fu.StringInDouble(TextMenge(Sp1 + 5)) : Catch ex As Exception : .Gewicht = Nothing : End Try
-                                            Try : Menge = TextMenge(14).ToString.Split(CChar(",")) : .GewichtsEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .GewichtsEinheit = "" : End Try
+                                            Try : Menge = TextMenge(Spl + 5).ToString.Split(CChar(",")) : .GewichtsEinheit = Menge(1).ToString.Trim : Catch ex As Exception : .GewichtsEinheit = "" : End Try
                                             Try : .Material = TextMenge(Sp1 + 6) : Catch ex As Exception : .Material = "" : End Try
                                             Try : .Objekthöhe = CDbl(TextMenge(Sp1 + 7)) : Catch ex As Exception : .Objekthöhe = Nothing : End Try
                                             Try : .Bemerkung = TextMenge(Sp1 + 8) : Catch ex As Exception : .Bemerkung = "" : End Try
@@ -335,16 +341,18 @@ Partial Public Class Pos
                                 ' The balloon just placed stays highlighted until the next pass or
                                 ' until the method runs again.
                                 LeaderObjAK = LeaderObj
-                                LeaderObjAK.Highlight(True)
+                                If LeaderObjAK IsNot Nothing Then LeaderObjAK.Highlight(True)
 
                             Else
 
+                                CAD.BksSetzen()
                                 Wiederholung1 = False
 
                             End If
 
                         Else
 
+                            CAD.BksSetzen()
                             Wiederholung1 = False
 
                         End If
