@@ -134,6 +134,7 @@ Partial Public Class Pos
                         ' Ende - PosNrWerte zum importieren
 
                         'Was angewählt werden kann abfragen
+                        myObject = Nothing
                         ObjAK = CAD.AuswahlsatzPunkt(myPos)
 #Region "PosNrTeile"
                         '--------------------------------------------------------------------------------------------------------------
@@ -186,8 +187,10 @@ Partial Public Class Pos
                                     For i = 1 To myArray.Length - 1
                                         Select Case i
                                             Case 1
-                                                E_2.Text = myArray(2)
-                                                .Bezeichnung1 = myArray(2)
+                                                If myArray.Length > 2 Then
+                                                    E_2.Text = myArray(2)
+                                                    .Bezeichnung1 = myArray(2)
+                                                End If
                                             Case 2
                                                 E_3.Text = myArray(1)
                                                 .ZeichnungNr = myArray(1)
@@ -346,6 +349,8 @@ Partial Public Class Pos
             ' is re-enabled, so the drawing is not left in picking mode.
             CAD.Prompt("", 2)
             CAD.AltParameterSetzen()
+            CAD.BksSetzen()
+            MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, Text)
             CAD.StatusAnzeige("", False)
             CAD.ZurückEnde()
             Fu.FensterEinAus(Me, True, True)
