@@ -322,18 +322,17 @@ Partial Public Class Pos
             .Bezeichnung1 = E_3.Text
             .Bezeichnung2 = E_4.Text
             ' E_5 is read through Value while E_6 to E_8, E_10, E_12 and E_14 are read through
-            ' Text. CDbl parses Text with the current culture and throws on empty or non-numeric
-            ' text.
+            ' Text, through Fu.StringInDouble, so empty Text is read as 0.
             .Stückzahl = CInt(E_5.Value)
-            .Länge = CDbl(E_6.Text)
-            .Breite = CDbl(E_7.Text)
-            .Höhe = CDbl(E_8.Text)
+            .Länge = Fu.StringInDouble(E_6.Text)
+            .Breite = Fu.StringInDouble(E_7.Text)
+            .Höhe = Fu.StringInDouble(E_8.Text)
             .LängenEinheit = E_9.Text
-            .Gewicht = CDbl(E_10.Text)
+            .Gewicht = Fu.StringInDouble(E_10.Text)
             .GewichtsEinheit = E_11.Text
-            .PreisStück = CDbl(E_12.Text)
+            .PreisStück = Fu.StringInDouble(E_12.Text)
             .PreisStückEinheit = E_13.Text
-            .PreisLGF = CDbl(E_14.Text)
+            .PreisLGF = Fu.StringInDouble(E_14.Text)
             .PreisLGFEinheit = E_15.Text
             .Bemerkung = E_16.Text
             .Volumen = CDbl(E_17.Value)
