@@ -49,6 +49,8 @@ Partial Public Class Pos
             Case 30
                 Farbe = Brushes.Blue
                 P = 50
+            Case Else
+                Farbe = Brushes.Red
         End Select
         ' When colour matching is off, every text height draws in red.
         If CBool(Reg.Lesen("PosEI", "FarbeAnpassen")) = False Then
@@ -317,6 +319,8 @@ Partial Public Class Pos
                 G.DrawEllipse(Stift, Punkte(1).X - 10, Punkte(1).Y - 10, 20, 20)
                 G.DrawEllipse(Stift, Punkte(1).X - 5, Punkte(1).Y - 5, 10, 10)
         End Select
+        Stift.Dispose()
+        Schrift.Dispose()
         G = Nothing
     End Sub
     ''' <summary>
