@@ -28,6 +28,7 @@ Partial Public Class ProjektVerwaltung
             ' The lock file is in place for the whole write and is only removed at the end, so
             ' readers can see that the database is incomplete.
             DBF_Datei(True)
+            Try
 
             DBListe = My.Computer.FileSystem.GetFiles(VerzeichnisString, FileIO.SearchOption.SearchTopLevelOnly, "*.dwg")
 
@@ -35,6 +36,7 @@ Partial Public Class ProjektVerwaltung
             If DBListe.Count > 0 Then
 
                 SW = My.Computer.FileSystem.OpenTextFileWriter(VerzeichnisString & Definitionen.DatenBankNamen, True)
+                Try
                 ' The header line holds the two header fields and the number of drawings.
                 SW.WriteLine(DateienKopf(0) & TZ & DateienKopf(1) & TZ & DBListe.Count.ToString)
 
@@ -213,6 +215,11 @@ Partial Public Class ProjektVerwaltung
 
                 Next AL0
                 SW.Close()
+                Catch
+                    SW.Close()
+                    System.IO.File.Delete(VerzeichnisString & Definitionen.DatenBankNamen)
+                    Throw
+                End Try
             Else
                 SW = My.Computer.FileSystem.OpenTextFileWriter(VerzeichnisString & Definitionen.DatenBankNamen, True)
                 ' With no drawings, the header records a count of 0 and no data lines follow.
@@ -220,7 +227,9 @@ Partial Public Class ProjektVerwaltung
                 SW.Close()
 
             End If
-            DBF_Datei(False)
+            Finally
+                DBF_Datei(False)
+            End Try
         End If
 
     End Sub
