@@ -96,7 +96,9 @@ Public Class ProjektverwaltungNeuErstellenDWT
 
         Catch ex As Exception
             ' Both paths reset DBF_Datei, pairing the True call above.
+            ProjektVerwaltung.aktuall = True
             ProjektVerwaltung.DBF_Datei(False)
+            MsgBox(ex.Message)
         End Try
         Close()
     End Sub
@@ -159,7 +161,7 @@ Public Class ProjektverwaltungNeuErstellenDWT
     End Sub
 
     Private Sub FL_SelectionChanged(sender As Object, e As EventArgs) Handles FL.SelectionChanged
-        If aktuall = False Then Exit Sub
+        If aktuall = False OrElse FL.SelectedCells.Count = 0 Then Exit Sub
         Reg.Schreiben(Key, "ListenPos", FL.SelectedCells(0).RowIndex)
     End Sub
 End Class
