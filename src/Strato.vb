@@ -39,9 +39,9 @@ Public Class Strato
                 Call Verbinden("")
             End If
             sftp.DownloadFile(Von, ms)
-            Dim Datei As New FileStream(Nach, FileMode.Create, FileAccess.Write)
-            ms.WriteTo(Datei)
-            Datei.Close()
+            Using Datei As New FileStream(Nach, FileMode.Create, FileAccess.Write)
+                ms.WriteTo(Datei)
+            End Using
             ms.Close()
             Return True
         Catch ex As Exception
@@ -92,9 +92,9 @@ Public Class Strato
             File.WriteAllText(lokal, Endung)
 
             If sftp.IsConnected = False Then Call Verbinden("")
-            Dim up As New FileStream(lokal, FileMode.Open, FileAccess.Read)
-            sftp.UploadFile(up, Serverfile)
-            up.Close()
+            Using up As New FileStream(lokal, FileMode.Open, FileAccess.Read)
+                sftp.UploadFile(up, Serverfile)
+            End Using
 
             Return True
         Catch ex As Exception
