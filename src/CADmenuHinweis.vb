@@ -8,7 +8,7 @@ Public Class CADmenuHinweis
     Private aktuell As Boolean
     Public Const Key As String = "CAD"
 
-    Private Sub PosHinweis_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub CADmenuHinweis_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = Sp.CAD(19) & " - " & Sp.Fe(2)
 
         Ja.Text = Sp.Alle(36)
@@ -53,7 +53,7 @@ Public Class CADmenuHinweis
         Close()
     End Sub
 
-    Private Sub HFnmA_CheckedChanged(sender As Object, e As EventArgs) Handles MenuHinweis.CheckedChanged
+    Private Sub MenuHinweis_CheckedChanged(sender As Object, e As EventArgs) Handles MenuHinweis.CheckedChanged
         '-----------------------------------------------------------------------
         If aktuell = True Then
             Reg.Schreiben(Key, "MenuHinweis", MenuHinweis.Checked)

@@ -14,7 +14,7 @@ Public Class Tasten
         End Function
     End Class
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Tasten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Registers Esc (0x1B) with no modifiers as hotkey id 9 on this window. The id must match
         ' the one unregistered on closing.
         DllReg.RegisterHotKey(Handle, 9, 0, &H1B)
@@ -31,7 +31,7 @@ Public Class Tasten
         MyBase.WndProc(m)
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Tasten_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         DllUnReg.UnregisterHotKey(Handle, 9)
     End Sub
 End Class
