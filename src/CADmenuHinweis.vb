@@ -31,8 +31,7 @@ Public Class CADmenuHinweis
     End Sub
 
     Private Sub mehrInfo_Click(sender As Object, e As EventArgs) Handles mehrInfo.Click
-        Dim html As String = "cad-menu.htm"
-        HilfeDateiStart(html)
+        HilfeDateiStart("cad-menu.htm")
     End Sub
 
     Private Sub Ja_Click(sender As Object, e As EventArgs) Handles Ja.Click

@@ -211,7 +211,7 @@ Partial Class Einstellungen
             Dim DownLoadUri As Uri = Nothing
             ' Only absolute http or https addresses are handed to the shell. Anything else returns
             ' silently without opening anything.
-            If Not Uri.TryCreate(CStr(DownLoadName64), UriKind.Absolute, DownLoadUri) OrElse
+            If Not Uri.TryCreate(DownLoadName64, UriKind.Absolute, DownLoadUri) OrElse
                (DownLoadUri.Scheme <> Uri.UriSchemeHttp AndAlso DownLoadUri.Scheme <> Uri.UriSchemeHttps) Then
                 Exit Sub
             End If
@@ -254,7 +254,7 @@ Partial Class Einstellungen
                 ' off.
                 UpdateDaten = ans.Split(vbNewLine)
                 For i = 0 To UpdateDaten.Length - 1
-                    UpdateDaten(i) = UpdateDaten(i).ToString.Trim(vbLf)
+                    UpdateDaten(i) = UpdateDaten(i).Trim(vbLf)
                 Next
                 ' A first line that is empty means there is no version to compare.
                 If UpdateDaten(0) = "" Then
@@ -345,11 +345,9 @@ Partial Class Einstellungen
         If aktuall Then Reg.Schreiben("Shape", "BKG", sender.tag)
     End Sub
     Private Sub ShapeStart_Click(sender As Object, e As EventArgs) Handles ShapeStart.Click
-        Dim BKG As Object = Reg.Lesen("Shape", "BKG")
-
         ' Any other stored value writes no background colour and leaves the viewer setting
         ' unchanged.
-        Select Case BKG
+        Select Case Reg.Lesen("Shape", "BKG")
             Case 1
                 Reg.SchreibenShape("Config", "BKGCOLOR", "RGB:24,25,28")
             Case 2

@@ -4,11 +4,9 @@ Public Class HinweisBox
         Me.Width = Me.MSG1.Width
         ' Shows the form right away, so the message is already on screen before Anhalten runs.
         Me.Visible = True
-        Dim warten As Double = 0.1
-        Call Anhalten(warten)
+        Call Anhalten(0.1)
     End Sub
     Private Sub HinweisBox_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        Dim warten As Double = 0.1
-        Call Anhalten(warten)
+        Call Anhalten(0.1)
     End Sub
 End Class
