@@ -83,7 +83,7 @@ Public Class Bohrbild3D
 
         ' aktuall is set only after the window is placed, so Move events raised by the placement
         ' are ignored.
-        Fu.FensterAnpassen(Me, Key, 1, StartCode, "") : aktuall = True
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "") : aktuall = True
     End Sub
     Private Sub Bohrbild3D_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' FileSystemWatcher.Path throws for a folder that does not exist, so it is set only after
@@ -439,12 +439,12 @@ Public Class Bohrbild3D
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall = True Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Fu.FensterAnpassen(Me, Key, 1, StartCode, "E")
+            Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
         End If
     End Sub
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Fu.FensterAnpassen(Me, Key, 1, StartCode, "F")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
     End Sub
     Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsOK.Click
         Erstellen()

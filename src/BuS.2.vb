@@ -112,7 +112,7 @@ Partial Class BuS
         ' The splitter's left panel takes the same colour as the display for filled boxes.
         DIA_AnzeigeFarbeBelegt.BackColor = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFB"))) : SC1.Panel1.BackColor = DIA_AnzeigeFarbeBelegt.BackColor : DIA_AnzeigeFarbeFrei.BackColor = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFF")))
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw")) : mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix")) : mnuTS.Cursor = Cursors.Hand : mText.Cursor = Cursors.Hand
-        FensterAnpassen(Me, Key, 4, StartCode, "")
+        FensterAnpassen(Me, Key, FensterArt, StartCode, "")
     End Sub
     Private Sub BuS_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         DiaMarkieren(PB1) : InfoEditTeileText.Focus()

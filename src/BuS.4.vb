@@ -152,13 +152,13 @@ Partial Friend Class BuS
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Fu.FensterAnpassen(Me, Key, 4, StartCode, "E")
+            Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
         End If
     End Sub
 
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Fu.FensterAnpassen(Me, Key, 4, StartCode, "F")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
     End Sub
 
     Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsOK.Click

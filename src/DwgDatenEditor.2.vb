@@ -106,7 +106,7 @@ Partial Public Class DwgDatenEditor
         L2TsPfad.Checked = Reg.Lesen(Key, "DwgPfadAnzeigen")
         mnuL2.Cursor = Cursors.Hand
         mnuTS.Cursor = Cursors.Hand
-        FensterAnpassen(Me, Key, 4, StartCode, "")
+        FensterAnpassen(Me, Key, FensterArt, StartCode, "")
     End Sub
     Private Sub DwgDatenEditor_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Zeilen sind zufallsweise markiert, 

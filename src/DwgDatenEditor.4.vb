@@ -265,13 +265,13 @@ Partial Public Class DwgDatenEditor
     Private Sub mnuTsErw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Fu.FensterAnpassen(Me, Key, 4, StartCode, "E")
+            Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
         End If
     End Sub
 
     Private Sub mnuTsFix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Fu.FensterAnpassen(Me, Key, 4, StartCode, "F")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
     End Sub
 
     Private Sub mnuTsSichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsSichern.Click

@@ -165,7 +165,7 @@ Partial Class Einstellungen
 
 
         'Fensterposition und Fenstergröße einlesen und einstellen
-        FensterAnpassen(Me, Key, 1, StartCode, "")
+        FensterAnpassen(Me, Key, FensterArt, StartCode, "")
 
     End Sub
 

@@ -107,67 +107,67 @@ Partial Class Einstellungen
         If aktuall And FensterP_0.Checked Then
             Reg.Schreiben(Key, "FensterPos", 0)
             ' The window is only moved to the new position while mnuTsFix is unchecked.
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_1_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_1.CheckedChanged
         If aktuall And FensterP_1.Checked Then
             Reg.Schreiben(Key, "FensterPos", 1)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_2_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_2.CheckedChanged
         If aktuall And FensterP_2.Checked Then
             Reg.Schreiben(Key, "FensterPos", 2)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_3_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_3.CheckedChanged
         If aktuall And FensterP_3.Checked Then
             Reg.Schreiben(Key, "FensterPos", 3)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_4_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_4.CheckedChanged
         If aktuall And FensterP_4.Checked Then
             Reg.Schreiben(Key, "FensterPos", 4)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_5_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_5.CheckedChanged
         If aktuall And FensterP_5.Checked Then
             Reg.Schreiben(Key, "FensterPos", 5)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_6_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_6.CheckedChanged
         If aktuall And FensterP_6.Checked Then
             Reg.Schreiben(Key, "FensterPos", 6)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_7_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_7.CheckedChanged
         If aktuall And FensterP_7.Checked Then
             Reg.Schreiben(Key, "FensterPos", 7)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_8_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_8.CheckedChanged
         If aktuall And FensterP_8.Checked Then
             Reg.Schreiben(Key, "FensterPos", 8)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_9_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_9.CheckedChanged
         If aktuall And FensterP_9.Checked And FensterP_9.Checked = True Then
             Reg.Schreiben(Key, "FensterPos", 9)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterP_10_CheckedChanged(sender As Object, e As EventArgs) Handles FensterP_10.CheckedChanged
         If aktuall And FensterP_10.Checked Then
             Reg.Schreiben(Key, "FensterPos", 10)
-            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+            If mnuTsFix.Checked = False Then Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
         End If
     End Sub
     Private Sub FensterIO_CheckedChanged(sender As Object, e As EventArgs) Handles FensterIO.CheckedChanged
@@ -360,7 +360,7 @@ Partial Class Einstellungen
     End Sub
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Fu.FensterAnpassen(Me, Key, 1, StartCode, "")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
     End Sub
     Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
         ' aktuall is cleared during minimizing so that handlers fired by the state change write

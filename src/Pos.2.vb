@@ -173,7 +173,7 @@ Partial Public Class Pos
 		mnuTsErw.Checked = CBool(Lesen(Key, "TsErw"))
 		mnuTsFix.Checked = CBool(Lesen(Key, "TsFix"))
 
-		FensterAnpassen(Me, Key, 1, StartCode, "")
+		FensterAnpassen(Me, Key, FensterArt, StartCode, "")
 
 
 	End Sub
@@ -324,7 +324,7 @@ Partial Public Class Pos
 		' TsErw is restored from mnuTsErwVor before FensterAnpassen, so the window goes back to
 		' its size from before the comparison panel.
 		Schreiben(Key, "TsErw", mnuTsErwVor)
-		FensterAnpassen(Me, Key, 1, StartCode, "")
+		FensterAnpassen(Me, Key, FensterArt, StartCode, "")
 		PanelCopy.Visible = False
 		Wahl.Enabled = True
 		mnuTS.Enabled = True
@@ -335,7 +335,7 @@ Partial Public Class Pos
 
 		Schreiben(Key, "TsErw", mnuTsErwVor)
 
-		FensterAnpassen(Me, Key, 1, StartCode, "")
+		FensterAnpassen(Me, Key, FensterArt, StartCode, "")
 		PanelCopy.Visible = False
 		Wahl.Enabled = True
 		mnuTS.Enabled = True
@@ -517,14 +517,14 @@ Partial Public Class Pos
 	Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
 		If aktuall = True Then
 			Schreiben(Key, "TsErw", mnuTsErw.Checked)
-			FensterAnpassen(Me, Key, 1, StartCode, "E")
+			FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
 			Aktuallisieren(False, False, False, True, False, False)
 		End If
 	End Sub
 	Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
 
 		Schreiben(Key, "TsFix", mnuTsFix.Checked)
-		FensterAnpassen(Me, Key, 1, StartCode, "F")
+		FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
 		Aktuallisieren(False, False, False, True, False, False)
 	End Sub
 

@@ -33,7 +33,7 @@ Partial Public Class Pos
                 Wahl.Enabled = False
                 mnuTS.Enabled = False
                 PanelCopy.Visible = True
-                FensterAnpassen(Me, Key, 1, StartCode, "E")
+                FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
                 ' Positiondaten anzeigen
                 If P1.Visible And .Positionsnummer <> "" Then PanelC1.Visible = True : C_1.Text = .Positionsnummer Else PanelC1.Visible = False
                 If P2.Visible And .ZeichnungNr <> "" Then PanelC2.Visible = True : C_2.Text = .ZeichnungNr Else PanelC2.Visible = False

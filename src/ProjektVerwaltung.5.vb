@@ -110,7 +110,7 @@ Partial Public Class ProjektVerwaltung
 
         ' aktuall stays False until Shown has filled the tree, so the selection made there is not
         ' taken for a user's choice.
-        Fu.FensterAnpassen(Me, Key, 4, StartCode, "")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "")
     End Sub
     Private Sub ProjektVerwaltung_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Showing the window in Load (FensterAnpassen) and Show afterwards may both raise Shown.
@@ -165,12 +165,12 @@ Partial Public Class ProjektVerwaltung
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            Fu.FensterAnpassen(Me, Key, 4, StartCode, "E")
+            Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
         End If
     End Sub
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        Fu.FensterAnpassen(Me, Key, 4, StartCode, "F")
+        Fu.FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
     End Sub
     Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
         aktuall = False : Me.WindowState = FormWindowState.Minimized : aktuall = True

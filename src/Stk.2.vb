@@ -80,7 +80,7 @@ Partial Public Class Stk
         mnuTsErw.Checked = CBool(Reg.Lesen(Key, "TsErw"))
         mnuTsFix.Checked = CBool(Reg.Lesen(Key, "TsFix"))
 
-        FensterAnpassen(Me, Key, 4, StartCode, "")
+        FensterAnpassen(Me, Key, FensterArt, StartCode, "")
     End Sub
 
     Private Sub Stk_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -119,12 +119,12 @@ Partial Public Class Stk
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If aktuall Then
             Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
-            FensterAnpassen(Me, Key, 4, StartCode, "E")
+            FensterAnpassen(Me, Key, FensterArt, StartCode, "E")
         End If
     End Sub
     Private Sub mnuTsFix_Click(sender As Object, e As EventArgs) Handles mnuTsFix.Click
         Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
-        FensterAnpassen(Me, Key, 4, StartCode, "F")
+        FensterAnpassen(Me, Key, FensterArt, StartCode, "F")
     End Sub
     Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
         aktuall = False : WindowState = FormWindowState.Minimized
