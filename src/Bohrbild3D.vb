@@ -138,11 +138,11 @@ Public Class Bohrbild3D
         Erstellen()
     End Sub
     Private Sub WahlAktive(ByVal W As Short)
-        Dim HinweisSpeicher As Boolean
+        Dim aktuallSpeicher As Boolean
         Dim KnopfAktive(1) As Boolean
         ' aktuall is cleared so that handlers guarded by it write no settings while the panels
         ' switch. The caller's value is restored afterwards.
-        HinweisSpeicher = aktuall
+        aktuallSpeicher = aktuall
         aktuall = False
         Select Case W
             Case 1
@@ -161,7 +161,7 @@ Public Class Bohrbild3D
                 XdatenInfo.Visible = False
                 PanelFilter.Visible = False
         End Select
-        aktuall = HinweisSpeicher
+        aktuall = aktuallSpeicher
         W1.Checked = KnopfAktive(0)
         W2.Checked = KnopfAktive(1)
         ' Erstellen reads the mode from this value, not from the buttons, so it must be written on
@@ -182,11 +182,11 @@ Public Class Bohrbild3D
     End Sub
     Private Sub mnuEimCadÖffnen_Click(sender As Object, e As EventArgs) Handles mnuEimCadÖffnen.Click
         Dim P As Short = ListeErstellen.SelectedIndex
-        Dim STemp, Dateiname, ListeEintrag As String
+        Dim STemp, VerzeichnisNamen, ListeEintrag As String
         'DWG öffnen
-        Dateiname = Reg.Lesen("Pfad", "DWG3D")
+        VerzeichnisNamen = Reg.Lesen("Pfad", "DWG3D")
         ListeEintrag = ListeErstellen.SelectedItem
-        STemp = Dateiname & ListeEintrag & ".DWG"
+        STemp = VerzeichnisNamen & ListeEintrag & ".DWG"
 
         If CAD.Start(False, False) Then : CAD.DocOpen(STemp) : End If
     End Sub
@@ -195,11 +195,11 @@ Public Class Bohrbild3D
     End Sub
     Private Sub mnuElöschen_Click(sender As Object, e As EventArgs) Handles mnuElöschen.Click
         'Pfadnamen lesen
-        Dim I As String = Reg.Lesen("Pfad", "DWG3D")
+        Dim VerzeichnisNamen As String = Reg.Lesen("Pfad", "DWG3D")
 
         'Listefeld Namen
-        Dim J As String = ListeErstellen.SelectedItem
-        Dim DateiName As String = I & J
+        Dim ListeEintrag As String = ListeErstellen.SelectedItem
+        Dim DateiName As String = VerzeichnisNamen & ListeEintrag
 
         If MsgBox("Möchten Sie die gewählte Zeichnung löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground, Me.Text) = MsgBoxResult.Yes Then
             'löschen
@@ -515,7 +515,7 @@ Public Class Bohrbild3D
         ' Forward slashes, because the path is embedded in a Lisp string literal.
         Dim SBibnameTemp As String = SBibname.Replace("\", "/")
         Dim SDateiname As String = ListeErstellen.SelectedItem.ToString
-        Dim STempXdata, SDefSpunLchBt, SLisp As String
+        Dim STempXdata, Abrufcode, SLisp As String
         Try
             STempXdata = System.IO.File.ReadAllText(SBibname & SDateiname & ".TXT")
         Catch ex As Exception
@@ -524,11 +524,11 @@ Public Class Bohrbild3D
         ' The header record for this insert goes in front of the stored records, joined with the ♪
         ' that XdatenInfoAk splits on. A missing .TXT leaves the header followed by a bare ♪.
         STempXdata = Fu3D.StrXdata("BB", "Lochbild", SDateiname, "", "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1, "", -1) & "♪" & STempXdata
-        SDefSpunLchBt = Fu.KomponentenAnzeige("Lochbild", SDateiname)
+        Abrufcode = Fu.KomponentenAnzeige("Lochbild", SDateiname)
         SLisp = "(defun C:PM_3D_BohrbildEinfuegen()" & _
                 "(vla-sendcommand(vla-get-activedocument(vlax-get-acad-object))" & _
                 "(strcat""_BMINSERT""""\n""(chr 34)""" & SBibnameTemp & SDateiname & _
-                """(chr 34)(chr 13) ""_N""""\n"" """ & SDefSpunLchBt & _
+                """(chr 34)(chr 13) ""_N""""\n"" """ & Abrufcode & _
                 """(chr 13)   ))(princ))"
         CAD.LispCodeStart(SLisp, "PM_3D_BohrbildEinfuegen", 2, True)
         ' The inserted block is taken to be the newest entity, so nothing else may be created

@@ -17,7 +17,7 @@ Partial Friend Class BuS
         PB51.DragDrop, PB52.DragDrop, PB53.DragDrop, PB54.DragDrop, PB55.DragDrop, PB56.DragDrop, PB57.DragDrop, PB58.DragDrop, PB59.DragDrop, PB60.DragDrop,
         PB61.DragDrop, PB62.DragDrop, PB63.DragDrop, PB64.DragDrop
 
-        Dim DiaZielname, DiaQuellname As String
+        Dim DiaQuellname, DiaZielname As String
         Dim Count As Int16
         Dim art As String() = {".DWG", ".INFO", ".WMF"}
 
@@ -36,23 +36,23 @@ Partial Friend Class BuS
             ' with a given extension, the rename is skipped, but the target's file with that
             ' extension is still deleted.
             For Count = 0 To art.Length - 1
-                DiaZielname = DiaMoveObj.Tag.ToString & art(Count)
-                DiaQuellname = sender.Tag.ToString & art(Count)
+                DiaQuellname = DiaMoveObj.Tag.ToString & art(Count)
+                DiaZielname = sender.Tag.ToString & art(Count)
 
                 ' The target's file is deleted first because RenameFile throws when a file with
                 ' the new name already exists.
-                If File.Exists(DiaQuellname) Then
-                    File.Delete(DiaQuellname)
+                If File.Exists(DiaZielname) Then
+                    File.Delete(DiaZielname)
                 End If
 
                 ' Substring is zero-based while InStrRev returns the one-based position of the
                 ' last backslash, so only the file name after it is kept. For Tag "C:\B\P_1",
                 ' InStrRev gives 5 and the result is "P_1". RenameFile takes a bare name, not a
                 ' path, and renames within the source file's folder.
-                DiaQuellname = sender.Tag.ToString.Substring(InStrRev(sender.Tag.ToString, "\")) & art(Count)
+                DiaZielname = sender.Tag.ToString.Substring(InStrRev(sender.Tag.ToString, "\")) & art(Count)
 
-                If File.Exists(DiaZielname) Then
-                    My.Computer.FileSystem.RenameFile(DiaZielname, DiaQuellname)
+                If File.Exists(DiaQuellname) Then
+                    My.Computer.FileSystem.RenameFile(DiaQuellname, DiaZielname)
                 End If
             Next
 
@@ -375,17 +375,17 @@ Partial Friend Class BuS
     Private Sub SNL_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SNL.SelectionChanged
         Dim SeitenName As String
         Dim SeitenNr As Int16
-        Dim TextwerteNr As String
+        Dim SeitenNameGespeichert As String
 
         Try
             If aktuall Then
                 TextSichern()
                 SeitenNr = SNL.SelectedCells(0).RowIndex
                 SeitenName = SNL.Rows(SeitenNr).Cells("SNL_SP1").Value.ToString
-                TextwerteNr = CType(SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value, String)
+                SeitenNameGespeichert = CType(SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value, String)
                 ' The lists are reloaded only when a page other than the stored one is selected,
                 ' so reselecting the same page does nothing.
-                If SeitenName <> TextwerteNr Then
+                If SeitenName <> SeitenNameGespeichert Then
                     SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SeitenName
                     SNL_EingabeLesen()
                     DIA_ListeAk()

@@ -221,7 +221,7 @@ Partial Friend Class BuS
         Dim WmfVorhanden As Boolean
         Dim DwgVorhanden As Boolean
         Dim InfoVorhanden As Boolean
-        Dim FileExtensionDialogList() As String = {".WMF", ".DWG", ".INFO"}
+        Dim Endungen() As String = {".WMF", ".DWG", ".INFO"}
         Dim Nummer As Short
         Dim Zeile As Short
         Dim Spalte As Short
@@ -273,9 +273,9 @@ Partial Friend Class BuS
                     Part = VF & Nummer.ToString.PadLeft(5, "0"c)
                     Obj = SLD.GetControlFromPosition(Spalte, Zeile)
                     Obj.Tag = Part
-                    WmfVorhanden = IO.File.Exists(Part & FileExtensionDialogList(0))
-                    DwgVorhanden = IO.File.Exists(Part & FileExtensionDialogList(1))
-                    InfoVorhanden = IO.File.Exists(Part & FileExtensionDialogList(2))
+                    WmfVorhanden = IO.File.Exists(Part & Endungen(0))
+                    DwgVorhanden = IO.File.Exists(Part & Endungen(1))
+                    InfoVorhanden = IO.File.Exists(Part & Endungen(2))
                     ' No file at all makes the slot free. WMF and DWG together show the thumbnail.
                     ' Any other mix shows an error image; a slot with only an INFO file shows
                     ' ErrorWMF.
@@ -284,7 +284,7 @@ Partial Friend Class BuS
                         Obj.Image = Nothing
                         Obj.Refresh()
                     ElseIf WmfVorhanden = True And DwgVorhanden = True Then
-                        DiaVonFileEinladen(Part & FileExtensionDialogList(0), Obj, HintergrundB)
+                        DiaVonFileEinladen(Part & Endungen(0), Obj, HintergrundB)
                     Else
                         If WmfVorhanden = False Then
                             ' Read through memory like the zoom picture, so that a path with "\" also loads under Mono.
@@ -331,7 +331,7 @@ Partial Friend Class BuS
                 Fu.FensterEinAus(Me, False, True)
                 CAD.StatusAnzeige("Füge Block ein", False)
                 CAD.BksSichernWsetzen()
-                Dim Blockname As Object
+                Dim BlockReferenz As Object
                 Dim Block As Object
                 ' ATTREQ is saved and set to 0 so the insert does not prompt for attribute values.
                 ' The saved value is restored after the inner Try.
@@ -355,18 +355,18 @@ Partial Friend Class BuS
                 Try
                     ' The entity at LetztesElement - 1 is taken as the block just inserted by
                     ' InsertMoveRotate.
-                    Blockname = CAD.Bereich.Item(CAD.LetztesElement - 1)
+                    BlockReferenz = CAD.Bereich.Item(CAD.LetztesElement - 1)
                     Select Case Programm.LizenzArtNr
                         ' Only licence levels below 2 that passed the check above reach this.
                         Case Is < 2
-                            Blockname.Hyperlinks.Add("Muster CAD")
-                            Blockname.Hyperlinks.Item(0).URL = UrlHomepage
-                            Blockname.Hyperlinks.Item(0).URLDescription = "Muster CAD Homepage"
-                            Blockname.Hyperlinks.Item(0).URLNamedLocation = "Max Mustermann"
+                            BlockReferenz.Hyperlinks.Add("Muster CAD")
+                            BlockReferenz.Hyperlinks.Item(0).URL = UrlHomepage
+                            BlockReferenz.Hyperlinks.Item(0).URLDescription = "Muster CAD Homepage"
+                            BlockReferenz.Hyperlinks.Item(0).URLNamedLocation = "Max Mustermann"
                     End Select
                     If CBool(Reg.Lesen("Einstellungen", "AttEditAnzeigen")) Then
-                        If CBool(Blockname.hasAttributes) Then
-                            Dim AttribList As Object = Blockname.getAttributes
+                        If CBool(BlockReferenz.hasAttributes) Then
+                            Dim AttribList As Object = BlockReferenz.getAttributes
                             ' The attribute dialog opens only when the block has at least one
                             ' attribute.
                             If UBound(AttribList) >= 0 Then
@@ -384,7 +384,7 @@ Partial Friend Class BuS
                     ' yields solids. Afterwards the remaining exploded parts and the original
                     ' reference are deleted.
                     If Expl = True Then
-                        Dim Blocklistareference As Array = Blockname.explode
+                        Dim Blocklistareference As Array = BlockReferenz.explode
                         Dim Blockneu As Object = Nothing
                         Dim Blockregion As Object = Nothing
                         Dim LayerName As String
@@ -426,7 +426,7 @@ Partial Friend Class BuS
                             End If
                         Next
                         Try
-                            Blockname.delete()
+                            BlockReferenz.delete()
                         Catch ex As Exception
                         End Try
                     ElseIf Flächen = True And Expl = False Then
@@ -434,7 +434,7 @@ Partial Friend Class BuS
                         ' thickness. Regions, solids and nested block references are left as they
                         ' are. The original reference is then deleted, leaving only the exploded
                         ' parts.
-                        Dim BlockTeile As Array = Blockname.explode
+                        Dim BlockTeile As Array = BlockReferenz.explode
                         For Nu1 = 0 To CShort(BlockTeile.Length - 1)
                             Dim ObjectName As String = BlockTeile(Nu1).objectname
                             Dim ObjektTyp As String = BlockTeile(Nu1).objectname
@@ -447,7 +447,7 @@ Partial Friend Class BuS
                                     BlockTeile(Nu1).update()
                             End Select
                         Next Nu1
-                        Blockname.delete()
+                        BlockReferenz.delete()
                     End If
                     ' Read after all changes, so the label attaches to the newest entity, not
                     ' necessarily the inserted reference.

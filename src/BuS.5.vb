@@ -30,12 +30,12 @@ Partial Friend Class BuS
     Public Sub DiaAnlegen(ByVal obj As PictureBox)
         Dim i As Int16
         Dim ZielPfad, Pfad, ZielPfadDwg, ZielPfadWmf, CadLisp As String
-        Dim AddVerz() As String
+        Dim Endungen() As String
         Dim AddDWG, AzZW As String
 
         Try
             ZielPfad = DiaSelectObj.Tag.ToString
-            AddVerz = {".DWG", ".INFO", ".WMF"}
+            Endungen = {".DWG", ".INFO", ".WMF"}
             AddDWG = Reg.Lesen("Pfad", "App").Replace("\", "/")
             AzZW = """"
 
@@ -49,9 +49,9 @@ Partial Friend Class BuS
 
                 ' Old .DWG, .INFO and .WMF files go to the recycle bin first, so DIA_ListeAk
                 ' cannot pick up an outdated preview.
-                For i = 0 To AddVerz.Length - 1
-                    If IO.File.Exists(ZielPfad & AddVerz(i)) Then
-                        My.Computer.FileSystem.DeleteFile(ZielPfad & AddVerz(i), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                For i = 0 To Endungen.Length - 1
+                    If IO.File.Exists(ZielPfad & Endungen(i)) Then
+                        My.Computer.FileSystem.DeleteFile(ZielPfad & Endungen(i), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                     End If
                 Next
 
@@ -113,26 +113,26 @@ ende:       Fu.FensterEinAus(Me, True, True)
 #Region "Markieren/Auswahl"
     '  Markierung
     Private Sub DiaMarkieren(ByVal BildObj As PictureBox)
-        Dim MaInact As Padding
-        Dim Ma As Padding
-        Dim ZoomButton(1) As Boolean
+        Dim MaAktiv As Padding
+        Dim MaInaktiv As Padding
+        Dim MenüSichtbar(1) As Boolean
 
         Try
-            MaInact.All = 5
-            Ma.All = 1
+            MaAktiv.All = 5
+            MaInaktiv.All = 1
 
             ' Unsaved info text is written to the .INFO of the picture that is still selected,
             ' before the selection moves.
             TextSichern()
 
             If DiaSelectObj IsNot Nothing Then
-                DiaSelectObj.Margin = Ma
+                DiaSelectObj.Margin = MaInaktiv
             End If
 
             DiaSelectObj = BildObj
             If DiaSelectObj IsNot Nothing Then
                 ' The selected picture gets a margin of 5 and all others a margin of 1.
-                DiaSelectObj.Margin = MaInact
+                DiaSelectObj.Margin = MaAktiv
             End If
 
             TextLesen()
@@ -146,15 +146,15 @@ ende:       Fu.FensterEinAus(Me, True, True)
             ' An empty cell offers only "create". A cell with a picture offers insert, open, zoom
             ' and delete.
             If BildObj.Image Is Nothing Then
-                ZoomButton = {False, True}
+                MenüSichtbar = {False, True}
             Else
-                ZoomButton = {True, False}
+                MenüSichtbar = {True, False}
             End If
-            mDIA_Einfügen.Visible = ZoomButton(0)
-            mDIA_Öffnen.Visible = ZoomButton(0)
-            mDIA_Zoom.Visible = ZoomButton(0)
-            mDIA_Löschen.Visible = ZoomButton(0)
-            mDIA_Erstellen.Visible = ZoomButton(1)
+            mDIA_Einfügen.Visible = MenüSichtbar(0)
+            mDIA_Öffnen.Visible = MenüSichtbar(0)
+            mDIA_Zoom.Visible = MenüSichtbar(0)
+            mDIA_Löschen.Visible = MenüSichtbar(0)
+            mDIA_Erstellen.Visible = MenüSichtbar(1)
         Catch ex As Exception
 
         End Try
@@ -391,9 +391,9 @@ ende:       Fu.FensterEinAus(Me, True, True)
                 SLD.Visible = True
                 ' The list name stored in the folder row is selected again, and its settings are
                 ' loaded.
-                Dim Sp1THK As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
+                Dim SeitenNameGewählt As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
                 For i = 0 To SNL.Rows.Count - 1
-                    If SNL.Rows(i).Cells("SNL_SP1").Value.ToString = Sp1THK Then
+                    If SNL.Rows(i).Cells("SNL_SP1").Value.ToString = SeitenNameGewählt Then
                         SNL.ClearSelection()
                         SNL.Rows(i).Selected = True
                         SNL.Rows(i).Cells("SNL_SP1").Selected = True
@@ -492,7 +492,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
 
     Private Sub TextLesen()
         Dim InfoTxT As Array
-        Dim iiTexT As Boolean
+        Dim InfoVorhanden As Boolean
         Dim Back As Boolean = True
         Dim AktuallVorher As Boolean = aktuall
 
@@ -500,8 +500,8 @@ ende:       Fu.FensterEinAus(Me, True, True)
             Dim Dia_Info_Name As String = DiaSelectObj.Tag & ".INFO"
             mnuTeLöschen.Enabled = IO.File.Exists(Dia_Info_Name)
             aktuall = False
-            iiTexT = IO.File.Exists(Dia_Info_Name)
-            Select Case iiTexT
+            InfoVorhanden = IO.File.Exists(Dia_Info_Name)
+            Select Case InfoVorhanden
                 ' Back is always True, so this branch runs when the .INFO file exists.
                 Case Back
                     InfoTxT = IO.File.ReadAllText(Dia_Info_Name).Split("|")

@@ -103,16 +103,16 @@ Partial Friend Class BuS
     Private Function Umwandeln2Din3D(obj As Object, Außenkontur As Boolean)
 
         Umwandeln2Din3D = Nothing
-        Dim _True As Boolean
+        Dim LayerPasst As Boolean
         Try
             ' The layer name is read before deletion because obj is deleted below.
-            Dim Array As Array = obj.Layer.ToString.Split("_")
+            Dim LayerTeile As Array = obj.Layer.ToString.Split("_")
             Dim LayerName As String = obj.Layer.ToString
             ' Only layers whose last "_" segment is "01" (outer contour) or "02" are converted;
             ' all others return Nothing.
-            If Außenkontur And Array(Array.Length - 1) = "01" Then _True = True
-            If Not Außenkontur And Array(Array.Length - 1) = "02" Then _True = True
-            If _True Then
+            If Außenkontur And LayerTeile(LayerTeile.Length - 1) = "01" Then LayerPasst = True
+            If Not Außenkontur And LayerTeile(LayerTeile.Length - 1) = "02" Then LayerPasst = True
+            If LayerPasst Then
                 Select Case obj.ObjectName
                     Case "AcDb2dPolyline", "AcDbPolyline"
 

@@ -77,19 +77,19 @@ Public Class Strato
             DateiName = Date.Now.Ticks.ToString & "_" & Für & ".TXT"
             lokal = Reg.Lesen("Pfad", "Temp").ToString & DateiName
             Serverfile = "Info/PM_INFO/" & DateiName
-            Dim Endung As String = Application.ProductVersion & vbCrLf & My.User.Name.Replace("\", vbCrLf) & vbCrLf & Si.AnCodeErstellen.ToString & vbCrLf & Reg.Lesen("Einstellungen", "AKCODE") & vbCrLf & Reg.Lesen("Einstellungen", "LicKey") & vbCrLf & Definitionen.Programm.LizenzArtNr.ToString & vbCrLf & Definitionen.Programm.ProgArtWahl.ToString & vbCrLf & Reg.Lesen("Einstellungen", "RUNASLEVEL") & vbCrLf & Reg.Lesen("Einstellungen", "USECOMMUNICATOR") & vbCrLf & My.Computer.Info.OSFullName & vbCrLf & My.Computer.Info.OSVersion & vbCrLf
+            Dim Inhalt As String = Application.ProductVersion & vbCrLf & My.User.Name.Replace("\", vbCrLf) & vbCrLf & Si.AnCodeErstellen.ToString & vbCrLf & Reg.Lesen("Einstellungen", "AKCODE") & vbCrLf & Reg.Lesen("Einstellungen", "LicKey") & vbCrLf & Definitionen.Programm.LizenzArtNr.ToString & vbCrLf & Definitionen.Programm.ProgArtWahl.ToString & vbCrLf & Reg.Lesen("Einstellungen", "RUNASLEVEL") & vbCrLf & Reg.Lesen("Einstellungen", "USECOMMUNICATOR") & vbCrLf & My.Computer.Info.OSFullName & vbCrLf & My.Computer.Info.OSVersion & vbCrLf
             Dim Adapters() As System.Net.NetworkInformation.NetworkInterface = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces
             For Each a As Object In Adapters
                 For Each ai As Object In a.GetIPProperties.UnicastAddresses
                     Select Case ai.Address.AddressFamily
                         Case Net.Sockets.AddressFamily.InterNetwork
-                            Endung &= "IPv4:" & ai.Address.ToString & vbCrLf
+                            Inhalt &= "IPv4:" & ai.Address.ToString & vbCrLf
                         Case Net.Sockets.AddressFamily.InterNetworkV6
-                            Endung &= "IPv6:" & ai.Address.ToString & vbCrLf
+                            Inhalt &= "IPv6:" & ai.Address.ToString & vbCrLf
                     End Select
                 Next
             Next
-            File.WriteAllText(lokal, Endung)
+            File.WriteAllText(lokal, Inhalt)
 
             If sftp.IsConnected = False Then Call Verbinden("")
             Using up As New FileStream(lokal, FileMode.Open, FileAccess.Read)
