@@ -149,7 +149,7 @@ Partial Class BuS
         If aktuall = True Then Reg.Schreiben(Key, "SC2", SC2.SplitterDistance)
     End Sub
     Private Sub BUS_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
-        Dim HilfeDatei As String = "b-s_manager.html" : HilfeDateiStart(HilfeDatei)
+        HilfeDateiStart("b-s_manager.html")
     End Sub
     Private Sub mnuOp_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabOp.SelectedIndexChanged
         If aktuall = True Then Reg.Schreiben(Key, "OpWahl", tabOp.SelectedIndex)
@@ -209,7 +209,7 @@ Partial Class BuS
                                 InfoLabel.Left = sender.Location.X + e.X + 12 : InfoLabel.Top = sender.Location.Y + e.Y + 12 : InfoLabel.Visible = True
                                 ' Only the text before the first "|" is shown; a file with no "|"
                                 ' shows its whole text.
-                                Dim textFile = File.ReadAllText(Datei) : Dim Werte() As String = textFile.Split(CChar("|"))
+                                Dim Werte() As String = File.ReadAllText(Datei).Split(CChar("|"))
                                 InfoLabel.Text = Werte(0)
                             Else : SLD_InfoText.Visible = False
                             End If

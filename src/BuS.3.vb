@@ -745,7 +745,7 @@ Partial Friend Class BuS
             Case "SP9_0", "SP9_1"
                 SNL_Eingabe.Height = EingabeFensterHöheMax
             Case "SP9_2", "SP9_3", "SP9_4"
-                SNL_Eingabe.Height = 175
+                SNL_Eingabe.Height = EingabeFensterHöheMin
         End Select
         ' Keeps the panel's bottom edge just above mSNL. With tabOp_Listen 600 high, the panel 175
         ' and mSNL 25, Top is 400.

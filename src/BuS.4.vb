@@ -35,8 +35,7 @@ Partial Friend Class BuS
     End Sub
 
     Private Sub mnuTeHilfe_Click(sender As Object, e As EventArgs) Handles mnuTeHilfe.Click
-        Dim Url As String = "b-s_text.html"
-        Fu.HilfeDateiStart(Url)
+        Fu.HilfeDateiStart("b-s_text.html")
     End Sub
 
 #Region "Formeingabefelder"
@@ -141,8 +140,7 @@ Partial Friend Class BuS
     End Sub
 
     Private Sub EinHilfe_Click(sender As Object, e As EventArgs) Handles EinHilfe.Click
-        Dim Url As String = "b-s_einstellungen.html"
-        Fu.HilfeDateiStart(Url)
+        Fu.HilfeDateiStart("b-s_einstellungen.html")
     End Sub
 
 #End Region
@@ -195,8 +193,7 @@ Partial Friend Class BuS
     End Sub
 
     Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
-        Dim Url As String = "b-s_manager.html"
-        Fu.HilfeDateiStart(Url)
+        Fu.HilfeDateiStart("b-s_manager.html")
     End Sub
 
     Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
@@ -370,10 +367,7 @@ Partial Friend Class BuS
                             ' The attribute dialog opens only when the block has at least one
                             ' attribute.
                             If UBound(AttribList) >= 0 Then
-                                Dim Apostroph As String = Chr(34)
-                                Dim Commandstring As String = ""
-                                Commandstring = "_ddatte (entlast) "
-                                CAD.CommandSend(Commandstring, False, False)
+                                CAD.CommandSend("_ddatte (entlast) ", False, False)
                             End If
                         End If
                     End If
@@ -436,7 +430,6 @@ Partial Friend Class BuS
                         ' parts.
                         Dim BlockTeile As Array = BlockReferenz.explode
                         For Nu1 = 0 To CShort(BlockTeile.Length - 1)
-                            Dim ObjectName As String = BlockTeile(Nu1).objectname
                             Dim ObjektTyp As String = BlockTeile(Nu1).objectname
                             Select Case ObjektTyp
                                 Case "AcDbRegion"

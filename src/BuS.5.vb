@@ -477,8 +477,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
                     Dim INFOPfadDatei As String = DiaSelectObj.Tag.ToString & ".INFO"
                     ' The .INFO format is text|number|dimension. A "|" typed into a field shifts
                     ' the later fields when the file is read back.
-                    Dim Text As String = InfoEditTeileText.Text & "|" & InfoEditTeileNr.Text & "|" & InfoEditTeileMaß.Text
-                    IO.File.WriteAllText(INFOPfadDatei, Text)
+                    IO.File.WriteAllText(INFOPfadDatei, InfoEditTeileText.Text & "|" & InfoEditTeileNr.Text & "|" & InfoEditTeileMaß.Text)
                 Else
                     ' Declining the save reloads the stored text and drops the edits.
                     TextLesen()
@@ -493,7 +492,6 @@ ende:       Fu.FensterEinAus(Me, True, True)
     Private Sub TextLesen()
         Dim InfoTxT As Array
         Dim InfoVorhanden As Boolean
-        Dim Back As Boolean = True
         Dim AktuallVorher As Boolean = aktuall
 
         Try
@@ -502,8 +500,8 @@ ende:       Fu.FensterEinAus(Me, True, True)
             aktuall = False
             InfoVorhanden = IO.File.Exists(Dia_Info_Name)
             Select Case InfoVorhanden
-                ' Back is always True, so this branch runs when the .INFO file exists.
-                Case Back
+                ' This branch runs when the .INFO file exists.
+                Case True
                     InfoTxT = IO.File.ReadAllText(Dia_Info_Name).Split("|")
                     InfoEditTeileText.Text = InfoTxT(0)
                     ' A start beyond the text length puts the caret at the end.
