@@ -131,8 +131,7 @@ Partial Public Class DwgDatenEditor
         End If
     End Sub
     Private Sub DwgDatenEditor_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
-        Dim bef = "dwg_daten-editor.html"
-        HilfeDateiStart(bef)
+        HilfeDateiStart("dwg_daten-editor.html")
     End Sub
     Private Sub DwgDatenEditor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' If the save prompt returns False, closing is cancelled. aktuall is cleared only when no
@@ -155,7 +154,7 @@ Partial Public Class DwgDatenEditor
     Private Sub SC1_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SC1.SplitterMoved
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub DwgDatenEditor_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
     ''' <summary>

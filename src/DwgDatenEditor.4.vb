@@ -6,7 +6,7 @@ Partial Public Class DwgDatenEditor
 #Region "L2"
 
     Private Sub L2_DatenSchreiben()
-        Dim E, EbeneNummer, EbSt As Short, KnotenTextPfand, S, g, Z, Name As String
+        Dim E, EbeneNummer, EbSt As Short, KnotenSchlüssel, S, g, Z, Name As String
         Dim Pfad As String = CStr(Reg.Lesen("Pfad", "ProgrammDaten"))
         Dim Z_() As String, i_() As String, dt As Boolean
         Dim KnotenEb1, KnotenEb2, KnotenEb3 As TreeNode  '05.07.2023
@@ -139,7 +139,7 @@ Partial Public Class DwgDatenEditor
                 ' other line is an entry, "text" or "value|description". Lines with more parts add
                 ' no node but still use up a key. The Short index limits a file to 32767 lines.
                 For I As Short = 0 To Z_.Length - 1
-                    Z = Z_(I).ToString.Trim
+                    Z = Z_(I).Trim
                     If Z = "" Then
                         dt = False
                     ElseIf Z.StartsWith("#") Then
@@ -163,22 +163,22 @@ Partial Public Class DwgDatenEditor
                         dt = True
                     End If
                     If dt Then
-                        i_ = Z_(I).ToString.Split("|")
+                        i_ = Z_(I).Split("|")
                         ' The node key is the running entry count with four digits ("0000",
                         ' "0001", ...). The saved tree position from the registry is looked up by
                         ' this key, so the order of entries in the file decides which node is
                         ' restored.
-                        KnotenTextPfand = E.ToString.PadLeft(4, "0"c)
+                        KnotenSchlüssel = E.ToString.PadLeft(4, "0"c)
                         Select Case EbeneNummer
                             Case 0
-                                If i_.Length = 1 Then KnotenEb1 = L2.Nodes.Add(KnotenTextPfand, CStr(i_(0)))
+                                If i_.Length = 1 Then KnotenEb1 = L2.Nodes.Add(KnotenSchlüssel, i_(0))
                                 If i_.Length = 2 Then
                                     ' Pads with non-breaking spaces, not normal ones, because
                                     ' L2_DatenKopierenVon cuts at the first ChrW(160). The value
                                     ' may contain normal spaces. With EbSt = 10, "A4|Format"
                                     ' becomes "A4", 8 padding characters, then "Format". A longer
                                     ' first part is not cut.
-                                    KnotenEb1 = L2.Nodes.Add(KnotenTextPfand, CStr(i_(0).ToString.PadRight(EbSt, ChrW(160)) & i_(1)))
+                                    KnotenEb1 = L2.Nodes.Add(KnotenSchlüssel, i_(0).PadRight(EbSt, ChrW(160)) & i_(1))
                                     KnotenEb1.ToolTipText = i_(1)
                                 End If
                                 E += 1
@@ -186,16 +186,16 @@ Partial Public Class DwgDatenEditor
                                 ' Level-1 entries hang under the last level-0 node, and level-2
                                 ' entries under the last level-1 node. A file must list a parent
                                 ' entry before its first "-->".
-                                If i_.Length = 1 Then KnotenEb2 = KnotenEb1.Nodes.Add(KnotenTextPfand, CStr(i_(0)))
+                                If i_.Length = 1 Then KnotenEb2 = KnotenEb1.Nodes.Add(KnotenSchlüssel, i_(0))
                                 If i_.Length = 2 Then
-                                    KnotenEb2 = KnotenEb1.Nodes.Add(KnotenTextPfand, CStr(i_(0).ToString.PadRight(EbSt, ChrW(160)) & i_(1)))
+                                    KnotenEb2 = KnotenEb1.Nodes.Add(KnotenSchlüssel, i_(0).PadRight(EbSt, ChrW(160)) & i_(1))
                                     KnotenEb2.ToolTipText = i_(1)
                                 End If
                                 E += 1
                             Case 2
-                                If i_.Length = 1 Then KnotenEb3 = KnotenEb2.Nodes.Add(KnotenTextPfand, CStr(i_(0)))
+                                If i_.Length = 1 Then KnotenEb3 = KnotenEb2.Nodes.Add(KnotenSchlüssel, i_(0))
                                 If i_.Length = 2 Then
-                                    KnotenEb3 = KnotenEb2.Nodes.Add(KnotenTextPfand, CStr(i_(0).ToString.PadRight(EbSt, ChrW(160)) & i_(1)))
+                                    KnotenEb3 = KnotenEb2.Nodes.Add(KnotenSchlüssel, i_(0).PadRight(EbSt, ChrW(160)) & i_(1))
                                     KnotenEb3.ToolTipText = i_(1)
                                 End If
                                 E += 1
@@ -301,7 +301,7 @@ Partial Public Class DwgDatenEditor
 
     Private Sub L2TsIndex_Click(sender As Object, e As EventArgs) Handles L2TsIndex.Click
         Dim PktIN(0, 2), PktIN1(1, 3) As Double, x As Object
-        Dim MI As Double, LetztesElement, BLOCKREFERENZ As Integer
+        Dim MI As Double, LetztesElement, VonElement As Integer
         Dim BksGesichert, ParGesichert As Boolean
 
         Try
@@ -320,13 +320,13 @@ Partial Public Class DwgDatenEditor
                 Layer.Setzen(6)
                 ' Recorded before the text and circle are drawn, so together with LetztesElement
                 ' it spans the new entities for Insert2D3D.
-                BLOCKREFERENZ = CAD.LetztesElement
+                VonElement = CAD.LetztesElement
 
                 x = CAD.AddText(PktIN1, 0, CStr(ÄnderungsIndex), 3.5F, "ZM")
                 PktIN1(0, 0) = PktIN(0, 0) : PktIN1(0, 1) = PktIN(0, 1) : PktIN1(0, 2) = 0 : PktIN1(0, 3) = 3.5
                 CAD.AddCircle(PktIN1, 0)
                 LetztesElement = CAD.LetztesElement
-                CAD.Insert2D3D(BLOCKREFERENZ, LetztesElement, "OBVAZA_PM_INDEX_", 0, "", "", Nothing, False, True)
+                CAD.Insert2D3D(VonElement, LetztesElement, "OBVAZA_PM_INDEX_", 0, "", "", Nothing, False, True)
 
                 ' Restores the parameters and UCS saved before drawing, in reverse order.
                 CAD.AltParameterSetzen()
@@ -361,9 +361,7 @@ Partial Public Class DwgDatenEditor
     End Sub
 
     Private Sub mnuTsHilf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsHilf.Click
-        Dim HilfeDatei As String
-        HilfeDatei = "dwg_daten-editor.html"
-        Fu.HilfeDateiStart(HilfeDatei)
+        Fu.HilfeDateiStart("dwg_daten-editor.html")
     End Sub
 
     Private Sub mnuTsAus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsAus.Click
@@ -424,10 +422,10 @@ Partial Public Class DwgDatenEditor
     ''' True marks unsaved changes and enables the save button. False clears the flag and greys the
     ''' button.
     ''' </summary>
-    Private Sub AnzeigeDatenSichern(DatemSichert As Boolean)
+    Private Sub AnzeigeDatenSichern(SichernNötig As Boolean)
         Const ja As Boolean = True
 
-        Select Case DatemSichert
+        Select Case SichernNötig
             Case False
                 DatenMüssenGesichernWerden = False
                 mnuTsSichern.Enabled = False

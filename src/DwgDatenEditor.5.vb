@@ -41,7 +41,7 @@ Partial Public Class DwgDatenEditor
                                     If Attribute(k).tagstring.ToString = AtributeEinträge Then
                                         FoxProSatzInfo = L1.Rows(j).Cells("Wert").Value
                                         FoxProSatzInfo = StringIfNothing(FoxProSatzInfo)
-                                        FoxProSatzInfo = FoxProSatzInfo.ToString.Replace("|", "-")
+                                        FoxProSatzInfo = FoxProSatzInfo.Replace("|", "-")
                                         Attribute(k).TextString = FoxProSatzInfo
                                         ' Only the first row whose ATT_BEZ matches the tag is
                                         ' used.
@@ -58,7 +58,7 @@ Partial Public Class DwgDatenEditor
                     For i = 0 To L1.Rows.Count - 1
                         FoxProSatzInfo = L1.Rows(i).Cells("Wert").Value
                         FoxProSatzInfo = StringIfNothing(FoxProSatzInfo)
-                        FoxProSatzInfo = FoxProSatzInfo.ToString.Replace("|", "-")
+                        FoxProSatzInfo = FoxProSatzInfo.Replace("|", "-")
                         AbW = L1.Rows(i).Cells("ATT_BEZ").Value
                         Select Case AbW
                             Case "ZK_ZN"
@@ -144,7 +144,7 @@ Partial Public Class DwgDatenEditor
                         ' Fields in the list file are separated by "||". Collapsing them to "|"
                         ' first lets Split work on a single character. This is why every value
                         ' written here has "|" replaced by "-".
-                        DBTeileArray = DBZeileArray(i).ToString.Replace("||", "|").Split("|")
+                        DBTeileArray = DBZeileArray(i).Replace("||", "|").Split("|")
                         If DBTeileArray(1) = DB_Datei Then
 
                             ' Rows 0 to 11 of L1 go into fields 1 to 12, as they are read. A line
@@ -194,7 +194,7 @@ Partial Public Class DwgDatenEditor
     Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles mnuTS.MouseMove, mnuTsAus.MouseMove, SC1.MouseMove, L1.MouseMove, L2.MouseMove, mnuL2.MouseMove, TabBe.MouseMove, TabBeRu.MouseMove, TabBerKopie.MouseMove, PanelInfo.MouseMove, InfoOK.MouseMove, Info.MouseMove, InfoNicht.MouseMove
         Fu.FormVordergrund(Me)
     End Sub
-    Private Sub TabBe_TabIndexChanged(sender As Object, e As EventArgs) Handles TabBe.SelectedIndexChanged
+    Private Sub TabBe_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabBe.SelectedIndexChanged
         ' aktuall is False while values are set from code, so no setting is stored and no
         ' recalculation runs.
         If aktuall = False Then Exit Sub

@@ -17,8 +17,8 @@ Public Class FA
         Dim Pfad As String
         Dim ProDaten As String
         Dim DocPf As String
-        Dim Heute As String = ""
-        Dim Gestern As String = ""
+        Dim FehlerProgrammDaten As String = ""
+        Dim FehlerDokumente As String = ""
 
         Try
             ' APP must end with a backslash, because the subfolder names are appended directly.
@@ -26,13 +26,13 @@ Public Class FA
             ProDaten = Reg.Lesen(Key, "ProDaten")
             DocPf = Reg.Lesen(Key, "DocPf")
 
-            Heute = CopyVonNach(Pfad & "ProgramData\", ProDaten)
-            Gestern = CopyVonNach(Pfad & "Documente\", DocPf)
+            FehlerProgrammDaten = CopyVonNach(Pfad & "ProgramData\", ProDaten)
+            FehlerDokumente = CopyVonNach(Pfad & "Documente\", DocPf)
 
             ' The flag is 1 when either copy returned an error text. Only two successful copies
             ' store 0.
-            If Heute <> "" Or Gestern <> "" Then
-                MsgBox("Fehler beim Kopieren der 'Userdateien'!" & vbCrLf & "###1 " & Heute & vbCrLf & "###2. " & Gestern, , Me.Text)
+            If FehlerProgrammDaten <> "" Or FehlerDokumente <> "" Then
+                MsgBox("Fehler beim Kopieren der 'Userdateien'!" & vbCrLf & "###1 " & FehlerProgrammDaten & vbCrLf & "###2. " & FehlerDokumente, , Me.Text)
 
                 Reg.Schreiben("Einstellungen", "BeimStartPrüfen1", 1)
             Else
@@ -42,7 +42,7 @@ Public Class FA
 
         Catch ex As Exception
             ' The flag is left unchanged here.
-            MsgBox("Unbekannter Fehler beim Kopieren der 'Userdateien'!" & vbCrLf & "###1 " & Heute & vbCrLf & "###2. " & Gestern, , Me.Text)
+            MsgBox("Unbekannter Fehler beim Kopieren der 'Userdateien'!" & vbCrLf & "###1 " & FehlerProgrammDaten & vbCrLf & "###2. " & FehlerDokumente, , Me.Text)
         End Try
 
         Close()

@@ -5,7 +5,7 @@ Partial Public Class ProjektVerwaltung
  ''' Twelve names, split on "|", in the same order as the column fields above. This string and those
  ''' fields are kept in step only by hand.
  ''' </summary>
- Dim LI As Array = "L1_DateiNamen|L1_CadBezeichnung1|L1_CadBezeichnung2|L1_CadZeichnungsNamen|L1_CadErstellerNamen|L1_CadErstellDatum|L1_CadWaermebehandlung|L1_CadOberflaeche|L1_CadMassstab|L1_CadWerkstoff|L1_CadGewicht|L1_Bemerkung".ToString.Split("|"c)
+ Dim LI As Array = "L1_DateiNamen|L1_CadBezeichnung1|L1_CadBezeichnung2|L1_CadZeichnungsNamen|L1_CadErstellerNamen|L1_CadErstellDatum|L1_CadWaermebehandlung|L1_CadOberflaeche|L1_CadMassstab|L1_CadWerkstoff|L1_CadGewicht|L1_Bemerkung".Split("|"c)
  Dim TZ As String = "||"
  ''' <summary>
  ''' Fixed header that marks the files this window writes.

@@ -41,7 +41,7 @@ Partial Public Class ProjektVerwaltung
                 SW.WriteLine(DateienKopf(0) & TZ & DateienKopf(1) & TZ & DBListe.Count.ToString)
 
                 For AL0 = 0 To DBListe.Count - 1
-                    Dim FI As New FileInfo(DBListe(AL0).ToString)
+                    Dim FI As New FileInfo(DBListe(AL0))
 
                     ' Resetting the record clears every field, so values from the previous drawing
                     ' cannot carry over into this line.
@@ -302,7 +302,7 @@ Partial Public Class ProjektVerwaltung
         End If
 
     End Sub
-    Private Function DBF_SperrDateiVorhabden() As Boolean
+    Private Function DBF_SperrDateiVorhanden() As Boolean
         Dim VerzeichnisString As String
 
         VerzeichnisString = L0_GewähltesProjektVerzeichnis()

@@ -367,7 +367,7 @@ Partial Public Class ProjektVerwaltung
         aktuall = False
         L1.Rows.Clear()
         L1_TSC.Visible = L0.SelectedNode IsNot Nothing
-        If DBF_SperrDateiVorhabden() Then
+        If DBF_SperrDateiVorhanden() Then
             L0Meldung.Text = Sp.ZPv(2) : L0Meldung.Visible = True
         ElseIf L0Meldung.Text = Sp.ZPv(2) Then
             L0Meldung.Visible = False

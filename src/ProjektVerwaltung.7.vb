@@ -263,7 +263,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub mo_OK_Click(sender As Object, e As EventArgs) Handles mo_OK.Click
         OP_DatenInfoMSG("")
         If L0.SelectedNode Is Nothing Then Exit Sub
-        If DBF_SperrDateiVorhabden() Then
+        If DBF_SperrDateiVorhanden() Then
             MsgBox(Sp.ZPv(2), MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground, Me.Text) : Exit Sub
         End If
         ' The build leaves an existing database as it is, so it goes first.

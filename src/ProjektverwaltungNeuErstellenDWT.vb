@@ -111,12 +111,12 @@ Public Class ProjektverwaltungNeuErstellenDWT
     Private Sub ListeAnzeigen()         '.dwt-Dateien suchen und als Liste anzeigen
         Dim ZX As Short                 'Zeilenindex
         Dim DB As String
-        Dim DBA As Boolean
+        Dim aktuallMerken As Boolean
         Dim Files As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
 
         ' The flag is cleared while the grid is refilled so that FL_SelectionChanged does not
         ' overwrite the stored ListenPos, and restored afterwards.
-        DBA = aktuall
+        aktuallMerken = aktuall
         aktuall = False
         DB = Reg.Lesen("Pfad", "ProgrammDaten")
         Try                 'Name und Index in den Speicher einlesen
@@ -127,7 +127,7 @@ Public Class ProjektverwaltungNeuErstellenDWT
             Dim X As Short
             Dim DBN As String
             For X = 0 To Files.Count - 1             'Name und Index in den Speicher einlesen
-                DBN = Files.Item(X).ToString                                            'Speicher die Datei im Verzeichnis
+                DBN = Files.Item(X)                                            'Speicher die Datei im Verzeichnis
                 ' "C:\D\Vorlage.dwt" gives "Vorlage.dwt" (with the system's own separator) and then "Vorlage".
                 DBN = IO.Path.GetFileName(DBN)                                          'Streichen der Pfadbeschreibung, Name übrig
                 DBN = DBN.Substring(0, InStrRev(DBN, ".") - 1)                         'Streichen der Endung ab dem letzen Punkt
@@ -157,7 +157,7 @@ Public Class ProjektverwaltungNeuErstellenDWT
         Catch ex As Exception
             MsgBox("Fehler beim suchen der DWT_Dateien" & vbCrLf & DB)
         End Try
-        aktuall = DBA
+        aktuall = aktuallMerken
     End Sub
 
     Private Sub FL_SelectionChanged(sender As Object, e As EventArgs) Handles FL.SelectionChanged
