@@ -43,8 +43,7 @@ Public Class Layer
 
             Return True
         Catch ex As Exception
-            Dim Text As String = "Layer.NullSetzen"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.NullSetzen")
             Return False
         End Try
     End Function
@@ -52,8 +51,7 @@ Public Class Layer
     Public Shared Function Spezial(LayerNamen As String, Ein As Boolean, Frieren As Boolean,
                                    Sperren As Boolean, setzen As Boolean) As Boolean
         Try
-            Dim NeuLayer = New Object
-            NeuLayer = BCadObj.ActiveDocument.Layers.Add(LayerNamen)
+            Dim NeuLayer As Object = BCadObj.ActiveDocument.Layers.Add(LayerNamen)
             NeuLayer.Lock = Sperren
             NeuLayer.LayerOn = Ein
             NeuLayer.Freeze = Frieren
@@ -62,19 +60,17 @@ Public Class Layer
             End If
             Return True
         Catch ex As Exception
-            Dim Text As String = "Layer.LayerSpezial"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.LayerSpezial")
             Return False
         End Try
     End Function
 
     Public Shared Function Setzen(Index As Short) As Boolean
         Try
-            Dim NeuLayer As New Object
             Dim Lay As LI = RegLesen(Index)
             ' Layers.Add also returns an existing layer of that name, so this both creates and
             ' updates the layer.
-            NeuLayer = BCadObj.ActiveDocument.Layers.Add(Lay.AKNamen)
+            Dim NeuLayer As Object = BCadObj.ActiveDocument.Layers.Add(Lay.AKNamen)
             ' The layer is unlocked, switched on and thawed before it becomes current, because a
             ' frozen layer cannot be current.
             NeuLayer.Lock = False
@@ -84,8 +80,7 @@ Public Class Layer
             CAD.ParameterSet("CLAYER", Lay.AKNamen)
             Return True
         Catch ex As Exception
-            Dim Text As String = "Layer.Setzen"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.Setzen")
             Return False
         End Try
     End Function
@@ -104,12 +99,12 @@ Public Class Layer
             Li.AKFarbe = "1"
         End If
 
-        Dim linewieght As AcLineWeight = LinenbreiteUmwandeln(Li.AKLinenbreite)
+        Dim Linienstärke As AcLineWeight = LinenbreiteUmwandeln(Li.AKLinenbreite)
         Dim color As AcColor = CInt(Li.AKFarbe)
 
         objLayer.color = color
         objLayer.Linetype = Li.LinienType
-        objLayer.Lineweight = linewieght
+        objLayer.Lineweight = Linienstärke
         ' Every layer description gets the same prefix in front of the stored text.
         objLayer.Description = "OBVAZA PM - " & Li.Beschreibung
         objLayer.Plottable = Li.Drucken
@@ -166,21 +161,21 @@ Public Class Layer
     Public Shared Function Aus(Index As Short) As Boolean
         Dim Anzahl As Short
         Dim i As Object
-        Dim AltLayer As String
-        Dim NeuLayer As String
+        Dim SuchName As String
+        Dim AktuellerLayer As String
         Dim Ergebnis As Boolean = 0
         Try
-            AltLayer = RegLesen(Index).Namen
-            NeuLayer = BCadObj.ActiveDocument.ActiveLayer.Name
+            SuchName = RegLesen(Index).Namen
+            AktuellerLayer = BCadObj.ActiveDocument.ActiveLayer.Name
             ' The current layer cannot be frozen, so "0" is made current first.
-            If InStr(NeuLayer, AltLayer) <> 0 Then
+            If InStr(AktuellerLayer, SuchName) <> 0 Then
                 NullSetzen()
             End If
             Anzahl = BCadObj.ActiveDocument.Layers.Count
             For i = 0 To Anzahl - 1
                 ' This is a substring match, and only the first layer containing the name is
                 ' switched off.
-                If InStr(BCadObj.ActiveDocument.Layers.Item(i).Name, AltLayer) <> 0 Then
+                If InStr(BCadObj.ActiveDocument.Layers.Item(i).Name, SuchName) <> 0 Then
                     BCadObj.ActiveDocument.Layers.Item(i).Lock = True
                     BCadObj.ActiveDocument.Layers.Item(i).LayerOn = False
                     BCadObj.ActiveDocument.Layers.Item(i).Freeze = True
@@ -190,8 +185,7 @@ Public Class Layer
                 End If
             Next
         Catch ex As Exception
-            Dim Text As String = "Layer.Aus"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.Aus")
             Ergebnis = 0
         End Try
         Return Ergebnis
@@ -247,8 +241,7 @@ Public Class Layer
             End With
             Return False
         Catch ex As Exception
-            Dim Text As String = "Layer.Sichtbar"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.Sichtbar")
             Return False
         End Try
     End Function
@@ -311,8 +304,7 @@ Public Class Layer
         CAD.ParameterSet("CELTYPE", "ByLayer")
         CAD.ParameterSet("CELWEIGHT", -1)
         CAD.ParameterSet("CETRANSPARENCY", "ByLayer")
-        Dim ergebnis As String = "(COMMAND ""_CHPROP"" ""_ALL"" """" ""_C"" ""_ByLayer"" ""_LTY"" ""_ByLayer"" ""_LW"" ""_ByLayer"" ""_TR"" ""_ByLayer"" ""_MA"" ""ByLayer"" """") "
-        CAD.CommandSend(ergebnis, False, False)
+        CAD.CommandSend("(COMMAND ""_CHPROP"" ""_ALL"" """" ""_C"" ""_ByLayer"" ""_LTY"" ""_ByLayer"" ""_LW"" ""_ByLayer"" ""_TR"" ""_ByLayer"" ""_MA"" ""ByLayer"" """") ", False, False)
         CAD.ZurückEnde()
     End Sub
 
@@ -637,8 +629,7 @@ Public Class Layer
             CAD.Regen()
             Return True
         Catch ex As Exception
-            Dim Text As String = "Layer.Seite"
-            Fu.FehlerMeldung(Text)
+            Fu.FehlerMeldung("Layer.Seite")
             Return False
         End Try
     End Function

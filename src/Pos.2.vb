@@ -228,11 +228,11 @@ Partial Public Class Pos
 		StarteBefehl(Me, Nothing)
 	End Sub
 
-	Private Sub Übersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+	Private Sub Pos_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 		SchließePmKomplett()
 	End Sub
 
-	Private Sub Stk_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+	Private Sub Pos_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
 		HilfeDateiStart("positionen.html")
 	End Sub
 
@@ -479,8 +479,7 @@ Partial Public Class Pos
 	Private Sub GruppeBearbeiten_Click(sender As Object, e As EventArgs) Handles GruppeBearbeiten.Click
 		' Gruppen bearbeiten -------------------------------------------
 
-		Dim Befehl As String = "_GROUP "
-		CommandSend(Befehl, False, False)
+		CommandSend("_GROUP ", False, False)
 
 	End Sub
 
@@ -508,7 +507,7 @@ Partial Public Class Pos
 		End If
 	End Sub
 
-	Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles SnapeY.ValueChanged
+	Private Sub SnapeY_ValueChanged(sender As Object, e As EventArgs) Handles SnapeY.ValueChanged
 		If aktuall = True Then
 			Schreiben(Key, "SnapeY", SnapeY.Value)
 		End If
@@ -528,7 +527,7 @@ Partial Public Class Pos
 		Aktuallisieren(False, False, False, True, False, False)
 	End Sub
 
-	Private Sub mnuTsOK_Click(sender As Object, e As EventArgs) Handles mnuTsPosEinf.Click
+	Private Sub mnuTsPosEinf_Click(sender As Object, e As EventArgs) Handles mnuTsPosEinf.Click
 		' Positionsnummer einfügen --------------------------------------------------------------
 		PosEinfügen(False)
 

@@ -14,11 +14,11 @@ Partial Public Class Pos
         Dim Punkt(1) As Double
         Dim PosLinks As String
         Dim PosRechts As String
-        Dim Bereich As Object
+        Dim Tabelle As Object
         Dim QDef As Object = Nothing
         Dim Sp1 As Short
         Dim Lg As Short
-        Dim DymMode As Short
+        Dim DynMode As Short
         Dim Z As Object
         Dim Q As Object
         Dim LeaderObj As BricscadDb.AcadMLeader
@@ -81,8 +81,8 @@ Partial Public Class Pos
 
                         ' The newest entity is the BOM table just created; its column count is the
                         ' row stride for splitting TextObvaza.
-                        Bereich = CAD.Bereich().item(CAD.LetztesElement - 1)
-                        Spl = Bereich.Columns
+                        Tabelle = CAD.Bereich().item(CAD.LetztesElement - 1)
+                        Spl = Tabelle.Columns
 
                         Layer.NummerSeiteSetzen(6, "PN", False)
                         Wiederholung1 = True
@@ -151,7 +151,7 @@ Partial Public Class Pos
 
                             ' DYNMODE is saved here because the Lisp routine restores it after the
                             ' balloon is drawn.
-                            DymMode = CAD.ParameterGet("DYNMODE")
+                            DynMode = CAD.ParameterGet("DYNMODE")
                             CAD.ParameterSet("DYNMODE", 0)
 
                             Q = CAD.GetPoint(Z, Sp.Eingabe(2))
@@ -171,7 +171,7 @@ Partial Public Class Pos
                                 ' command.
                                 s = Chr(40) + "defun PM_PL(/ def s)" +
                                 "(command" + Chr(34) + "_bmBALLOON" + Chr(34) + " " + PosLinks + " " + PosRechts + Chr(34) + Chr(34) + ")" +
-                                " (setvar" + Chr(34) + "DYNMODE" + Chr(34) + CStr(DymMode) + ")" +
+                                " (setvar" + Chr(34) + "DYNMODE" + Chr(34) + CStr(DynMode) + ")" +
                                 "(setq def(entget(entlast)))" +
                                 "(setq def(subst(cons -302 " + Chr(34) + "X" + Chr(34) + ")(assoc 302 def)def))" +
                                 "(setq s(cdr(assoc 302 def)))" +

@@ -11,10 +11,9 @@ Partial Public Class Pos
         Dim myArray As Array
         Dim PTF(1, 3) As Double
         Dim i2 As Short
-        Dim Go4, PnDatei As Boolean
-        Dim PunktGruppe As Boolean = True
+        Dim Weiter, PnDatei As Boolean
         Dim myElemente As Object
-        Dim TestString, PosAnzeige As String
+        Dim PosAnzeige As String
 #End Region
         Dim PB(1) As Double
         Dim PnGruppe As BricscadDb.AcadGroup
@@ -36,12 +35,12 @@ Partial Public Class Pos
                 CAD.ZurückAnfang()
                 CAD.ParameterSet("MTEXTED", "")
 
-                Go4 = True
+                Weiter = True
                 Fu.FensterEinAus(Me, False, True)
 
-                Do While Go4
+                Do While Weiter
                     ' Without repetition the loop runs exactly once.
-                    If wiederholen = False Then Go4 = False
+                    If wiederholen = False Then Weiter = False
                     'Highlight entfernen
                     If Not LeaderObjAK Is Nothing Then LeaderObjAK.Highlight(False)
                     LeaderObjAK = Nothing
@@ -110,13 +109,13 @@ Partial Public Class Pos
                         TI.Fehler = True                                    'PosInfo (Kunden & Pm) auslesen
                         TI.Texthöhe = Fu.StringInDouble(Reg.Lesen("PosEi", "Texthöhe"))
                         TI.WahlPositionsText = ""
-                        ' PunktGruppe is always True, so each of the 17 rows adds "0|" or "1|".
+                        ' Each of the 17 rows adds "0|" or "1|".
                         ' The trailing pipe is then trimmed, for example "1|0|…|1".
                         For i = 0 To 16
                             Select Case PosDatenSteuerung.Zeile(i).PosHinzu
                                 Case False
                                     TI.WahlPositionsText += "0|"
-                                Case PunktGruppe
+                                Case True
                                     TI.WahlPositionsText += "1|"
                             End Select
                         Next
@@ -175,8 +174,7 @@ Partial Public Class Pos
                                 If RefPM And TI.Fehler Then AuslesenPmKunden(TI, NormW)
 
                             ElseIf CAD.OBVAZA3D_Lesen(ObjAK(i2)) <> "" Then      ' 3D-Wert auslesen
-                                TestString = CAD.OBVAZA3D_Lesen(ObjAK(i2))
-                                myArray = TestString.Split("|")
+                                myArray = CAD.OBVAZA3D_Lesen(ObjAK(i2)).Split("|")
                                 With TI
 #End Region
                                     E_16.Text = ""
@@ -302,7 +300,7 @@ Partial Public Class Pos
 
                             Else
                                 ' If no leader could be created, repetition stops.
-                                Go4 = False
+                                Weiter = False
                             End If
 
                             If mGB.Checked Then
@@ -320,7 +318,7 @@ Partial Public Class Pos
 
                         Else
                             ' A cancelled or declined selection also ends repetition.
-                            Go4 = False
+                            Weiter = False
                         End If
                         CAD.StatusAnzeige("", False)
                         LeaderObjAK = ObjPD
@@ -330,7 +328,7 @@ Partial Public Class Pos
                     Else                                                        'Abbruchkriterium Positionierung
                         ' An empty pick, for example when the user cancels, is the normal way to
                         ' leave the loop.
-                        Go4 = False
+                        Weiter = False
                     End If
                     ' Snap and other parameters and the UCS are restored on every pass, not
                     ' only when the loop ends.

@@ -246,7 +246,7 @@ Partial Public Class Pos
                     ' only P1 and select are active.
                     P = {True, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, False, True}
                 Else
-                    TI.PosAnzeige = CStr(PositionsTextErstellen(TI))
+                    TI.PosAnzeige = PositionsTextErstellen(TI)
                     P = {True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True}
                 End If
                 PP = {True, True, True, True, True}
@@ -343,7 +343,7 @@ Partial Public Class Pos
             .Objekthöhe = CDbl(E_22.Value)
 
             ' This must stay after all the field assignments so the display text reflects them.
-            .PosAnzeige = CStr(PositionsTextErstellen(TI))
+            .PosAnzeige = PositionsTextErstellen(TI)
         End With
     End Sub
 

@@ -13,11 +13,11 @@ Partial Public Class Pos
         Dim X As Single = E_0.Width
         Dim Y As Single = E_0.Height
         Dim P As Short = 12
-        Dim pTaft As Short, PS As Short, Symbol As Short
+        Dim TextPos As Short, PS As Short, Symbol As Short
         Dim Stift As Pen
         Dim Schrift As Font
         Dim Farbe As Brush, FarbeR As Brush, FarbeF As Brush, FarbeW As Brush
-        pTaft = Reg.Lesen("PosEI", "TextPosition") ' Loc , 0=unten links, 1=Mitte links, 2=oben links, 3=unterhalb vom Punkt, 4= genau unter dem Punkt
+        TextPos = Reg.Lesen("PosEI", "TextPosition") ' Loc , 0=unten links, 1=Mitte links, 2=oben links, 3=unterhalb vom Punkt, 4= genau unter dem Punkt
         Symbol = Reg.Lesen("PosEI", "Symbol")
         TI.Trennzeichen = Reg.Lesen("PosEI", "Trennzeichen")
         TI.Umranden = Reg.Lesen("PosEI", "Umranden")
@@ -86,7 +86,7 @@ Partial Public Class Pos
         ' Each case sets the height of the leader shelf (points 2–3) measured down from the text
         ' top. With P = 20 and PS = 5: case 0 gives 5, case 1 gives 15, case 2 gives 25 and case 3
         ' gives 30.
-        Select Case pTaft
+        Select Case TextPos
             Case 0 '0=unten links
                 Punkte(2).X = 100
                 Punkte(3).X = Punkte(4).X
@@ -150,7 +150,7 @@ Partial Public Class Pos
         Select Case CInt(Reg.Lesen(Key, "Wahl"))
             Case 1
                 G.DrawLine(Stift, Punkte(1), Punkte(2))
-                If pTaft <> 4 Then 'Monofonsleitung weg lassen
+                If TextPos <> 4 Then 'Monofonsleitung weg lassen
                     G.DrawLine(Stift, Punkte(2), Punkte(3))
                 End If
                 If TI.Umranden Then

@@ -35,7 +35,7 @@ Partial Public Class Pos
                 If Merker(i) = "1" AndAlso CStr(Felder(i)) <> "" Then Teile.Add(CStr(Felder(i)))
             Next
         End With
-        Return String.Join(CStr(Satz.Trennzeichen), Teile)
+        Return String.Join(Satz.Trennzeichen, Teile)
     End Function
 
 End Class

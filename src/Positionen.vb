@@ -68,7 +68,7 @@ Partial Public Class Pos
     ''' Handles a double-click on the whole mnuTS strip, not on a menu item. It passes Nothing
     ''' instead of the form.
     ''' </summary>
-    Private Sub mnuTsPos3D_DoubleClick(sender As Object, e As EventArgs) Handles mnuTS.DoubleClick
+    Private Sub mnuTS_DoubleClick(sender As Object, e As EventArgs) Handles mnuTS.DoubleClick
         StarteBefehl(Nothing, "UE")
     End Sub
     Private Sub mnuTsPos3D_Click(sender As Object, e As EventArgs) Handles mnuTsPos3D.Click
@@ -93,8 +93,7 @@ Partial Public Class Pos
         aktuall = True
     End Sub
     Private Sub mnuTsHilf_Click(sender As Object, e As EventArgs) Handles mnuTsHilf.Click
-        Dim Datei = "positionen.html"
-        HilfeDateiStart(Datei)
+        HilfeDateiStart("positionen.html")
     End Sub
     Private Sub mnuTsAus_Click(sender As Object, e As EventArgs) Handles mnuTsAus.Click
         Close()
@@ -107,12 +106,8 @@ Partial Public Class Pos
     ''' Any other value shows only the info panel.
     ''' </summary>
     Private Sub InfoFensterEinAus()
-        Dim Wert = True
-        Dim FW As Boolean
-
-        FW = CBool(Lesen(Key, "InfoNicht"))
-        Select Case FW
-            Case Wert
+        Select Case CBool(Lesen(Key, "InfoNicht"))
+            Case True
                 SC1.Visible = True
                 mnuTS.Visible = True
                 PanelInfo.Visible = False
