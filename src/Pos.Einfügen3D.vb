@@ -334,7 +334,6 @@ Partial Public Class Pos
 
 
                                 CAD.AltParameterSetzen()
-                                CAD.BksSetzen()
 
                                 CAD.StatusAnzeige("", False)
 
@@ -345,17 +344,18 @@ Partial Public Class Pos
 
                             Else
 
-                                CAD.BksSetzen()
                                 Wiederholung1 = False
 
                             End If
 
                         Else
 
-                            CAD.BksSetzen()
                             Wiederholung1 = False
 
                         End If
+                        ' The UCS saved at the start of the pass is restored on every pass,
+                        ' cancelled picks included.
+                        CAD.BksSetzen()
 
                     Loop
 
