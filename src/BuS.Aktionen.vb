@@ -214,6 +214,8 @@ ende:       Fu.FensterEinAus(Me, True, True)
                     SVL.Rows(i).DefaultCellStyle.BackColor = Color.White
                 End Try
 
+                SVL.ClearSelection()
+                SVL.Rows(i).Selected = True
                 If SVL_ListeAK(False) = True Then
                     If SNL_ListeAK() = True Then
                         DIA_ListeAk()

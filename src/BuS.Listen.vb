@@ -448,6 +448,8 @@ Partial Friend Class BuS
                 SeitennamenNach = SeitennamenNach.Replace("<", " ")
                 SeitennamenNach = SeitennamenNach.Replace(">", " ")
                 SeitennamenNach = SeitennamenNach.Replace("_", " ")
+                SeitennamenNach = SeitennamenNach.Replace(":", " ")
+                SeitennamenNach = SeitennamenNach.Replace("|", " ")
                 SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenNach
 
                 ' A name is rejected when any file path in the folder contains "_name_". For

@@ -116,9 +116,12 @@ Partial Friend Class BuS
         Dim Spalte As Short
         Dim Zeile As Short
         Dim Nummer As Short
-        ' Needs at least one selected SNL cell; SelectedCells.Item(0) throws on an empty
-        ' selection.
-        Dim Zei As Short = SNL.SelectedCells.Item(0).RowIndex
+        Dim Zei As Short
+        Try
+            Zei = SNL.SelectedCells.Item(0).RowIndex
+        Catch exc As Exception
+            Zei = 0
+        End Try
         Dim HintergrundB = Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
         Dim HintergrundF = Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFF"))
         Dim Spa As Short = Convert.ToInt16(SP5.Value)
@@ -473,9 +476,9 @@ Partial Friend Class BuS
                         End If
                     End If
                 Catch EX As Exception
+                    Fu.FehlerMeldung(Sp.BuS(0) & " #2")
                 End Try
-                ' Reached even when the post-processing above fails, since that Try swallows every
-                ' error.
+                ' Reached also after the post-processing above failed and its error was shown.
                 CAD.ParameterSet("ATTREQ", Attent)
                 CAD.BksSetzen()
                 CAD.StatusAnzeige("", False)

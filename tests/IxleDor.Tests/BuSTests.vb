@@ -65,6 +65,7 @@ Public Class BuSTests
         SeiteAnlegen(Bib & "2", "Norm")
         F.SVL_Hinzu(Bib & "2")
         Assert.Equal(2, F.SVL.Rows.Count)
+        Assert.Equal("Norm", F.SNL.Rows(0).Cells("SNL_SP1").Value)
         Assert.Equal(Path.GetFileName(Bib) & "2", F.SVL.Rows(1).Cells("SVL_Bezeichnung").Value)
         F.mnuTsSVL.SelectedIndex = 1 : Warten()
         Assert.Equal("Norm", F.SVL.SelectedRows(0).Cells("SVL_SNgewählt").Value)
@@ -112,6 +113,12 @@ Public Class BuSTests
         Antworten(DialogResult.Yes, Sub() F.mSNL_Löschen.PerformClick())
         Assert.Empty(Directory.GetFiles(Bib, "ObvazaPbl_Flansche_*"))
         Assert.Equal(1, F.SNL.Rows.Count)
+
+        ' Zeichen, die in Dateinamen nicht stehen dürfen, werden zu Leerzeichen.
+        F.mSNL_Umbenennen.PerformClick()
+        F.SNL.EditingControl.Text = "A:B|C"
+        F.SNL.EndEdit() : Warten()
+        Assert.True(File.Exists(Bib & "\ObvazaPbl_A B C_.TXT"))
     End Sub
 
     <Fact>
@@ -199,5 +206,10 @@ Public Class BuSTests
         Assert.True(CBool(Reg.Lesen("Einstellungen", "AttinVor")))
         F.InsUnits.SelectedIndex = 4
         Assert.False(F.ScaleW.Enabled)
+
+        ' Die Farbe der freien Plätze gilt auch, wenn keine Seite gewählt ist.
+        F.SNL.ClearSelection()
+        Bedienen(Sub(Fenster) Fenster.DialogResult = DialogResult.OK, Sub() F.DIA_HintergrundFarbeFrei.PerformClick())
+        Assert.Equal(Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFF")), F.PB3.BackColor)
     End Sub
 End Class
