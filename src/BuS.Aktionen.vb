@@ -138,7 +138,7 @@ ende:       Fu.FensterEinAus(Me, True, True)
             TextLesen()
             TextMnuAnzeigen()
 
-            If ZoomWmf.Visible = True Then
+            If ZoomWmf.Visible = True AndAlso IO.File.Exists(BildObj.Tag & ".WMF") Then
                 ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(BildObj.Tag & ".WMF")))
                 ZoomWmf.Bild.BackColor = Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
             End If

@@ -114,6 +114,7 @@ Partial Friend Class BuS
     '####################################################################################################
     '###  NR  ###  CONTEXTMENU BILDER_LISTE MENÜ  ###
     Private Sub mDIA_Zoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDIA_Zoom.Click
+        If Not IO.File.Exists(DiaSelectObj.Tag & ".WMF") Then Exit Sub
         ZoomWmf.Show()
         ' The picture is read through memory, so the WMF file stays free (and a path with "\" also
         ' loads under Mono).
@@ -266,6 +267,7 @@ Partial Friend Class BuS
             fvbez = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Bezeichnung").Value.ToString
             If MsgBox(Sp.BuS(12) & vbCrLf & vbCrLf & vbTab & "(" & fvbez & ")", MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Question, Sp.BuS(0)) = MsgBoxResult.Yes Then  ''' MsgBOX - Frage Verzeichnis aus Liste entfernen?
                 dgry = SVL.SelectedRows(0)
+                TextSichern()
                 ' Removing the selected row changes the selection. With aktuall off,
                 ' SVL_SelectionChanged ignores that change, and the lists are refreshed explicitly
                 ' below.
@@ -334,6 +336,7 @@ Partial Friend Class BuS
             SVL_EinträgeSichern()
             aktuall = True
 
+            TextSichern()
             If SVL_ListeAK(True) Then
                 If SNL_ListeAK() Then
                     DIA_ListeAk()
@@ -452,11 +455,11 @@ Partial Friend Class BuS
                 SeitennamenNach = SeitennamenNach.Replace("|", " ")
                 SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenNach
 
-                ' A name is rejected when any file path in the folder contains "_name_". For
-                ' example, renaming to "B" is refused while the folder holds a file with "_B_" in
-                ' its path.
+                ' A name is rejected when any file path in the folder contains "_name_" in any case.
+                ' For example, renaming to "b" is refused while the folder holds a file with "_B_"
+                ' in its path.
                 For Count = 0 To vDatei.Length - 1
-                    If InStr(vDatei(Count).ToString, "_" & SeitennamenNach & "_") <> 0 Then
+                    If InStr(vDatei(Count).ToString, "_" & SeitennamenNach & "_", CompareMethod.Text) <> 0 Then
                         MsgBox(Sp.BuS(37), CType(MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.SystemModal, MsgBoxStyle), Sp.BuS(0)) ''' MsgBOX - Nachricht dieser Seitenname ..
                         SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenVor
                         aktuall = True
@@ -495,6 +498,7 @@ Partial Friend Class BuS
 
         Try
             Ts_Verzeichnis = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Pfad").Value.ToString
+            TextSichern()
 
             If System.IO.Directory.Exists(Ts_Verzeichnis) Then
                 Dim FilePfad As Array = Directory.GetFiles(Ts_Verzeichnis, "*.*")
@@ -756,8 +760,10 @@ Partial Friend Class BuS
         Select Case senderNamen
             Case "SP3"
                 LG.Visible = SP3.Checked
-            ' Changes to SP5 and SP6 affect the tiles, so the tiles are redrawn.
+            ' Changes to SP5 and SP6 affect the tiles, so the tiles are redrawn. Unsaved text is
+            ' saved first, while the selected tile still names its own part.
             Case "SP5", "SP6"
+                TextSichern()
                 DIA_ListeAk()
         End Select
 

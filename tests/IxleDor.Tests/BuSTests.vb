@@ -100,6 +100,11 @@ Public Class BuSTests
         Assert.True(F.SP7.Checked)
         Assert.Equal(90D, F.SP8.Value)
 
+        ' Ein Name, den es in anderer Schreibung schon gibt, wird abgelehnt.
+        F.mSNL_Umbenennen.PerformClick()
+        F.SNL.EditingControl.Text = "teile"
+        Assert.Equal({Sprache.Sp.BuS(37)}, Antworten(DialogResult.OK, Sub() F.SNL.EndEdit()))
+
         ' Umbenennen nimmt die Bilder der Seite mit.
         F.mnuTsSNL.SelectedItem = "Teile" : Warten()
         F.mSNL_Umbenennen.PerformClick()
@@ -168,6 +173,16 @@ Public Class BuSTests
         Assert.Equal("DN80", F.InfoEditTeileMaß.Text)
         Antworten(DialogResult.Yes, Sub() F.mnuTeSichern.PerformClick())
         Assert.Equal("Flansch|12-300|DN80", File.ReadAllText(Bib & "\ObvazaPbl_Teile_00002.INFO"))
+
+        ' Ungesicherter Text bleibt bei seinem Bild, wenn die Spaltenzahl die Plätze neu zählt.
+        Auslösen(F.PB9, "Click", EventArgs.Empty)
+        F.InfoEditTeileText.Text = "Welle"
+        Antworten(DialogResult.Yes, Sub() F.SP5.Value = 5)
+        Assert.Equal("Welle||", File.ReadAllText(Bib & "\ObvazaPbl_Teile_00004.INFO"))
+
+        ' PB3 hat nur Text und kein Vorschaubild zum Vergrößern.
+        Auslösen(F.PB3, "Click", EventArgs.Empty)
+        F.mDIA_Zoom.PerformClick()
     End Sub
 
     <Fact>
